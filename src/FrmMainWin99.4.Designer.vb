@@ -1,0 +1,59 @@
+Partial Class FrmMainWin99
+	Inherits System.Windows.Forms.Form
+#Region "Windows Form Designer generated code "
+	Public WithEvents _Frame3_1 As System.Windows.Forms.GroupBox
+	Public WithEvents lblCohabit As System.Windows.Forms.Label
+	Public WithEvents VISITPERCENT As System.Windows.Forms.Label
+	Public WithEvents VISITADJUST As System.Windows.Forms.Label
+	Public WithEvents DADVISITADJUST As System.Windows.Forms.Label
+	Public WithEvents DADVISITPERCENT As System.Windows.Forms.Label
+	Public WithEvents _Label32_13 As System.Windows.Forms.Label
+	Public WithEvents _Label32_12 As System.Windows.Forms.Label
+	Public WithEvents _Label32_0 As System.Windows.Forms.Label
+	Public WithEvents _Label32_1 As System.Windows.Forms.Label
+	Public WithEvents _Label32_2 As System.Windows.Forms.Label
+	Public WithEvents _Label32_3 As System.Windows.Forms.Label
+	Public WithEvents _Label32_5 As System.Windows.Forms.Label
+	Public WithEvents _Label32_6 As System.Windows.Forms.Label
+	Public WithEvents _Label32_7 As System.Windows.Forms.Label
+	Public WithEvents _Label32_8 As System.Windows.Forms.Label
+	Public WithEvents _Label32_9 As System.Windows.Forms.Label
+	Public WithEvents _Label32_10 As System.Windows.Forms.Label
+	Public WithEvents _Label32_11 As System.Windows.Forms.Label
+	Public WithEvents MOMVISITPERCENT As System.Windows.Forms.Label
+	Public WithEvents MOMVISITADJUST As System.Windows.Forms.Label
+    Public WithEvents _Label32_26 As System.Windows.Forms.Label
+    Public WithEvents _SSTab1_TabPage3 As System.Windows.Forms.TabPage
+    Public WithEvents Label48 As System.Windows.Forms.Label
+    Public WithEvents TBeVALUATION As System.Windows.Forms.Panel
+    Public WithEvents _oViewName_20 As System.Windows.Forms.RadioButton
+    Public WithEvents _oViewName_2 As System.Windows.Forms.RadioButton
+    Public WithEvents _oViewName_4 As System.Windows.Forms.RadioButton
+    Public WithEvents oTaxAdj As System.Windows.Forms.RadioButton
+    Public WithEvents _oViewName_3 As System.Windows.Forms.RadioButton
+    Public WithEvents _oViewName_1 As System.Windows.Forms.RadioButton
+    Public WithEvents _oViewName_0 As System.Windows.Forms.RadioButton
+    Public WithEvents Frame6 As System.Windows.Forms.Panel
+    Public WithEvents DisplayF1Book As AxVCF150.AxF1Book
+    Public WithEvents _SSTab1_TabPage4 As System.Windows.Forms.TabPage
+    Public WithEvents SNEAKPEEK As System.Windows.Forms.Label
+    Public WithEvents Label18 As System.Windows.Forms.Label
+    Public WithEvents CHILDAGE As Microsoft.VisualBasic.Compatibility.VB6.LabelArray
+    Public WithEvents CHILDNAME As AxSftMaskArray
+    Public WithEvents ChildDAD As Microsoft.VisualBasic.Compatibility.VB6.GroupBoxArray
+    Public WithEvents ChildMom As Microsoft.VisualBasic.Compatibility.VB6.GroupBoxArray
+    Public WithEvents Frame1 As Microsoft.VisualBasic.Compatibility.VB6.GroupBoxArray
+    Public WithEvents Frame3 As Microsoft.VisualBasic.Compatibility.VB6.GroupBoxArray
+    Public WithEvents Label2 As Microsoft.VisualBasic.Compatibility.VB6.LabelArray
+    Public WithEvents Label25 As Microsoft.VisualBasic.Compatibility.VB6.LabelArray
+    Public WithEvents Label32 As Microsoft.VisualBasic.Compatibility.VB6.LabelArray
+    Public WithEvents Label36 As Microsoft.VisualBasic.Compatibility.VB6.LabelArray
+    Public WithEvents Label55 As Microsoft.VisualBasic.Compatibility.VB6.LabelArray
+    Public WithEvents label1 As Microsoft.VisualBasic.Compatibility.VB6.LabelArray
+    Public WithEvents mnuHelpAbout As Microsoft.VisualBasic.Compatibility.VB6.ToolStripMenuItemArray
+    Public WithEvents mnuPrtWorksheet As Microsoft.VisualBasic.Compatibility.VB6.ToolStripMenuItemArray
+    Public WithEvents mnuPurchaseMethod As Microsoft.VisualBasic.Compatibility.VB6.ToolStripMenuItemArray
+    Public WithEvents mnuseparator As Microsoft.VisualBasic.Compatibility.VB6.ToolStripMenuItemArray
+    Public WithEvents oViewName As Microsoft.VisualBasic.Compatibility.VB6.RadioButtonArray
+#End Region 
+End Class

@@ -1,0 +1,57 @@
+Partial Class FrmMainWin99
+    Inherits System.Windows.Forms.Form
+
+    Public WithEvents Toolbar1 As AxComctlLib.AxToolbar
+    Public WithEvents SNEAKPEEKold As AxComctlLib.AxStatusBar
+    Public WithEvents Label3 As System.Windows.Forms.Label
+    Public WithEvents Label40 As System.Windows.Forms.Label
+    Public WithEvents _label1_0 As System.Windows.Forms.Label
+    Public WithEvents Label5 As System.Windows.Forms.Label
+    Public WithEvents Label11 As System.Windows.Forms.Label
+    Public WithEvents Label9 As System.Windows.Forms.Label
+    Public WithEvents Label8 As System.Windows.Forms.Label
+    Public WithEvents Label7 As System.Windows.Forms.Label
+    Public WithEvents Label6 As System.Windows.Forms.Label
+    Public WithEvents _Label2_0 As System.Windows.Forms.Label
+    Public WithEvents Label21 As System.Windows.Forms.Label
+    Public WithEvents _label1_8 As System.Windows.Forms.Label
+    Public WithEvents Image1 As System.Windows.Forms.PictureBox
+    Public WithEvents _label1_11 As System.Windows.Forms.Label
+    Public WithEvents _label1_54 As System.Windows.Forms.Label
+    Public WithEvents Image2 As System.Windows.Forms.PictureBox
+    Public WithEvents FORWHO As System.Windows.Forms.ComboBox
+    Public WithEvents bNextPage1 As System.Windows.Forms.Button
+    Public WithEvents USETODAY As System.Windows.Forms.ComboBox
+    Public WithEvents Timer1 As System.Windows.Forms.Timer
+    Public WithEvents Inet1 As AxInetCtlsObjects.AxInet
+    Public WithEvents cmbefile As System.Windows.Forms.ComboBox
+    Public WithEvents ASOFDATE As AxSftMaskLib70.AxSftMask
+    Public WithEvents CASENO As AxSftMaskLib70.AxSftMask
+    Public WithEvents COURTNO As AxSftMaskLib70.AxSftMask
+    Public WithEvents COURTNAME As AxSftMaskLib70.AxSftMask
+    Public WithEvents COURTLINE2 As AxSftMaskLib70.AxSftMask
+    Public WithEvents CAPTIONLINE1 As AxSftMaskLib70.AxSftMask
+    Public WithEvents PETITIONER As AxSftMaskLib70.AxSftMask
+    Public WithEvents RESPONDENT As AxSftMaskLib70.AxSftMask
+    Public WithEvents OTHERFORWHO As AxSftMaskLib70.AxSftMask
+    Public WithEvents ATTORNEYFOR As AxSftMaskLib70.AxSftMask
+    Public WithEvents _SSTab1_TabPage0 As System.Windows.Forms.TabPage
+    Public WithEvents Label13 As System.Windows.Forms.Label
+    Public WithEvents CHILD2Xold As System.Windows.Forms.Label
+    Public WithEvents _CHILDAGE_6 As System.Windows.Forms.Label
+    Public WithEvents _CHILDAGE_5 As System.Windows.Forms.Label
+    Public WithEvents _CHILDAGE_4 As System.Windows.Forms.Label
+    Public WithEvents _CHILDAGE_3 As System.Windows.Forms.Label
+    Public WithEvents _CHILDAGE_2 As System.Windows.Forms.Label
+    Public WithEvents _CHILDAGE_1 As System.Windows.Forms.Label
+    Public WithEvents CHILD1Xold As System.Windows.Forms.Label
+    Public WithEvents CHILD3Xold As System.Windows.Forms.Label
+    Public WithEvents CHILD4Xold As System.Windows.Forms.Label
+    Public WithEvents CHILD5Xold As System.Windows.Forms.Label
+    Public WithEvents CHILD6Xold As System.Windows.Forms.Label
+    Public WithEvents Label37 As System.Windows.Forms.Label
+    Public WithEvents Label42 As System.Windows.Forms.Label
+    Public WithEvents Label43 As System.Windows.Forms.Label
+    Public WithEvents Label44 As System.Windows.Forms.Label
+    Public WithEvents Label45 As System.Windows.Forms.Label
+End Class
