@@ -146,19 +146,19 @@ ErrorHandler:
         child1visibility(True)
 
         iNum = iNum + 1
-        child2visibility(True)
+        child2visibility(iNumchildren >= 2)
 
         iNum = iNum + 1
-        child3visibility(True)
+        child3visibility(iNumchildren >= 3)
 
         iNum = iNum + 1
-        child4visibility(True)
+        child4visibility(iNumchildren >= 4)
 
         iNum = iNum + 1
-        child5visibility(True)
+        child5visibility(iNumchildren >= 5)
 
         iNum = iNum + 1
-        child6visibility(True)
+        child6visibility(iNumchildren >= 6)
 
         ' This extra increment leaves no step numbered 6, so logged spread steps run from 7 to 11.
         iNum = iNum + 1

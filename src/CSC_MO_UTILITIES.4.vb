@@ -413,6 +413,7 @@ Partial Module CSC_MO_UTILITIES
 
         FrmMainWin99.Enabled = True
 
+        System.Windows.Forms.Application.Run(FrmMainWin99)
     End Sub
 
     ''' <summary>
@@ -422,13 +423,13 @@ Partial Module CSC_MO_UTILITIES
     Public Sub TimeCountDown(ByRef iNumber As Object)
         Dim xtime As Object
         frmSplash.label1.Text = CStr(iNumber)
-        xtime = Timer
-        Do While Timer < xtime + iNumber
+        xtime = DateAndTime.Timer
+        Do While DateAndTime.Timer < xtime + iNumber
             'Now the time is count down
             System.Windows.Forms.Application.DoEvents()
             ' For example, with iNumber 3 and xtime 100.0, at Timer 101.2 the remainder is 1.8 and
             ' the label shows 2.
-            frmSplash.label1.Text = CStr(CShort(iNumber + xtime - Timer))
+            frmSplash.label1.Text = CStr(CShort(iNumber + xtime - DateAndTime.Timer))
         Loop
     End Sub
 

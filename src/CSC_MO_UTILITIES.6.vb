@@ -230,7 +230,7 @@ ErrHandle:
         sTempPath = "C:\program files\alvotra\Support\"
         ' The stored location is joined directly to the file names, so it must end with a
         ' backslash.
-        sLocs = GetSetting(sAppName, "Preferences", "Def_File_locs", sTempPath)
+        sLocs = GetSetting(sAppName, "Preferences", "Def_file_locs", sTempPath)
 
         sDefaultFileName = sLocs & "Default.Mo8"
         sDefaultFileNameOld = sLocs & "Default_old_v34.Mo8"

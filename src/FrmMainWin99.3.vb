@@ -22,6 +22,7 @@ Partial Friend Class FrmMainWin99
     Public WithEvents Label29 As System.Windows.Forms.Label
     Public WithEvents Label30 As System.Windows.Forms.Label
     Public WithEvents Label33 As System.Windows.Forms.Label
+    Public WithEvents _Label36_0 As System.Windows.Forms.Label
     Public WithEvents _Label36_1 As System.Windows.Forms.Label
     Public WithEvents _Label36_2 As System.Windows.Forms.Label
     Public WithEvents _Label36_3 As System.Windows.Forms.Label

@@ -138,6 +138,7 @@ Partial Class FrmMainWin99
         Me.Label29 = New System.Windows.Forms.Label()
         Me.Label30 = New System.Windows.Forms.Label()
         Me.Label33 = New System.Windows.Forms.Label()
+        Me._Label36_0 = New System.Windows.Forms.Label()
         Me._Label36_1 = New System.Windows.Forms.Label()
         Me._Label36_2 = New System.Windows.Forms.Label()
         Me._Label36_3 = New System.Windows.Forms.Label()

@@ -261,6 +261,7 @@ Partial Class FrmMainWin99
         Me._SSTab1_TabPage1.Controls.Add(Me.Label29)
         Me._SSTab1_TabPage1.Controls.Add(Me.Label30)
         Me._SSTab1_TabPage1.Controls.Add(Me.Label33)
+        Me._SSTab1_TabPage1.Controls.Add(Me._Label36_0)
         Me._SSTab1_TabPage1.Controls.Add(Me._Label36_1)
         Me._SSTab1_TabPage1.Controls.Add(Me._Label36_2)
         Me._SSTab1_TabPage1.Controls.Add(Me._Label36_3)
@@ -694,6 +695,14 @@ Partial Class FrmMainWin99
         Me.Label33.TabIndex = 218
         Me.Label33.Text = "Split Custody"
         Me.Label33.Visible = False
+        Me._Label36_0.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label36.SetIndex(Me._Label36_0, CType(0, Short))
+        Me._Label36_0.Location = New System.Drawing.Point(856, 88)
+        Me._Label36_0.Name = "_Label36_0"
+        Me._Label36_0.Size = New System.Drawing.Size(102, 16)
+        Me._Label36_0.Text = "Custodian"
+        Me._Label36_0.TextAlign = System.Drawing.ContentAlignment.TopCenter
+        Me._Label36_0.Visible = False
         Me._Label36_1.BackColor = System.Drawing.SystemColors.Control
         Me._Label36_1.Cursor = System.Windows.Forms.Cursors.Default
         Me._Label36_1.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))

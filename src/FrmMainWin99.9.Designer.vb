@@ -37,6 +37,14 @@ Partial Class FrmMainWin99
         Me.Toolbar1.OcxState = CType(resources.GetObject("Toolbar1.OcxState"), System.Windows.Forms.AxHost.State)
         Me.Toolbar1.Size = New System.Drawing.Size(990, 28)
         Me.Toolbar1.TabIndex = 0
+        Me.Toolbar1.Buttons.Add(, , "New")
+        Me.Toolbar1.Buttons.Add(, , "Open")
+        Me.Toolbar1.Buttons.Add(, , "Save")
+        Me.Toolbar1.Buttons.Add(, , "Save As")
+        Me.Toolbar1.Buttons.Add(, , "Print Preview")
+        Me.Toolbar1.Buttons.Add(, , "Print")
+        Me.Toolbar1.Buttons.Add(, , "View Obligation")
+        Me.Toolbar1.Buttons.Add(, , "Page Setup")
         Me.ImageList2.Enabled = True
         Me.ImageList2.Location = New System.Drawing.Point(0, 0)
         Me.ImageList2.Name = "ImageList2"

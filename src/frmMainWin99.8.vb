@@ -150,7 +150,7 @@ Partial Friend Class FrmMainWin99
 		SSTab1.Tag = 2
 		
 		' 9/12/2011 only reset visibility of CHILDNAME(3) if it is NOT visible
-		If CHILDNAME(3).Visible = False And Trim(CHILDNAME(2).Text) <> "" And IsDate(CHILD2BIRTHDATE) Then
+		If CHILDNAME(3).Visible = False And Trim(CHILDNAME(2).Text) <> "" And IsDate(CHILD2BIRTHDATE.Text) Then
 			' The order below is kept: call with False, clear the next row's name and date, show
 			' the row, then call again with True.
 			Dim DeleteitemData As Object
@@ -212,7 +212,7 @@ Partial Friend Class FrmMainWin99
 		
 		' 9/12/2011 only reset visibility of CHILDNAME(4) if it is NOT visible
 		
-		If CHILDNAME(4).Visible = False And Trim(CHILDNAME(3).Text) <> "" And IsDate(CHILD1BIRTHDATE) Then
+		If CHILDNAME(4).Visible = False And Trim(CHILDNAME(3).Text) <> "" And IsDate(CHILD3BIRTHDATE.Text) Then
 			Dim DeleteitemData As Object
 			DeleteitemData = False
 			Call CSC_MO_UTILITIES.add_removechild4FromSpread(DeleteitemData)
@@ -268,7 +268,7 @@ Partial Friend Class FrmMainWin99
 		
 		' 9/12/2011 only reset visibility of CHILDNAME(5) if it is NOT visible
 		
-		If CHILDNAME(5).Visible = False And Trim(CHILDNAME(4).Text) <> "" And IsDate(CHILD4BIRTHDATE) Then
+		If CHILDNAME(5).Visible = False And Trim(CHILDNAME(4).Text) <> "" And IsDate(CHILD4BIRTHDATE.Text) Then
 			Dim DeleteitemData As Object
 			DeleteitemData = False
 			Call CSC_MO_UTILITIES.add_removechild5FromSpread(DeleteitemData)
@@ -326,7 +326,7 @@ Partial Friend Class FrmMainWin99
 		
 		' 9/12/2011 only reset visibility of CHILDNAME(6) if it is NOT visible
 		
-		If CHILDNAME(6).Visible = False And Trim(CHILDNAME(5).Text) <> "" And IsDate(CHILD5BIRTHDATE) Then
+		If CHILDNAME(6).Visible = False And Trim(CHILDNAME(5).Text) <> "" And IsDate(CHILD5BIRTHDATE.Text) Then
 			Dim DeleteitemData As Object
 			DeleteitemData = False
 			Call CSC_MO_UTILITIES.add_removechild6FromSpread(DeleteitemData)
@@ -433,7 +433,7 @@ Partial Friend Class FrmMainWin99
 	Private Sub CHILDNAME_KeyPressEvent(ByVal eventSender As System.Object, ByVal eventArgs As AxSftMaskLib70._ISftMaskEvents_KeyPressEvent) Handles CHILDNAME.KeyPressEvent
 		Dim Index As Short = CHILDNAME.GetIndex(eventSender)
 		If eventArgs.keyAscii = System.Windows.Forms.Keys.Return Then
-			CSC_Utilities.ResetFieldInF1Book(CHILDNAME(Index).Name, CHILDNAME(Index).Text, False)
+			CSC_Utilities.ResetFieldInF1Book("CHILD" & CStr(Index) & "NAME", CHILDNAME(Index).Text, False)
 		End If
 	End Sub
 	
@@ -443,7 +443,7 @@ Partial Friend Class FrmMainWin99
 		Dim SSTabNo As Short
 		
 		' The worksheet field name is built from the index, so index 3 writes to "CHILD3NAME". The
-		' KeyPress handler uses the control's Name instead, and both must stay in step.
+		' KeyPress handler builds the same name, and both must stay in step.
 		CSC_Utilities.ResetFieldInF1Book("CHILD" & CStr(Index) & "NAME", CHILDNAME(Index).Text, False)
 		If Label13.Tag <> "0" Then
 			' While the flag is set, the tab tag is taken from Label3.Tag instead of this child's

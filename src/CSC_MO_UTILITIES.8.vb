@@ -2,7 +2,7 @@ Option Compare Text
 Option Strict Off
 Option Explicit On
 
-Partial Module GARVANEX_MO_UTILITIES
+Partial Module CSC_MO_UTILITIES
 
     ''' <summary>
     ''' Slot 3's seven controls always change visibility together. The name box is reached through

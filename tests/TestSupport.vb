@@ -1,0 +1,230 @@
+Option Strict Off
+Imports System.IO
+Imports System.Linq
+Imports System.Threading
+
+' The tests share one program and one set of settings, so they run one at a time.
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' Test helpers: starts the program in this process as Main starts it, on a UI thread of its
+''' own, runs test code on that thread, and answers the dialogs the program shows.
+''' </summary>
+Friend Module Prog
+    Public Const App As String = "MO25"
+    Public Form As FrmMainWin99
+    ' Title and text of each dialog shown, in order.
+    Public ReadOnly Seen As New List(Of String)
+    Private ReadOnly answers As New List(Of String())
+    Private uiThread As Thread
+    Private watcher As Thread
+    Private ReadOnly handled As New HashSet(Of Form)
+
+    Public Function BinDir() As String
+        Return AppDomain.CurrentDomain.BaseDirectory.TrimEnd("/"c) & "/"
+    End Function
+
+    ''' <summary>
+    ''' Settings as the installer and an earlier start leave them: the default file folder, no
+    ''' splash screen, no update check at start, an attorney name, services on a closed port.
+    ''' </summary>
+    Public Sub ResetSettings()
+        Try
+            DeleteSetting(App)
+        Catch
+        End Try
+        SaveSetting(App, "Preferences", "Def_file_locs", BinDir())
+        SaveSetting(App, "Preferences", "ShowSplash", "False")
+        SaveSetting(App, "Preferences", "AskForUpdate", "1")
+        SaveSetting(App, "Preferences", "AtrnyName", "Test Attorney")
+        SaveSetting(App, "Preferences", "ServiceURL", "http://127.0.0.1:9")
+    End Sub
+
+    ''' <summary>
+    ''' Answers the next dialog whose title or text holds sMatch by clicking sButton (after typing
+    ''' sInput into its text box, for an input box). Unanswered modal dialogs get OK.
+    ''' </summary>
+    Public Sub Answer(ByVal sMatch As String, ByVal sButton As String, Optional ByVal sInput As String = Nothing)
+        SyncLock answers
+            answers.Add(New String() {sMatch, sButton, sInput})
+        End SyncLock
+    End Sub
+
+    ''' <summary>
+    ''' Runs Main on its own thread and waits until it has shown the main window with the
+    ''' default case. bLicensed then does what Main does for a licensed copy.
+    ''' </summary>
+    Public Sub Start(Optional ByVal bLicensed As Boolean = False, Optional ByVal bReset As Boolean = True)
+        If bReset Then ResetSettings()
+        Seen.Clear()
+        giAppTab = 0
+        Form = Nothing
+        StartWatcher()
+        uiThread = New Thread(Sub() CSC_MO_UTILITIES.Main())
+        uiThread.SetApartmentState(ApartmentState.STA)
+        uiThread.IsBackground = True
+        uiThread.Start()
+        WaitUntil(Function()
+                      Form = Application.OpenForms.OfType(Of FrmMainWin99)().FirstOrDefault()
+                      Return Form IsNot Nothing AndAlso giAppTab = 1 AndAlso CBool(Form.Invoke(Function() Form.Enabled))
+                  End Function, "the main window")
+        If bLicensed Then
+            Ui(Sub()
+                   gsInstallType = "NODEMOLOCK"
+                   SetEvaluationVersion(False)
+               End Sub)
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Closes the main window without saving, which ends Main's message loop.
+    ''' </summary>
+    Public Sub [Stop]()
+        If Form Is Nothing Then Exit Sub
+        Try
+            Ui(Sub()
+                   F1Book1.Modified = False
+                   Form.Close()
+               End Sub)
+        Catch
+        End Try
+        uiThread.Join(10000)
+        Form = Nothing
+    End Sub
+
+    ''' <summary>
+    ''' Runs test code on the program's UI thread; its exceptions come back to the test.
+    ''' </summary>
+    Public Sub Ui(ByVal body As Action)
+        Dim err As Exception = Nothing
+        Form.Invoke(Sub()
+                        Try
+                            body()
+                        Catch ex As Exception
+                            err = ex
+                        End Try
+                    End Sub)
+        If err IsNot Nothing Then Throw New Exception(err.Message, err)
+    End Sub
+
+    Public Function Ui(Of T)(ByVal body As Func(Of T)) As T
+        Dim result As T
+        Ui(Sub() result = body())
+        Return result
+    End Function
+
+    ''' <summary>
+    ''' Types into an entry control and leaves it, as a user does.
+    ''' </summary>
+    Public Sub Enter(ByVal ctl As Control, ByVal sText As String)
+        Ui(Sub()
+               ctl.Focus()
+               Application.DoEvents()
+               ctl.Text = sText
+               Form.SelectNextControl(ctl, True, True, True, True)
+               Application.DoEvents()
+           End Sub)
+    End Sub
+
+    Public Function Field(ByVal sName As String) As String
+        Return Ui(Function() CStr(GetSpecificField(sName)))
+    End Function
+
+    Public Sub WaitUntil(ByVal cond As Func(Of Boolean), ByVal sWhat As String, Optional ByVal iSeconds As Integer = 60)
+        Dim until As DateTime = DateTime.Now.AddSeconds(iSeconds)
+        Do
+            Try
+                If cond() Then Exit Sub
+            Catch
+            End Try
+            If DateTime.Now > until Then Throw New TimeoutException("Waited in vain for " & sWhat & ". Dialogs seen: " & String.Join(" | ", Seen))
+            Thread.Sleep(100)
+        Loop
+    End Sub
+
+    Private Sub StartWatcher()
+        If watcher IsNot Nothing Then Exit Sub
+        watcher = New Thread(AddressOf Watch)
+        watcher.IsBackground = True
+        watcher.Start()
+    End Sub
+
+    ''' <summary>
+    ''' Looks at the open windows ten times a second and answers the modal dialogs.
+    ''' </summary>
+    Private Sub Watch()
+        Dim firstSeen As New Dictionary(Of Form, DateTime)
+        Do
+            Thread.Sleep(100)
+            Dim forms() As Form
+            Try
+                forms = Application.OpenForms.Cast(Of Form)().ToArray()
+            Catch
+                Continue Do
+            End Try
+            For Each f As Form In forms
+                If TypeOf f Is FrmMainWin99 OrElse handled.Contains(f) Then Continue For
+                If Not firstSeen.ContainsKey(f) Then firstSeen(f) = DateTime.Now
+                Dim bLate As Boolean = DateTime.Now > firstSeen(f).AddSeconds(1.5)
+                Try
+                    f.BeginInvoke(Sub() TryAnswer(f, bLate))
+                Catch
+                End Try
+            Next
+        Loop
+    End Sub
+
+    Private Sub TryAnswer(ByVal f As Form, ByVal bLate As Boolean)
+        If handled.Contains(f) OrElse Not f.Visible Then Exit Sub
+        Dim sText As String = f.Text & ": " & DialogText(f)
+        Dim answer() As String = Nothing
+        SyncLock answers
+            answer = answers.FirstOrDefault(Function(a) sText.Contains(a(0)))
+            If answer IsNot Nothing Then answers.Remove(answer)
+        End SyncLock
+        If answer Is Nothing Then
+            If Not (bLate AndAlso f.Modal) Then Exit Sub
+            answer = New String() {"", "OK", Nothing}
+        End If
+        handled.Add(f)
+        SyncLock Seen
+            Seen.Add(sText)
+        End SyncLock
+        If answer(2) IsNot Nothing Then
+            Dim box As TextBox = AllOf(Of TextBox)(f).FirstOrDefault()
+            If box IsNot Nothing Then box.Text = answer(2)
+        End If
+        Dim button As Button = AllOf(Of Button)(f).FirstOrDefault(Function(b) b.Text.Replace("&", "") = answer(1))
+        If button Is Nothing Then button = TryCast(f.AcceptButton, Button)
+        If button Is Nothing Then button = AllOf(Of Button)(f).FirstOrDefault()
+        If button IsNot Nothing Then button.PerformClick() Else f.Close()
+    End Sub
+
+    ''' <summary>
+    ''' The text a dialog shows: a message box's message, or the text of its controls.
+    ''' </summary>
+    Private Function DialogText(ByVal f As Form) As String
+        Dim fld = f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        If fld IsNot Nothing Then Return CStr(fld.GetValue(f))
+        Return String.Join(" ", AllOf(Of Control)(f).Select(Function(c) c.Text))
+    End Function
+
+    Public Function AllOf(Of T As Control)(ByVal parent As Control) As List(Of T)
+        Dim lst As New List(Of T)
+        For Each c As Control In parent.Controls
+            If TypeOf c Is T Then lst.Add(CType(c, T))
+            lst.AddRange(AllOf(Of T)(c))
+        Next
+        Return lst
+    End Function
+
+    ''' <summary>
+    ''' A fresh folder for a test's files.
+    ''' </summary>
+    Public Function TempFolder() As String
+        Dim s As String = Path.Combine(Path.GetTempPath(), "motest-" & Guid.NewGuid().ToString("N").Substring(0, 8))
+        Directory.CreateDirectory(s)
+        Return s & "/"
+    End Function
+End Module
+
