@@ -1,4 +1,5 @@
 Option Strict Off
+Imports System.IO
 Imports System.Threading
 
 Public Class StartTests
@@ -34,8 +35,77 @@ Public Class StartTests
             Assert.False(Ui(Function() Form.mnuNewFile.Enabled))
             Assert.False(Ui(Function() Form.mnuFilePrint.Enabled))
             Assert.Equal("Prepared with an unlicensed copy of the Alvotra Calculator.", Field("FIRM"))
+            ' The licence label tells the recorded order number and keycode: none here.
+            Click(Ui(Function() Form.label1(54)))
+            Assert.Contains(Seen, Function(s) s.Contains("Order: " & vbCrLf & "Keycode= "))
         Finally
             Prog.Stop()
         End Try
+    End Sub
+
+    <Fact>
+    Public Sub ASavedKeycodeThatTheLicenceServiceRefusesStaysAnEvaluationCopy()
+        ResetSettings()
+        SaveSetting(App, "Preferences", "KEYCODE", "K-123")
+        SaveSetting(App, "Preferences", "ORDERNUMBER", "O-9")
+        Prog.Start(bReset:=False)
+        Try
+            Assert.Equal("EVALUATION", gsInstallType)
+            Click(Ui(Function() Form.label1(54)))
+            Assert.Contains(Seen, Function(s) s.Contains("Order: O-9" & vbCrLf & "Keycode= K-123"))
+        Finally
+            Prog.Stop()
+        End Try
+    End Sub
+
+    Private Function Home() As String
+        Dim sHome As String = TempFolder()
+        WriteSettings(sHome, "Def_file_locs", BinDir(), "ShowSplash", "False", "AskForUpdate", "1", "ServiceURL", "http://127.0.0.1:9")
+        Return sHome
+    End Function
+
+    <Fact>
+    Public Sub ExitOnTheEvaluationNoticeEndsTheProgram()
+        Dim sHome As String = Home()
+        Using p As Process = RunProgram(sHome, BinDir(), "")
+            PressButton("2025 - Evaluation Version$", "E&xit")
+            Assert.True(p.WaitForExit(30000))
+        End Using
+        Assert.Contains("Program initiated.", LogOf(sHome))
+        Assert.DoesNotContain("Loading the main form", LogOf(sHome))
+    End Sub
+
+    <Fact>
+    Public Sub WithoutTheRulesWorkbookTheDamagedInstallationIsReportedAndTheProgramEnds()
+        Dim sHome As String = Home()
+        Dim sDir As String = TempFolder()
+        For Each sFile As String In {"MO.exe", "MO.exe.config", "MOStubs.dll", "RestSharp.dll", "Default.MO8"}
+            File.Copy(BinDir() & sFile, sDir & sFile)
+        Next
+        Using p As Process = RunProgram(sHome, sDir, "")
+            PressButton("Installation Problem$", "OK")
+            Assert.True(p.WaitForExit(30000))
+        End Using
+        Assert.Contains("Program initiated.", LogOf(sHome))
+        Assert.DoesNotContain("Loading the main form", LogOf(sHome))
+    End Sub
+
+    <Fact>
+    Public Sub StartedWithACaseFileTheProgramOpensIt()
+        Dim sHome As String = Home()
+        Dim sCase As String = sHome & "case.MO8"
+        File.WriteAllText(sCase, File.ReadAllText(BinDir() & "Default.MO8").Replace("""PETITIONER"",""PETITIONER""", """PETITIONER"",""Jane Roe"""))
+        Using p As Process = RunProgram(sHome, BinDir(), """" & sCase & """")
+            Try
+                PressButton("2025 - Evaluation Version$", "&Continue")
+                PressButton("^WARNING - Outdated Version$", "OK")
+                PressButton("^Missouri Child Support Calculator 2025$", "OK")
+                WaitUntil(Function() LogOf(sHome).Contains("Program Main Complete"), "the end of Main")
+            Finally
+                p.Kill()
+            End Try
+        End Using
+        Assert.Contains("Opening case file " & sCase, LogOf(sHome))
+        Assert.DoesNotContain("Finished Opening Default File", LogOf(sHome))
     End Sub
 End Class

@@ -15,6 +15,8 @@ Friend Module Prog
     Public Form As FrmMainWin99
     ' Title and text of each dialog shown, in order.
     Public ReadOnly Seen As New List(Of String)
+    ' Title of each window shown besides the main one, modal or not, in order.
+    Public ReadOnly Shown As New List(Of String)
     Private ReadOnly answers As New List(Of String())
     Private uiThread As Thread
     Private watcher As Thread
@@ -57,6 +59,7 @@ Friend Module Prog
     Public Sub Start(Optional ByVal bLicensed As Boolean = False, Optional ByVal bReset As Boolean = True)
         If bReset Then ResetSettings()
         Seen.Clear()
+        Shown.Clear()
         giAppTab = 0
         Form = Nothing
         StartWatcher()
@@ -126,6 +129,13 @@ Friend Module Prog
            End Sub)
     End Sub
 
+    ''' <summary>
+    ''' Clicks a control as the mouse does (a label, a button, a picture).
+    ''' </summary>
+    Public Sub Click(ByVal ctl As Control)
+        Ui(Sub() GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(ctl, New Object() {EventArgs.Empty}))
+    End Sub
+
     Public Function Field(ByVal sName As String) As String
         Return Ui(Function() CStr(GetSpecificField(sName)))
     End Function
@@ -163,11 +173,27 @@ Friend Module Prog
                 Continue Do
             End Try
             For Each f As Form In forms
-                If TypeOf f Is FrmMainWin99 OrElse handled.Contains(f) Then Continue For
-                If Not firstSeen.ContainsKey(f) Then firstSeen(f) = DateTime.Now
+                SyncLock handled
+                    If TypeOf f Is FrmMainWin99 OrElse handled.Contains(f) Then Continue For
+                End SyncLock
+                If Not firstSeen.ContainsKey(f) Then
+                    firstSeen(f) = DateTime.Now
+                    Try
+                        Dim sTitle As String = CStr(f.Invoke(Function() f.Text))
+                        SyncLock Shown
+                            Shown.Add(sTitle)
+                        End SyncLock
+                    Catch
+                    End Try
+                End If
                 Dim bLate As Boolean = DateTime.Now > firstSeen(f).AddSeconds(1.5)
                 Try
-                    f.BeginInvoke(Sub() TryAnswer(f, bLate))
+                    f.BeginInvoke(Sub()
+                                      Try
+                                          TryAnswer(f, bLate)
+                                      Catch
+                                      End Try
+                                  End Sub)
                 Catch
                 End Try
             Next
@@ -175,7 +201,9 @@ Friend Module Prog
     End Sub
 
     Private Sub TryAnswer(ByVal f As Form, ByVal bLate As Boolean)
-        If handled.Contains(f) OrElse Not f.Visible Then Exit Sub
+        SyncLock handled
+            If handled.Contains(f) OrElse Not f.Visible Then Exit Sub
+        End SyncLock
         Dim sText As String = f.Text & ": " & DialogText(f)
         Dim answer() As String = Nothing
         SyncLock answers
@@ -186,12 +214,16 @@ Friend Module Prog
             If Not (bLate AndAlso f.Modal) Then Exit Sub
             answer = New String() {"", "OK", Nothing}
         End If
-        handled.Add(f)
+        SyncLock handled
+            handled.Add(f)
+        End SyncLock
         SyncLock Seen
             Seen.Add(sText)
         End SyncLock
         If answer(2) IsNot Nothing Then
-            Dim box As TextBox = AllOf(Of TextBox)(f).FirstOrDefault()
+            ' An input box has a text box; a file dialog, a combo box for the file name.
+            Dim box As Control = AllOf(Of TextBox)(f).FirstOrDefault()
+            If box Is Nothing Then box = AllOf(Of ComboBox)(f).FirstOrDefault(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown)
             If box IsNot Nothing Then box.Text = answer(2)
         End If
         Dim button As Button = AllOf(Of Button)(f).FirstOrDefault(Function(b) b.Text.Replace("&", "") = answer(1))
@@ -226,5 +258,51 @@ Friend Module Prog
         Directory.CreateDirectory(s)
         Return s & "/"
     End Function
-End Module
 
+    ''' <summary>
+    ''' Runs MO.exe in its own process, as the README's start command does, with its settings
+    ''' (the Mono registry under sHome) and its log (in the temp folder sHome) kept apart.
+    ''' </summary>
+    Public Function RunProgram(ByVal sHome As String, ByVal sExeDir As String, ByVal sArgs As String) As Process
+        Dim psi As New ProcessStartInfo("mono", """" & sExeDir & "MO.exe"" " & sArgs)
+        psi.UseShellExecute = False
+        psi.EnvironmentVariables("HOME") = sHome
+        psi.EnvironmentVariables("TMPDIR") = sHome
+        psi.EnvironmentVariables("MONO_IOMAP") = "all"
+        Return Process.Start(psi)
+    End Function
+
+    ''' <summary>
+    ''' Writes preferences into the Mono registry of a home folder.
+    ''' </summary>
+    Public Sub WriteSettings(ByVal sHome As String, ByVal ParamArray nameValues() As String)
+        Dim sDir As String = Path.Combine(sHome, ".mono/registry/CurrentUser/software/vb and vba program settings/mo25/preferences")
+        Directory.CreateDirectory(sDir)
+        Dim sb As New Text.StringBuilder("<values>" & vbLf)
+        For i As Integer = 0 To nameValues.Length - 1 Step 2
+            sb.Append("<value name=""" & nameValues(i) & """ type=""string"">" & Security.SecurityElement.Escape(nameValues(i + 1)) & "</value>" & vbLf)
+        Next
+        sb.Append("</values>")
+        File.WriteAllText(Path.Combine(sDir, "values.xml"), sb.ToString())
+    End Sub
+
+    ''' <summary>
+    ''' Waits for a window with this title and clicks its button, as a user would.
+    ''' </summary>
+    Public Sub PressButton(ByVal sTitle As String, ByVal sButton As String)
+        Dim psi As New ProcessStartInfo("xdotool", "search --sync --onlyvisible --name """ & sTitle & """ sleep 0.5 search --onlyvisible --name ""^" & sButton & "$"" mousemove --window %1 5 5 click 1")
+        psi.UseShellExecute = False
+        psi.RedirectStandardOutput = True
+        psi.RedirectStandardError = True
+        Using p As Process = Process.Start(psi)
+            p.StandardError.ReadToEndAsync()
+            p.StandardOutput.ReadToEndAsync()
+            If Not p.WaitForExit(60000) Then p.Kill()
+        End Using
+    End Sub
+
+    Public Function LogOf(ByVal sHome As String) As String
+        Dim sFile As String = Path.Combine(sHome, App & "log.txt")
+        Return If(File.Exists(sFile), File.ReadAllText(sFile), "")
+    End Function
+End Module
