@@ -228,14 +228,14 @@ Partial Module CSC_MO_UTILITIES
         bChildDisabledEntered = True
         'Turn error trapping on to trap for invalid dates
         On Error GoTo ErrHand
-        If FrmMainWin99.SSTab1.Tag = "NONE" Then
+        If CStr(FrmMainWin99.SSTab1.Tag) = "NONE" Then
             Exit Sub
         End If
         ' Used as the title of the warning box.
         sProductVersion = Get_sFullVersionName("")
         ' Check if current tab child is form fCollapseName
         ' if it is, nothing needs to be done (don't check child data for another tab)
-        If scurrentName <> FrmMainWin99.SSTab1.Tag Then
+        If scurrentName <> CStr(FrmMainWin99.SSTab1.Tag) Then
             ' Tag is compared as a number under Option Strict Off. "NONE" was already handled
             ' above, and any other non-numeric tag raises, which ErrHand absorbs.
             If FrmMainWin99.SSTab1.Tag = 1 Then

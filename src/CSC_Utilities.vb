@@ -273,7 +273,6 @@ NotDefined:
     ''' </summary>
     Public Sub SetControlVisibility()
         set_child_field_visibility()
-        SetChildCustodianVisibility()
         SetMoSplitcustodyLabelVisibility()
         SetOvernightAdjustmentVisibility()
         SetCohabitAdjustmentVisibility()

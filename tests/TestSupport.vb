@@ -54,7 +54,8 @@ Friend Module Prog
 
     ''' <summary>
     ''' Runs Main on its own thread and waits until it has shown the main window with the
-    ''' default case. bLicensed then does what Main does for a licensed copy.
+    ''' default case. bLicensed then does what Main does for a licensed copy (the licence type,
+    ''' its menus and its child rows).
     ''' </summary>
     Public Sub Start(Optional ByVal bLicensed As Boolean = False, Optional ByVal bReset As Boolean = True)
         If bReset Then ResetSettings()
@@ -75,6 +76,7 @@ Friend Module Prog
             Ui(Sub()
                    gsInstallType = "NODEMOLOCK"
                    SetEvaluationVersion(False)
+                   SetControlVisibility()
                End Sub)
         End If
     End Sub
@@ -134,6 +136,17 @@ Friend Module Prog
     ''' </summary>
     Public Sub Click(ByVal ctl As Control)
         Ui(Sub() GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(ctl, New Object() {EventArgs.Empty}))
+    End Sub
+
+    ''' <summary>
+    ''' Types into a field and ends it with Enter, without leaving it.
+    ''' </summary>
+    Public Sub EnterKey(ByVal ctl As Control, ByVal sText As String)
+        Ui(Sub()
+               ctl.Focus()
+               ctl.Text = sText
+               GetType(Control).GetMethod("OnKeyPress", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(ctl, New Object() {New KeyPressEventArgs(ChrW(13))})
+           End Sub)
     End Sub
 
     Public Function Field(ByVal sName As String) As String
@@ -290,16 +303,25 @@ Friend Module Prog
     ''' Waits for a window with this title and clicks its button, as a user would.
     ''' </summary>
     Public Sub PressButton(ByVal sTitle As String, ByVal sButton As String)
-        Dim psi As New ProcessStartInfo("xdotool", "search --sync --onlyvisible --name """ & sTitle & """ sleep 0.5 search --onlyvisible --name ""^" & sButton & "$"" mousemove --window %1 5 5 click 1")
+        Xdotool("search --sync --onlyvisible --name """ & sTitle & """")
+        For iTry As Integer = 1 To 5
+            Xdotool("sleep 0.5 search --sync --onlyvisible --name ""^" & sButton & "$"" mousemove --window %1 5 5 click 1 sleep 1")
+            If Xdotool("search --onlyvisible --name """ & sTitle & """") = "" Then Exit Sub
+        Next
+    End Sub
+
+    Private Function Xdotool(ByVal sArgs As String) As String
+        Dim psi As New ProcessStartInfo("xdotool", sArgs)
         psi.UseShellExecute = False
         psi.RedirectStandardOutput = True
         psi.RedirectStandardError = True
         Using p As Process = Process.Start(psi)
             p.StandardError.ReadToEndAsync()
-            p.StandardOutput.ReadToEndAsync()
+            Dim output = p.StandardOutput.ReadToEndAsync()
             If Not p.WaitForExit(60000) Then p.Kill()
+            Return output.Result.Trim()
         End Using
-    End Sub
+    End Function
 
     Public Function LogOf(ByVal sHome As String) As String
         Dim sFile As String = Path.Combine(sHome, App & "log.txt")

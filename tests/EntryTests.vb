@@ -1,0 +1,128 @@
+Option Strict Off
+Imports System.Linq
+
+''' <summary>
+''' Entering a case on tabs 0 to 3: every field reaches its cell, and the rules on the way.
+''' </summary>
+Public Class EntryTests
+
+    <Fact>
+    Public Sub TypedFieldsReachTheirCellsOnLeaveAndOnEnter()
+        Prog.Start(bLicensed:=True)
+        Try
+            Enter(Ui(Function() Form.PETITIONER), "Jane Roe")
+            EnterKey(Ui(Function() Form.CASENO), "24-DR-1")
+            Ui(Sub() Form.SSTab1.SelectedIndex = 2)
+            Enter(Ui(Function() Form.MOMWAGES), "2500")
+            Ui(Sub() Form.SSTab1.SelectedIndex = 3)
+            Enter(Ui(Function() Form.MOMOTHCS), "250")
+            Assert.Equal("Jane Roe", Field("PETITIONER"))
+            Assert.Equal("24-DR-1", Field("CASENO"))
+            Assert.Equal("2500", Field("MOMWAGES"))
+            ' Other child support paid is kept as a negative amount.
+            Assert.Equal("-250", Field("MOMOTHCS"))
+            Assert.True(Ui(Function() F1Book1.Modified))
+        Finally
+            Prog.Stop()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub PeriodAndNextPageButtons()
+        Prog.Start(bLicensed:=True)
+        Try
+            Ui(Sub() Form.SSTab1.SelectedIndex = 2)
+            Ui(Sub() Form.PERIOD.SelectedIndex = 0)
+            Assert.Equal("A", Field("PERIOD"))
+            Assert.Equal("Total Annual Income", Ui(Function() Form.Label25(9).Text))
+            Ui(Sub() Form.PERIOD.SelectedIndex = 1)
+            Assert.Equal("M", Field("PERIOD"))
+            Assert.Equal("Total Monthly Income", Ui(Function() Form.Label25(9).Text))
+            Ui(Sub() Form.bNextPage3.PerformClick())
+            Assert.Equal(3, Ui(Function() Form.SSTab1.SelectedIndex))
+        Finally
+            Prog.Stop()
+        End Try
+    End Sub
+
+    Private Sub EnterChild(ByVal i As Integer, ByVal sName As String, ByVal sBirth As String, ByVal sMomCare As String)
+        Enter(Ui(Function() Form.CHILDNAME(i)), sName)
+        Enter(Ui(Function() CType(Form.Controls.Find("CHILD" & i & "BIRTHDATE", True)(0), Control)), sBirth)
+        Ui(Sub() CType(Form.Controls.Find("CHILD" & i & "APPDE", True)(0), ComboBox).SelectedIndex = 2)
+        Enter(Ui(Function() CType(Form.Controls.Find("CHILD" & i & "DAYCAREMOMAMT", True)(0), Control)), sMomCare)
+        Dim custodian As ComboBox = Ui(Function() CType(Form.Controls.Find("CHILD" & i & "CUSTODIAN", True)(0), ComboBox))
+        Ui(Sub()
+               custodian.Focus()
+               custodian.SelectedIndex = 1
+           End Sub)
+        Enter(custodian, custodian.Text)
+    End Sub
+
+    <Fact>
+    Public Sub ChildRowsGrowTotalUpAndMoveUpWhenOneIsRemoved()
+        Prog.Start(bLicensed:=True)
+        Try
+            Ui(Sub() Form.SSTab1.SelectedIndex = 1)
+            Assert.False(Ui(Function() Form.CHILDNAME(2).Visible))
+            EnterChild(1, "Ann", "01/02/2015", "100")
+            Assert.True(Ui(Function() Form.CHILDNAME(2).Visible))
+            EnterChild(2, "Bob", "03/04/2017", "50")
+            Assert.True(Ui(Function() Form.CHILDNAME(3).Visible))
+            Assert.Equal("150.00", Ui(Function() Form.Label36(5).Text))
+            Assert.Equal("Bob", Field("CHILD2NAME"))
+
+            ' The name box's ellipsis button removes that child; the rows below move up.
+            Ui(Sub() AllOf(Of Button)(Form.CHILDNAME(1)).First().PerformClick())
+            Assert.Equal("Bob", Ui(Function() Form.CHILDNAME(1).Text))
+            Assert.Equal("Bob", Field("CHILD1NAME"))
+            Assert.Equal("50", Field("CHILD1DAYCAREMOMAMT"))
+            Assert.Equal("", Field("CHILD2NAME"))
+        Finally
+            Prog.Stop()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub AChildLeftHalfFilledIsReported()
+        Prog.Start(bLicensed:=True)
+        Try
+            Ui(Sub() Form.SSTab1.SelectedIndex = 1)
+            Enter(Ui(Function() Form.CHILDNAME(1)), "Ann")
+            Ui(Sub() Form.SSTab1.SelectedIndex = 2)
+            Assert.Equal(1, Ui(Function() Form.SSTab1.SelectedIndex))
+            Assert.Contains(Seen, Function(s) s.Contains("The following data is not complete for child number 1") AndAlso
+                                              s.Contains("Child's Custodian not entered") AndAlso Not s.Contains("Child's name not entered"))
+        Finally
+            Prog.Stop()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub OvernightsOverHalfTheYearAreRefused()
+        Prog.Start(bLicensed:=True)
+        Try
+            Ui(Sub() Form.SSTab1.SelectedIndex = 3)
+            Enter(Ui(Function() Form.OVERNIGHTS), "200")
+            Assert.Contains(Seen, Function(s) s.Contains("Non-custodian has more than 50% of child's time"))
+            Assert.Equal("0", Ui(Function() Form.OVERNIGHTS.Text))
+        Finally
+            Prog.Stop()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub AnEvaluationCopyCapsWagesAndShowsTwoChildRows()
+        Prog.Start()
+        Try
+            Ui(Sub() Form.SSTab1.SelectedIndex = 1)
+            Assert.True(Ui(Function() Form.CHILDNAME(2).Visible))
+            Assert.False(Ui(Function() Form.CHILDNAME(3).Visible))
+            Ui(Sub() Form.SSTab1.SelectedIndex = 2)
+            Enter(Ui(Function() Form.DADWAGES), "1500")
+            Assert.Contains(Seen, Function(s) s.Contains("Trial version the Respondent wages are limited"))
+            Assert.Equal("1000", Field("DADWAGES"))
+        Finally
+            Prog.Stop()
+        End Try
+    End Sub
+End Class
