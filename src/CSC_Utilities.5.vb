@@ -224,8 +224,8 @@ ErrorHandler:
 
     ''' <summary>
     ''' Prints the range of the defined name sPageName as one job, headed and footed with the
-    ''' texts of its worksheet: iWho 0 the worksheet's (HEADERTEXT, FOOTERTEXT), 1 the dad's
-    ''' (HEADERTEXTDK, FOOTERTEXTDK), 2 the mom's (HEADERTEXTMK, FOOTERTEXTMK).
+    ''' texts of its worksheet: iWho 0 the worksheet's (HEADERTEXT, FOOTERTEXT), and in a split
+    ''' custody case 1 the dad's (HEADERTEXTDK, FOOTERTEXTDK), 2 the mom's (HEADERTEXTMK, FOOTERTEXTMK).
     ''' </summary>
     Public Sub PrintVTSPage(ByVal sPageName As String, ByVal iWho As Short)
         Dim sHeaderName, sFooterName As String
@@ -234,6 +234,7 @@ ErrorHandler:
         Dim sOldFooter As String = F1Book1.PrintFooter
         On Error GoTo ErrorHandler
 
+        If PrtText(GetSpecificField("CUSTODIAL")) <> "S" Then iWho = 0
         Select Case iWho
             Case 1
                 sHeaderName = "HEADERTEXTDK"

@@ -192,9 +192,9 @@ cmdVTSPrint_Err:
         lowincomeapplies = "CUSTODIAL"
         'UPGRADE_WARNING: Couldn't resolve default property of object GetSpecificField(). Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="6A50421D-15FE-4896-8A1B-2EC21E9037B2"'
         If GetSpecificField(lowincomeapplies) = "S" Then
-            ' The first view option selects the mother's page with code 2. Any other choice prints
+            ' The mother's view (option 2) prints her page with code 2. Any other choice prints
             ' the father's page with code 1.
-            If oViewName(0).Checked = True Then
+            If oViewName(2).Checked = True Then
                 Call PrintVTSPage("PRINTMOMPAGE1", 2)
             Else
                 Call PrintVTSPage("PRINTDADPAGE1", 1)

@@ -8,7 +8,7 @@ Friend Class frmCSTSettings
 	
     Private Sub cmdQuit_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdQuit.Click
         Me.Tag = 0
-        Me.Hide()
+        Me.Close()
         txtLogin.Text = ""
         txtPass.Text = ""
     End Sub
@@ -135,7 +135,7 @@ Friend Class frmCSTSettings
                             End If
                         End If
                     End If
-                    Me.Hide()
+                    Me.Close()
                 Else
                     MsgBox("Invalid username or password" & vbCrLf & DataDisplayName, MsgBoxStyle.Exclamation, "Invalid Login")
                 End If

@@ -18,6 +18,7 @@ Friend Module Prog
     ' Title of each window shown besides the main one, modal or not, in order.
     Public ReadOnly Shown As New List(Of String)
     Private ReadOnly answers As New List(Of String())
+    Private ReadOnly fills As New Dictionary(Of String(), Action(Of Form))
     Private uiThread As Thread
     Private watcher As Thread
     Private ReadOnly handled As New HashSet(Of Form)
@@ -53,6 +54,18 @@ Friend Module Prog
     End Sub
 
     ''' <summary>
+    ''' Answers the next dialog whose title or text holds sMatch by running fill on it (on the UI
+    ''' thread, to fill its fields or press its buttons first), then clicking sButton.
+    ''' </summary>
+    Public Sub Answer(ByVal sMatch As String, ByVal sButton As String, ByVal fill As Action(Of Form))
+        Dim answer() As String = {sMatch, sButton, Nothing}
+        SyncLock answers
+            fills(answer) = fill
+            answers.Add(answer)
+        End SyncLock
+    End Sub
+
+    ''' <summary>
     ''' Runs Main on its own thread and waits until it has shown the main window with the
     ''' default case. bLicensed then does what Main does for a licensed copy (the licence type,
     ''' its menus and its child rows).
@@ -77,6 +90,7 @@ Friend Module Prog
                    gsInstallType = "NODEMOLOCK"
                    SetEvaluationVersion(False)
                    SetControlVisibility()
+                   F1Book1.Modified = False
                End Sub)
         End If
     End Sub
@@ -95,6 +109,9 @@ Friend Module Prog
         End Try
         uiThread.Join(10000)
         Form = Nothing
+        SyncLock answers
+            answers.Clear()
+        End SyncLock
     End Sub
 
     ''' <summary>
@@ -192,10 +209,11 @@ Friend Module Prog
                 If Not firstSeen.ContainsKey(f) Then
                     firstSeen(f) = DateTime.Now
                     Try
-                        Dim sTitle As String = CStr(f.Invoke(Function() f.Text))
-                        SyncLock Shown
-                            Shown.Add(sTitle)
-                        End SyncLock
+                        f.BeginInvoke(Sub()
+                                          SyncLock Shown
+                                              Shown.Add(f.Text)
+                                          End SyncLock
+                                      End Sub)
                     Catch
                     End Try
                 End If
@@ -233,6 +251,11 @@ Friend Module Prog
         SyncLock Seen
             Seen.Add(sText)
         End SyncLock
+        Dim fill As Action(Of Form) = Nothing
+        SyncLock answers
+            If fills.TryGetValue(answer, fill) Then fills.Remove(answer)
+        End SyncLock
+        If fill IsNot Nothing Then fill(f)
         If answer(2) IsNot Nothing Then
             ' An input box has a text box; a file dialog, a combo box for the file name.
             Dim box As Control = AllOf(Of TextBox)(f).FirstOrDefault()
