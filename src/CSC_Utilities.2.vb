@@ -43,6 +43,7 @@ Partial Module CSC_Utilities
         RefreshAllfieldsFromF1Book()
         If IO.Path.GetFileName(sPath) = "Default." & gsVersion & "8" Then
             SaveSetting(Get_sVersion(), "FILELIST", "Currentfile", "")
+            ShowRecentFiles()
         Else
             SetCurrentFile(sPath)
         End If

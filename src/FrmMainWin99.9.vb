@@ -431,6 +431,8 @@ L1:
                 blnShowDefault = True
             Else
                 blnShowDefault = False
+                ' Mono centres a CenterScreen form after Load; Manual keeps the saved place.
+                Me.StartPosition = FormStartPosition.Manual
                 Me.Left = lValue
                 lValue = GetSetting(Get_sVersion, "Preferences", "Top", 0)
                 'Bug #770 randomly the app which is off screen opens with these negative settings

@@ -22,6 +22,7 @@ Friend Module Prog
     Private uiThread As Thread
     Private watcher As Thread
     Private ReadOnly handled As New HashSet(Of Form)
+    Private ReadOnly firstSeen As New Dictionary(Of Form, DateTime)
 
     Public Function BinDir() As String
         Return AppDomain.CurrentDomain.BaseDirectory.TrimEnd("/"c) & "/"
@@ -75,6 +76,10 @@ Friend Module Prog
         Seen.Clear()
         Shown.Clear()
         giAppTab = 0
+        ' A new process starts with Exit_The_System's guard (a Static local) down.
+        For Each fld As Reflection.FieldInfo In GetType(CSC_Utilities).GetFields(Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static)
+            If fld.Name.StartsWith("$STATIC$Exit_The_System$") Then fld.SetValue(Nothing, False)
+        Next
         Form = Nothing
         StartWatcher()
         uiThread = New Thread(Sub() CSC_MO_UTILITIES.Main())
@@ -193,7 +198,6 @@ Friend Module Prog
     ''' Looks at the open windows ten times a second and answers the modal dialogs.
     ''' </summary>
     Private Sub Watch()
-        Dim firstSeen As New Dictionary(Of Form, DateTime)
         Do
             Thread.Sleep(100)
             Dim forms() As Form
@@ -203,11 +207,13 @@ Friend Module Prog
                 Continue Do
             End Try
             For Each f As Form In forms
+                Dim bNew As Boolean
                 SyncLock handled
-                    If TypeOf f Is FrmMainWin99 OrElse handled.Contains(f) Then Continue For
+                    If TypeOf f Is FrmMainWin99 OrElse handled.Contains(f) OrElse Not f.Visible Then Continue For
+                    bNew = Not firstSeen.ContainsKey(f)
+                    If bNew Then firstSeen(f) = DateTime.Now
                 End SyncLock
-                If Not firstSeen.ContainsKey(f) Then
-                    firstSeen(f) = DateTime.Now
+                If bNew Then
                     Try
                         f.BeginInvoke(Sub()
                                           SyncLock Shown
@@ -217,7 +223,10 @@ Friend Module Prog
                     Catch
                     End Try
                 End If
-                Dim bLate As Boolean = DateTime.Now > firstSeen(f).AddSeconds(1.5)
+                Dim bLate As Boolean
+                SyncLock handled
+                    bLate = firstSeen.ContainsKey(f) AndAlso DateTime.Now > firstSeen(f).AddSeconds(1.5)
+                End SyncLock
                 Try
                     f.BeginInvoke(Sub()
                                       Try
@@ -248,6 +257,16 @@ Friend Module Prog
         SyncLock handled
             handled.Add(f)
         End SyncLock
+        ' A dialog that is shown again (a file dialog, a form's default instance) is answered again.
+        Dim forget As EventHandler = Nothing
+        forget = Sub(s, e)
+                     RemoveHandler f.VisibleChanged, forget
+                     SyncLock handled
+                         handled.Remove(f)
+                         firstSeen.Remove(f)
+                     End SyncLock
+                 End Sub
+        AddHandler f.VisibleChanged, forget
         SyncLock Seen
             Seen.Add(sText)
         End SyncLock
@@ -263,6 +282,8 @@ Friend Module Prog
             If box IsNot Nothing Then box.Text = answer(2)
         End If
         Dim button As Button = AllOf(Of Button)(f).FirstOrDefault(Function(b) b.Text.Replace("&", "") = answer(1))
+        ' Unanswered, a dialog without OK is cancelled where it can be (a file dialog, Yes/No/Cancel).
+        If button Is Nothing AndAlso answer(0) = "" Then button = AllOf(Of Button)(f).FirstOrDefault(Function(b) b.Text.Replace("&", "") = "Cancel")
         If button Is Nothing Then button = TryCast(f.AcceptButton, Button)
         If button Is Nothing Then button = AllOf(Of Button)(f).FirstOrDefault()
         If button IsNot Nothing Then button.PerformClick() Else f.Close()
