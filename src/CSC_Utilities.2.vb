@@ -148,7 +148,13 @@ Partial Module CSC_Utilities
         End If
         bEnding = True
         writeLogItem("Program ended.", False)
-        Application.Exit()
+        ' As VB's End, this ends the program without the windows' closing code (the main window's
+        ' would store again the layout that Reset display deletes). A modal dialog is hidden, which
+        ' ends its own message loop; then ExitThread disposes the windows and ends the main loop.
+        For Each f As Form In Application.OpenForms
+            If f.Modal Then f.Hide()
+        Next
+        FrmMainWin99.BeginInvoke(New MethodInvoker(AddressOf Application.ExitThread))
     End Sub
 
     ''' <summary>

@@ -19,6 +19,8 @@ Friend Module Prog
     Public ReadOnly Shown As New List(Of String)
     Private ReadOnly answers As New List(Of String())
     Private ReadOnly fills As New Dictionary(Of String(), Action(Of Form))
+    ' Test code that acts on a dialog in place of a button click (see the second Answer).
+    Private ReadOnly acts As New Dictionary(Of String(), Action(Of Form))
     Private uiThread As Thread
     Private watcher As Thread
     Private ReadOnly handled As New HashSet(Of Form)
@@ -63,6 +65,18 @@ Friend Module Prog
         SyncLock answers
             fills(answer) = fill
             answers.Add(answer)
+        End SyncLock
+    End Sub
+
+    ''' <summary>
+    ''' Acts on the next dialog whose title or text holds sMatch: runs act on it on the UI thread
+    ''' (to type into it and press its buttons), then closes it if act left it open.
+    ''' </summary>
+    Public Sub Answer(ByVal sMatch As String, ByVal act As Action(Of Form))
+        SyncLock answers
+            Dim a() As String = {sMatch, Nothing, Nothing}
+            acts(a) = act
+            answers.Add(a)
         End SyncLock
     End Sub
 
@@ -246,9 +260,11 @@ Friend Module Prog
         End SyncLock
         Dim sText As String = f.Text & ": " & DialogText(f)
         Dim answer() As String = Nothing
+        Dim act As Action(Of Form) = Nothing
         SyncLock answers
             answer = answers.FirstOrDefault(Function(a) sText.Contains(a(0)))
             If answer IsNot Nothing Then answers.Remove(answer)
+            If answer IsNot Nothing AndAlso acts.TryGetValue(answer, act) Then acts.Remove(answer)
         End SyncLock
         If answer Is Nothing Then
             If Not (bLate AndAlso f.Modal) Then Exit Sub
@@ -275,6 +291,14 @@ Friend Module Prog
             If fills.TryGetValue(answer, fill) Then fills.Remove(answer)
         End SyncLock
         If fill IsNot Nothing Then fill(f)
+        If act IsNot Nothing Then
+            Try
+                act(f)
+            Finally
+                If f.Visible Then f.Close()
+            End Try
+            Exit Sub
+        End If
         If answer(2) IsNot Nothing Then
             ' An input box has a text box; a file dialog, a combo box for the file name.
             Dim box As Control = AllOf(Of TextBox)(f).FirstOrDefault()
