@@ -102,6 +102,21 @@ Partial Friend Class FrmMainWin99
 		ReFreshLabels()
 	End Sub
 
+	Public Sub MAINTMOM_KeyPressEvent(ByVal eventSender As System.Object, ByVal eventArgs As AxSftMaskLib70._ISftMaskEvents_KeyPressEvent) Handles MAINTMOM.KeyPressEvent
+		Dim tmpstring As String
+		If eventArgs.keyAscii = 13 Then
+			tmpstring = MAINTMOM.TextDisplay()
+			ResetFieldInF1Book(MAINTMOM.Name, tmpstring, False)
+		End If
+	End Sub
+
+	Public Sub MAINTMOM_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MAINTMOM.Leave
+		Dim tmpstring As String
+		tmpstring = MAINTMOM.TextDisplay()
+		ResetFieldInF1Book(MAINTMOM.Name, tmpstring, False)
+		ReFreshLabels()
+	End Sub
+
 	Public Sub mnuCaseNotes_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuCaseNotes.Click
 		Dim strfileName As String
 		Dim lngReturn As Integer

@@ -393,6 +393,7 @@ Partial Friend Class FrmMainWin99
 		Dim Index As Short = CHILDNAME.GetIndex(eventSender)
 		
 		RemoveAChild(Index)
+		UpdateTotalChildCareCostLabels()
 		
 		CSC_MO_UTILITIES.Printdebugchildren()
 	End Sub

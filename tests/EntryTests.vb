@@ -16,11 +16,15 @@ Public Class EntryTests
             Enter(Ui(Function() Form.MOMWAGES), "2500")
             Ui(Sub() Form.SSTab1.SelectedIndex = 3)
             Enter(Ui(Function() Form.MOMOTHCS), "250")
+            Enter(Ui(Function() Form.MAINTMOM), "150")
+            Assert.Equal("150", Field("MAINTMOM"))
+            EnterKey(Ui(Function() Form.MAINTMOM), "200")
             Assert.Equal("Jane Roe", Field("PETITIONER"))
             Assert.Equal("24-DR-1", Field("CASENO"))
             Assert.Equal("2500", Field("MOMWAGES"))
             ' Other child support paid is kept as a negative amount.
             Assert.Equal("-250", Field("MOMOTHCS"))
+            Assert.Equal("200", Field("MAINTMOM"))
             Assert.True(Ui(Function() F1Book1.Modified))
         Finally
             Prog.Stop()
@@ -77,6 +81,12 @@ Public Class EntryTests
             Assert.Equal("Bob", Field("CHILD1NAME"))
             Assert.Equal("50", Field("CHILD1DAYCAREMOMAMT"))
             Assert.Equal("", Field("CHILD2NAME"))
+            ' With all six rows in use, a removal leaves the totals of the rows left (20 to 60).
+            For i As Integer = 2 To 6
+                EnterChild(i, "Child " & i, "03/04/2017", CStr(10 * i))
+            Next
+            Ui(Sub() AllOf(Of Button)(Form.CHILDNAME(1)).First().PerformClick())
+            Assert.Equal("200.00", Ui(Function() Form.Label36(5).Text))
         Finally
             Prog.Stop()
         End Try
