@@ -249,7 +249,8 @@ NotDefined:
     Public Sub RefreshControlsFromF1Book()
         Dim sValue As String
         Dim i As Integer
-        For Each ctl As Control In AllControls(FrmMainWin99)
+        ' The masked boxes first: a list's change handler may read them (DADOVERNIGHTS_Change).
+        For Each ctl As Control In Linq.Enumerable.OrderBy(AllControls(FrmMainWin99), Function(c) TypeOf c Is ComboBox)
             If TypeOf ctl Is AxSftMaskLib70.AxSftMask Then
                 If IsFieldName(ctl.Name) Then ctl.Text = GetSpecificField(ctl.Name)
             ElseIf TypeOf ctl Is ComboBox AndAlso IsFieldName(ctl.Name) Then

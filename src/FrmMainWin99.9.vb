@@ -396,6 +396,11 @@ L1:
         gLocalLabelIgnore = False
 
         blnShowDefault = False
+        ' For Mono's drawing: a label draws nothing of a line that does not fit its height in full
+        ' (Windows clips it), so each label with text gets at least the height its font needs.
+        For Each lbl As Control In AllControls(Me)
+            If TypeOf lbl Is Label AndAlso lbl.Text <> "" Then lbl.Height = Math.Max(lbl.Height, DirectCast(lbl, Label).PreferredHeight)
+        Next
         ' ResizerSet 0 uses ActiveResizerDotNet1 and 99 uses rs. Any other value sets up neither
         ' resizer.
         If GetSetting(Get_sVersion, "Preferences", "ResizerSet", 0) = 0 Then

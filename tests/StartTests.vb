@@ -1,5 +1,6 @@
 Option Strict Off
 Imports System.IO
+Imports System.Linq
 Imports System.Threading
 
 Public Class StartTests
@@ -38,6 +39,17 @@ Public Class StartTests
             ' The licence label tells the recorded order number and keycode: none here.
             Click(Ui(Function() Form.label1(54)))
             Assert.Contains(Seen, Function(s) s.Contains("Order: " & vbCrLf & "Keycode= "))
+        Finally
+            Prog.Stop()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub EveryLabelOfTheMainWindowHasRoomForALineOfItsFont()
+        Prog.Start()
+        Try
+            ' Under Mono a label draws nothing of a line that does not fit its height in full.
+            Assert.Empty(Ui(Function() AllOf(Of Label)(Form).Where(Function(l) l.Text <> "" AndAlso l.Height < l.PreferredHeight).Select(Function(l) l.Name).ToList()))
         Finally
             Prog.Stop()
         End Try
@@ -91,10 +103,11 @@ Public Class StartTests
     End Sub
 
     <Fact>
-    Public Sub StartedWithACaseFileTheProgramOpensIt()
+    Public Sub StartedWithASplitCustodyCaseFileTheProgramOpensIt()
         Dim sHome As String = Home()
         Dim sCase As String = sHome & "case.MO8"
-        File.WriteAllText(sCase, File.ReadAllText(BinDir() & "Default.MO8").Replace("""PETITIONER"",""PETITIONER""", """PETITIONER"",""Jane Roe"""))
+        ' A split-custody case: its lists are filled after the overnight boxes that they read.
+        File.WriteAllText(sCase, File.ReadAllText(BinDir() & "Default.MO8").Replace("""PETITIONER"",""PETITIONER""", """PETITIONER"",""Jane Roe""").Replace("""CUSTODIAL"",""M""", """CUSTODIAL"",""S"""))
         Using p As Process = RunProgram(sHome, BinDir(), """" & sCase & """")
             Try
                 PressButton("2025 - Evaluation Version$", "&Continue")
