@@ -37,6 +37,12 @@ Partial Module CSC_Utilities
             End If
         Loop
         FileClose(hFile)
+        ' "Apply settings to previous worksheets when opened": a case takes the firm details kept.
+        If GetSetting(Get_sVersion(), "Preferences", "ApplySettings", "False") = "True" And IO.Path.GetFileName(sPath) <> "Default." & gsVersion & "8" Then
+            Dim sFirm As String, sStreet As String, sAddress2 As String, sCity As String, sPhone As String
+            getMOPrefs(Get_sVersion(), sFirm, sStreet, sAddress2, sCity, sPhone)
+            SaveMOPrefToF1Book(sFirm, sStreet, sAddress2, sCity, sPhone)
+        End If
 
         RefreshControlsFromF1Book()
         SetControlVisibility()
@@ -126,13 +132,13 @@ Partial Module CSC_Utilities
     End Sub
 
     ''' <summary>
-    ''' Ends the program, first asking to save a changed case. iRet is set to 2 when the user
-    ''' cancels, and the program goes on.
+    ''' Ends the program, first asking to save a changed case (an evaluation copy saves none).
+    ''' iRet is set to 2 when the user cancels, and the program goes on.
     ''' </summary>
     Public Sub Exit_The_System(ByRef iRet As Integer)
         Static bEnding As Boolean
         If bEnding Then Exit Sub
-        If F1Book1 IsNot Nothing AndAlso F1Book1.Modified Then
+        If F1Book1 IsNot Nothing AndAlso F1Book1.Modified AndAlso gsInstallType <> "EVALUATION" Then
             Select Case MsgBox("Do you want to save your changes?", MsgBoxStyle.YesNoCancel + MsgBoxStyle.Question, Get_sFullVersionName("") & "-File Modified")
                 Case MsgBoxResult.Yes
                     savefile(GetSetting(Get_sVersion(), "FILELIST", "Currentfile", "") <> "", 0)
@@ -167,10 +173,10 @@ Partial Module CSC_Utilities
     End Sub
 
     ''' <summary>
-    ''' The autosave timer's work: saves the case to its current file.
+    ''' The autosave timer's work: saves the case to its current file (not in an evaluation copy).
     ''' </summary>
     Public Sub DoAutoSave(ByVal sAppName As String)
-        If Not gbAUTOSAVE Then Exit Sub
+        If Not gbAUTOSAVE Or gsInstallType = "EVALUATION" Then Exit Sub
         If GetSetting(sAppName, "FILELIST", "Currentfile", "") = "" Then Exit Sub
         writeLogItem("AutoSave", False)
         savefile(True, 0)

@@ -25,6 +25,9 @@ Public Class CaseFileTests
         Return sPath
     End Function
 
+    ' Timer1's tick, raised as the timer raises it when its minute is up.
+    Private ReadOnly tick As Action = Sub() GetType(Timer).GetMethod("OnTick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Form.Timer1, New Object() {EventArgs.Empty})
+
     Private Function Modified() As Boolean
         Return Ui(Function() F1Book1.Modified)
     End Function
@@ -217,8 +220,6 @@ Public Class CaseFileTests
         Dim sCase As String = TempFolder() & "case.MO8"
         Prog.Start(bLicensed:=True)
         Try
-            ' Timer1's tick, raised as the timer raises it when its minute is up.
-            Dim tick As Action = Sub() GetType(Timer).GetMethod("OnTick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Form.Timer1, New Object() {EventArgs.Empty})
             ' Options > Preferences > the AutoSave button, then the AutoSave dialog: on, every minute.
             Answer("AutoSave is OFF", "AutoSave is OFF")
             Form.BeginInvoke(Sub() Form.mnuPreferences.PerformClick())
@@ -271,6 +272,28 @@ Public Class CaseFileTests
             Menu(Form.mnuCaseNotes)
             Assert.EndsWith("Hearing on Monday", File.ReadAllText(sDir & "case.TXT"))
             Assert.Equal(2, Seen.Where(Function(s) s.Contains("Couldn't open NOTEPAD")).Count())
+        Finally
+            Prog.Stop()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub AnEvaluationCopyNeitherAutoSavesNorOffersToSaveOnExit()
+        Dim sCase As String = CaseFile(TempFolder() & "case.MO8", "Jane Roe")
+        ResetSettings()
+        SaveSetting(App, "Preferences", "AutoSave", "True")
+        Prog.Start(bReset:=False)
+        Try
+            ' A case named on the command line is opened so, and becomes the current file.
+            Ui(Sub() openfile(sCase, 0))
+            Enter(Form.PETITIONER, "Jane Doe")
+            Ui(tick)
+            Assert.Contains("""PETITIONER"",""Jane Roe""", File.ReadAllText(sCase))
+            Answer(ASK, "Yes")
+            Dim f As Form = Form
+            f.BeginInvoke(Sub() Form.mnuFileExit.PerformClick())
+            WaitUntil(Function() f.IsDisposed, "the end of the program")
+            Assert.DoesNotContain(Seen, Function(s) s.Contains(ASK))
         Finally
             Prog.Stop()
         End Try

@@ -108,6 +108,28 @@ Public Class OptionsTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub ApplySettingsGivesAnOpenedCaseTheFirmDetailsOfTheSettings()
+        Dim sCase As String = TempFolder() & "case.MO8"
+        File.WriteAllText(sCase, File.ReadAllText(BinDir() & "Default.MO8").Replace("""FIRM"",""""", """FIRM"",""Other Firm"""))
+        ResetSettings()
+        SaveFirm()
+        SaveSetting(App, "Preferences", "ApplySettings", "True")
+        Prog.Start(bLicensed:=True, bReset:=False)
+        Try
+            Answer("Open:", "Open", sCase)
+            Ui(Sub() Form.mnuFileOpen.PerformClick())
+            Assert.Equal(Firm, {Field("FIRM"), Field("STREET"), Field("ADDRESS2"), Field("CITY"), Field("PHONE")})
+            ' With the setting off, the case keeps its own firm.
+            SaveSetting(App, "Preferences", "ApplySettings", "False")
+            Answer("Open:", "Open", sCase)
+            Ui(Sub() Form.mnuFileOpen.PerformClick())
+            Assert.Equal("Other Firm", Field("FIRM"))
+        Finally
+            Prog.Stop()
+        End Try
+    End Sub
+
     ' The windows that the start shows before its evaluation notice: the splash screen, if any.
     Private Function BeforeTheEvaluationNotice() As String()
         Return Shown.TakeWhile(Function(s) Not s.EndsWith("Evaluation Version")).ToArray()
