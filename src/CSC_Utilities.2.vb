@@ -17,6 +17,7 @@ Partial Module CSC_Utilities
     Public Sub openfile(ByVal sPath As String, ByVal n As Short)
         Dim hFile As Integer
         Dim sName As Object, sValue As Object
+        Dim bDefault As Boolean
         If sPath = "" Then
             With FrmMainWin99.CommonDialog1Open
                 .Filter = CASE_FILTER
@@ -26,6 +27,7 @@ Partial Module CSC_Utilities
             End With
         End If
         writeLogItem("Opening case file " & sPath, False)
+        bDefault = (IO.Path.GetFileName(sPath) = "Default." & gsVersion & "8")
         hFile = FreeFile()
         FileOpen(hFile, sPath, OpenMode.Input)
         Do Until EOF(hFile)
@@ -38,7 +40,7 @@ Partial Module CSC_Utilities
         Loop
         FileClose(hFile)
         ' "Apply settings to previous worksheets when opened": a case takes the firm details kept.
-        If GetSetting(Get_sVersion(), "Preferences", "ApplySettings", "False") = "True" And IO.Path.GetFileName(sPath) <> "Default." & gsVersion & "8" Then
+        If GetSetting(Get_sVersion(), "Preferences", "ApplySettings", "False") = "True" And Not bDefault Then
             Dim sFirm As String, sStreet As String, sAddress2 As String, sCity As String, sPhone As String
             getMOPrefs(Get_sVersion(), sFirm, sStreet, sAddress2, sCity, sPhone)
             SaveMOPrefToF1Book(sFirm, sStreet, sAddress2, sCity, sPhone)
@@ -47,7 +49,7 @@ Partial Module CSC_Utilities
         RefreshControlsFromF1Book()
         SetControlVisibility()
         RefreshAllfieldsFromF1Book()
-        If IO.Path.GetFileName(sPath) = "Default." & gsVersion & "8" Then
+        If bDefault Then
             SaveSetting(Get_sVersion(), "FILELIST", "Currentfile", "")
             ShowRecentFiles()
         Else
