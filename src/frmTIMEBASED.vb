@@ -21,7 +21,7 @@ Friend Class frmTIMEBASED
         Me.Text = Get_sFullVersionName("") & " - Evaluation Version"
         lblNotice.SetBounds(12, 12, 436, 100)
         lblNotice.Text = "This is an evaluation copy of the " & Get_sFullVersionName("") & "." & vbCrLf & vbCrLf &
-            "Opening, saving and printing cases are disabled, wages are limited to $1000 and at most two children can be entered." & vbCrLf &
+            "Opening, saving and printing cases are disabled and wages are limited to $1000." & vbCrLf &
             "Purchase a license to use every feature."
         cmdContinue.SetBounds(250, 125, 95, 30)
         cmdContinue.Text = "&Continue"
