@@ -41,7 +41,7 @@ Friend Class frmCSTSettings
 
             TheResponse = 0
 
-            If GetCSTData("https://tools.test.example/BS/getcstauth.aspx?username=" & alogin, alogin, rData, Arguments, ArgumentVals, TheResponse, DataDisplayName) Then
+            If GetCSTData("https://tools.test.example/BS/getcstauth.aspx?username=" & Uri.EscapeDataString(alogin), alogin, rData, Arguments, ArgumentVals, TheResponse, DataDisplayName) Then
                 If TheResponse = "1" Then
                     Me.Tag = 1
                     MsgBox("Your login has been validated!", MsgBoxStyle.Information, "Validate")
@@ -64,7 +64,7 @@ Friend Class frmCSTSettings
                         aResult = BSREgSettings.GetBSSetting(Get_sVersion(), "Preferences", "KEYCODE", "nohit")
                         If aResult = "nohit" Or LCase(aResult) = "overrride" Or LCase(aResult) = "network" Then
                             aResult = BSREgSettings.GetBSSetting(Get_sVersion(), "Preferences", "ASSOCIATEDKEYCODE", "nohit")
-                            If aResult = "nohit" Or (VB.Left(aResult, 5) <> "CSTID" Or Not IsNumeric(VB.Right(aResult, Len(aResult) - 5))) Then
+                            If aResult = "nohit" Or (VB.Left(aResult, 5) <> "CSTID" OrElse Not IsNumeric(VB.Right(aResult, Len(aResult) - 5))) Then
                                 APIKEY = Me.Text2.Text
                                 ansa = 2
                             End If
@@ -148,7 +148,7 @@ Friend Class frmCSTSettings
         End If
         Exit Sub
 error_Renamed:
-
+        MsgBox("Unable to validate the login. " & Err.Description, MsgBoxStyle.Exclamation, "Validate")
     End Sub
 	
 	Private Sub Command1_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Command1.Click
