@@ -135,7 +135,7 @@ ErrorHandler:
         'that are not visible.
         Dim iNum As Integer
         ' The tab is disabled while the rows are rebuilt and enabled again after the last
-        ' spreadsheet step.
+        ' spreadsheet step, or after a failed step.
         FrmMainWin99.SSTab1.Enabled = False 'made 1 change turns screen locked
         writeLogItem("SetVisChildRows- -iNumchildren=" & iNumchildren, False)
         ' The handler is armed only after the tab is disabled and the entry is logged, so errors
@@ -164,19 +164,19 @@ ErrorHandler:
         iNum = iNum + 1
 
         iNum = iNum + 1
-        add_removeChild2FromSpread(True)
+        add_removeChild2FromSpread(iNumchildren >= 2)
 
         iNum = iNum + 1
-        add_removechild3FromSpread(True)
+        add_removechild3FromSpread(iNumchildren >= 3)
 
         iNum = iNum + 1
-        add_removechild4FromSpread(True)
+        add_removechild4FromSpread(iNumchildren >= 4)
 
         iNum = iNum + 1
-        add_removechild5FromSpread(True)
+        add_removechild5FromSpread(iNumchildren >= 5)
 
         iNum = iNum + 1
-        add_removechild6FromSpread(True)
+        add_removechild6FromSpread(iNumchildren >= 6)
 
         iNum = iNum + 1
 
@@ -191,6 +191,7 @@ SetVisChildRowsError:
         ' example, num=0 is child1visibility, num=5 is child6visibility and num=7 is
         ' add_removeChild2FromSpread. Keep each increment paired with its call.
         writeLogItem("ERROR  - SetVisChildRows- -num= " & iNum & " - err.number =" & Err.Number, False)
+        FrmMainWin99.SSTab1.Enabled = True
     End Sub
     Public Sub ResetChildrenControlHeights()
     End Sub

@@ -427,6 +427,8 @@ Partial Module CSC_MO_UTILITIES
         Do While DateAndTime.Timer < xtime + iNumber
             'Now the time is count down
             System.Windows.Forms.Application.DoEvents()
+            ' Past midnight the seconds start again from 0, so the start moves back a day.
+            If DateAndTime.Timer < xtime Then xtime = xtime - 86400
             ' For example, with iNumber 3 and xtime 100.0, at Timer 101.2 the remainder is 1.8 and
             ' the label shows 2.
             frmSplash.label1.Text = CStr(CShort(iNumber + xtime - DateAndTime.Timer))

@@ -178,8 +178,10 @@ Partial Module CSC_MO_UTILITIES
                 FrmMainWin99.CHILD6BIRTHDATE.Text = sFBirth
                 FrmMainWin99.CHILDNAME(6).Text = sFname
                 writeLogItem("     calling add_removechild6fromspread", False)
-                ' Slot 6 does no refill, so its list must already hold the item at the copied
-                ' index.
+                ' Slot 6 has no slot after it, so a short list is given its "N/A" entry.
+                If FrmMainWin99.CHILD6APPDE.Items.Count < 4 And sFAppDE = 3 Then
+                    SetDiabledListContents(False, (FrmMainWin99.CHILD6APPDE))
+                End If
                 FrmMainWin99.CHILD6APPDE.SelectedIndex = CInt(sFAppDE)
                 FrmMainWin99.CHILD6CUSTODIAN.SelectedIndex = CInt(sFcustodian)
                 FrmMainWin99.CHILD6DAYCAREMOMAMT.Text = sFDayCareMom
@@ -440,12 +442,15 @@ ErrHand:
         Dim sPrevMonth As String
 
         ' Version text is read as a two-digit year followed by a two-digit month. For example,
-        ' "1107" loads prefs saved under "1106". For month "01" the key becomes the year followed
-        ' by "00", and the year is never rolled back. A non-numeric month makes CInt raise, and
-        ' this routine has no handler.
+        ' "1107" loads prefs saved under "1106", and "1201" those saved under "1112". A
+        ' non-numeric month makes CInt raise, and this routine has no handler.
         sCurrentYear = Left(sCurrentVersion, 2)
         sCurrentMonth = Right(sCurrentVersion, 2)
         sPrevMonth = CStr(CInt(sCurrentMonth) - 1)
+        If sPrevMonth = "0" Then
+            sPrevMonth = "12"
+            sCurrentYear = Right("0" & CStr(CInt(sCurrentYear) - 1), 2)
+        End If
         If 1 = Len(sPrevMonth) Then
             sPrevMonth = "0" & sPrevMonth
         End If

@@ -56,7 +56,7 @@ ErrHandle:
 		' These thresholds keep the list at three or four entries. The "N/A" entry is added only
 		' when it is missing, so repeated calls do not duplicate it.
 		If bDisabVisible = True And ChildAPPDElistbox.Items.Count > 3 Then
-			ChildAPPDElistbox.Items.Remove(3)
+			ChildAPPDElistbox.Items.RemoveAt(3)
 			ChildAPPDElistbox.Enabled = True
 		End If
 
@@ -256,6 +256,7 @@ ErrHandle:
                 ' and Len is 11, so Right takes 11 - (9 + 1) = 1 character, which is "3".
                 sMR = Right(sTemp2, Len(sTemp2) - (iIndex + 1))
                 If Not IsNumeric(sMR) Then
+                    FileClose(hDefaultFileOld)
                     GoTo endit
                 End If
             Else
@@ -267,8 +268,8 @@ ErrHandle:
             GoTo endit
         End If
 
-        ' Only files stamped below MR4 are rewritten. Any other number falls through to endit,
-        ' which clears the update flag.
+        ' Only files stamped below MR4 are rewritten. Any other number closes the file and falls
+        ' through to endit, which clears the update flag.
         Select Case CInt(sMR)
             Case Is < 4
                 writeLogItem("Update to Default File is required - beginning update", False)
@@ -331,7 +332,8 @@ ErrHandle:
 
                 FileClose(hDefaultFileNew)
 
-
+            Case Else
+                FileClose(hDefaultFileOld)
         End Select
 
 

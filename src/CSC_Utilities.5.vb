@@ -15,9 +15,11 @@ Partial Module CSC_Utilities
     ' The device's default printer, remembered while the printer for printing stands in for it.
     Public Const PREF_SAVED_DEFAULT_PRINTER As String = "SavedDefaultPrinter"
     ' The default print set (Print > Default Set), "True" or "False" each: pages one and two,
-    ' the tax adjustment detail and the cover page. getOtherMOPrefs reads the same keys.
+    ' the tax adjustment detail, the client data (criteria) page and the cover page.
+    ' getOtherMOPrefs reads the same keys but the criteria one.
     Public Const PREF_PRINT_WORKSHEET As String = "printwks"
     Public Const PREF_PRINT_TAX_DETAIL As String = "printdetails"
+    Public Const PREF_PRINT_CRITERIA As String = "printcriteria"
     Public Const PREF_PRINT_COVER As String = "printcover"
     ' The zoom of the worksheets tab, in percent.
     Public Const PREF_DISPLAY_VIEW_SCALE As String = "DisplayViewScale"
@@ -353,12 +355,13 @@ ErrorHandler:
 
     ''' <summary>
     ''' The default print set kept in the settings, "True" or "False" each: pages one and two,
-    ''' the tax adjustment detail, the cover page.
+    ''' the tax adjustment detail, the criteria page, the cover page.
     ''' </summary>
-    Public Sub get_Print_Prefs(ByRef sDefPrint1and2 As String, ByRef sDefprintTax As String, ByRef sDefPrintCover As String)
+    Public Sub get_Print_Prefs(ByRef sDefPrint1and2 As String, ByRef sDefprintTax As String, ByRef sDefPrintCriteria As String, ByRef sDefPrintCover As String)
         Dim sApp As String = Get_sVersion()
         sDefPrint1and2 = IIf(GetSetting(sApp, PREFS_SECTION, PREF_PRINT_WORKSHEET, "True") = "True", "True", "False")
         sDefprintTax = IIf(GetSetting(sApp, PREFS_SECTION, PREF_PRINT_TAX_DETAIL, "False") = "True", "True", "False")
+        sDefPrintCriteria = IIf(GetSetting(sApp, PREFS_SECTION, PREF_PRINT_CRITERIA, "False") = "True", "True", "False")
         sDefPrintCover = IIf(GetSetting(sApp, PREFS_SECTION, PREF_PRINT_COVER, "False") = "True", "True", "False")
     End Sub
 

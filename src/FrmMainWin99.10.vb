@@ -138,7 +138,7 @@ Partial Friend Class FrmMainWin99
 				x = MsgBox("Current data must be saved first before viewing case notes." & Chr(13) & "Do you want to save the current data?", MsgBoxStyle.Question + MsgBoxStyle.YesNo, "Save data first?")
 				If x = MsgBoxResult.Yes Then
 					savefile(False, 0)
-					F1Book1.Modified = False
+					If Not gbTemp Then F1Book1.Modified = False
 					' The setting is read again so the name picked during the save is used. If it
 					' is still empty, the step above fails into the error handler.
 					strfileName = GetSetting(Get_sVersion, "FILELIST", "Currentfile", "")

@@ -30,7 +30,8 @@ Partial Friend Class FrmMainWin99
         Call savefile(newfile, 0)
 
         ' Clearing Modified here stops mnuNewFile from offering to save the same changes again.
-        F1Book1.Modified = False
+        ' A cancelled save (gbTemp) leaves the changes marked.
+        If Not gbTemp Then F1Book1.Modified = False
     End Sub
 
     Public Sub mnuFilePrintPreview_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuFilePrintPreview.Click
@@ -249,7 +250,7 @@ cmdVTSPrint_Err:
         sVer = Get_sVersion()
         Call SetTempDefPrinter(sVer, "")
 
-        Call get_Print_Prefs(sDefPrint1and2, sDefprintTax, sDefPrintCover)
+        Call get_Print_Prefs(sDefPrint1and2, sDefprintTax, sDefPrintCriteria, sDefPrintCover)
 
         Dim dblFifth As Double
         Dim iPages As Short
@@ -282,7 +283,7 @@ cmdVTSPrint_Err:
 
         If sDefPrintCriteria = "True" Then
             If asPages = "" Then
-                asPages = F1Book1.DefinedName("PageTax")
+                asPages = F1Book1.DefinedName("PageCriteria")
             Else
                 asPages = asPages & "," & F1Book1.DefinedName("PageCriteria")
             End If
@@ -393,7 +394,7 @@ cmdViewkeyPrintWK_Err:
         Call SetTempDefPrinter(sVer, "")
 
         ' Index comes from the mnuPrtWorksheet control array. Indices with no matching Case print
-        ' nothing, but the printer is still switched for them.
+        ' nothing, but the printer is still switched for them and back.
         Select Case Index
             Case 0
                 lowincomeapplies = "CUSTODIAL"
@@ -443,17 +444,19 @@ cmdViewkeyPrintWK_Err:
 
         End Select
 cmdViewkeyPrintWK_Err:
+        sVer = Get_sVersion()
+        Call SetDefaultPrinterFromRegistry(sVer)
     End Sub
 
     Public Sub mnuSaveAs_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuSaveAs.Click
         Call savefile(False, 0)
 
-        F1Book1.Modified = False
+        If Not gbTemp Then F1Book1.Modified = False
     End Sub
 
     Public Sub mnuUpdate_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuUpdate.Click
-        ' With Resume Next, a failed read or formatting call is skipped silently and the remaining
-        ' lines still run.
+        ' With Resume Next, a failed formatting call is skipped silently and the remaining lines
+        ' still run; a failed read is reported.
         On Error Resume Next
 
         Dim result As DialogResult = CommonDialog1Open.ShowDialog(Me)
@@ -466,6 +469,11 @@ cmdViewkeyPrintWK_Err:
         Dim reason As Short
 
         F1BookMO.Read(CommonDialog1Open.FileName, reason)
+        ' A file that cannot be read is reported, and the rest is not done.
+        If Err.Number <> 0 Or reason <> 0 Then
+            MsgBox("The update file could not be read: " & CommonDialog1Open.FileName, MsgBoxStyle.Exclamation, Get_sFullVersionName(""))
+            Exit Sub
+        End If
         System.Windows.Forms.Application.DoEvents()
         ' Grid lines, headings, tabs and the edit bar are hidden, and sheet protection is switched
         ' on for DisplayF1Book.

@@ -82,9 +82,9 @@ Partial Friend Class FrmMainWin99
 	
 	Public Sub MOMOVERNIGHTS_change(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MOMOVERNIGHTS.Change
 		Dim iAns As Object
-		On Error Resume Next
+		On Error GoTo Change
 		' Overnights must be 0 to 183. An out of range value has its whole text selected, then
-		' replaced with 0. CShort errors on text it cannot convert are swallowed.
+		' replaced with 0. Text that CShort cannot convert, such as an empty box, ends the routine.
 		If CShort(MOMOVERNIGHTS.TextDisplay) > 183 Or CShort(MOMOVERNIGHTS.TextDisplay) < 0 Then
 			MOMOVERNIGHTS.SelStart = 0
 			MOMOVERNIGHTS.SelLength = Len(MOMOVERNIGHTS.TextDisplay)
@@ -103,6 +103,7 @@ Partial Friend Class FrmMainWin99
 			End If
 		End If
 		
+Change: 
 		Exit Sub
 
 	End Sub
@@ -395,10 +396,10 @@ Change:
 	
 	Public Sub SSTab1_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles SSTab1.SelectedIndexChanged
 		Dim sCurPackage As Object
-		' Keeps its value between calls. It is seeded with the tab shown on the first call and
+		' Keeps its value between calls. It is seeded with tab 0, the one Main shows first, and
 		' updated at the end of every call, so on entry it holds the tab being left. The check
 		' below therefore validates child data only when leaving tab 1.
-		Static iPage As Short = SSTab1.SelectedIndex
+		Static iPage As Short = 0
         Dim ZoomOutButton, ZoomInButton As ComctlLib.Button
 
 		Dim viewScale As Short
@@ -408,9 +409,8 @@ Change:
                 oViewName(2).Visible = True
                 oViewName(1).Visible = True
                 oViewName(0).Visible = False
-                ' Not binds tighter than Or. The view 2 button is checked unless it already was,
-                ' so with split custody the mom page always opens.
-                If Not oViewName(2).Checked Or oViewName(1).Checked Then oViewName(2).Checked = True
+                ' With split custody the mom page opens unless the dad's or the mom's was chosen.
+                If Not (oViewName(2).Checked Or oViewName(1).Checked) Then oViewName(2).Checked = True
             Else
                 oViewName(2).Visible = False
                 oViewName(1).Visible = False
@@ -419,7 +419,7 @@ Change:
 
             Dim ViewIndex As Short
 
-            ' With split custody, view 2 is always found checked here.
+            ' With split custody, view 1 or 2 is always found checked here.
             For ViewIndex = 0 To 4 '  make sure there's a checked view!
                 If oViewName(ViewIndex).Checked Then Exit For
             Next ViewIndex

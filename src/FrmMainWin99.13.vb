@@ -95,13 +95,13 @@ Partial Friend Class FrmMainWin99
                     CSC_Utilities.ResetFieldInF1Book(ASOFDATE.Name, "", False)
                 Case Else
                     If IsDate(ASOFDATE.Text) Then
-                        ' An earlier date only raises the warning. The sheet field is written only
-                        ' in the Else branch, so the sheet keeps whatever value it held before.
+                        ' An earlier date raises the warning and is still written to the sheet.
                         If CDate(ASOFDATE.Text) < "11 / 4 / 2021" Then
                             Dim s
                             s = "Warning" & vbCrLf & "A May 1, 2021 MO Supreme Court order was effective beginning on November 4, 2021." & vbCrLf & "Using an effective date prior to November 4, 2021 may not be a correct application of this order."
                             s = MsgBox(s, vbExclamation, "Invalid Date?")
                             ' The message box may need to be different for just blanking out certain data...
+                            CSC_Utilities.ResetFieldInF1Book(ASOFDATE.Name, CStr(CDate(ASOFDATE.Text)), False)
                         Else
                             'UPGRADE_WARNING: Couldn't resolve default property of object CSC_Utilities.ResetFieldInF1Book().
                             CSC_Utilities.ResetFieldInF1Book(ASOFDATE.Name, CStr(CDate(ASOFDATE.Text)), False)
@@ -123,14 +123,15 @@ Partial Friend Class FrmMainWin99
                 CSC_Utilities.ResetFieldInF1Book(ASOFDATE.Name, "", False)
             Case Else
                 If IsDate(ASOFDATE.Text) Then
-                    ' Same rule as the Enter-key handler: an earlier date warns and leaves the
-                    ' sheet field as it was.
+                    ' Same rule as the Enter-key handler: an earlier date warns and is still
+                    ' written.
                     If CDate(ASOFDATE.Text) < "11 / 4 / 2021" Then
                         Dim s
                         s = "Warning" & vbCrLf & "A May 1, 2021 MO Supreme Court order was effective beginning on November 4, 2021." &
                             vbCrLf & "Using an effective date prior to November 4, 2021 may not be a correct application of this order."
                         s = MsgBox(s, vbExclamation, "Invalid Date?")
                         ' The message box may need to be different for just blanking out certain data...
+                        CSC_Utilities.ResetFieldInF1Book(ASOFDATE.Name, CStr(CDate(ASOFDATE.Text)), False)
                     Else
                         'UPGRADE_WARNING: Couldn't resolve default property of object CSC_Utilities.ResetFieldInF1Book().
                         CSC_Utilities.ResetFieldInF1Book(ASOFDATE.Name, CStr(CDate(ASOFDATE.Text)), False)
@@ -180,8 +181,8 @@ Partial Friend Class FrmMainWin99
     End Function
 
     Public Sub mnuSaveCST_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuSaveCST.Click
-        ' Any runtime error jumps to get_out, which only resets the cursor and exits. No message
-        ' is shown, and SetCSTCaseNumVisibility is skipped.
+        ' Any runtime error is reported, then jumps to get_out, which only resets the cursor and
+        ' exits. SetCSTCaseNumVisibility is skipped.
         On Error GoTo mnuSaveCST_Click_Error
         Dim iUserOK As Object
         Dim pID As Object
@@ -205,7 +206,7 @@ Partial Friend Class FrmMainWin99
             ' The associated key must be "CSTID" followed by digits. For "CSTID123", Len is 8 and
             ' Right(…, 3) is "123", so it passes. A bare "CSTID" gives Right(…, 0) = "", which is
             ' not numeric, so the credentials dialog opens.
-            If AssociatedKeycode = "nohit" Or (VB.Left(AssociatedKeycode, 5) <> "CSTID" Or Not IsNumeric(VB.Right(AssociatedKeycode, Len(AssociatedKeycode) - 5))) Then
+            If AssociatedKeycode = "nohit" Or (VB.Left(AssociatedKeycode, 5) <> "CSTID" OrElse Not IsNumeric(VB.Right(AssociatedKeycode, Len(AssociatedKeycode) - 5))) Then
                 Dim myCST As New frmCSTSettings
                 myCST.txtLogin.Text = "" 'prelim set
                 myCST.txtPass.Text = "" 'preclear...none required
@@ -478,6 +479,7 @@ get_out:
         ' Exit Sub keeps normal flow from falling into the error label.
         Exit Sub
 mnuSaveCST_Click_Error:
+        MsgBox("Error while saving to Fabrikam Cloud: " & Err.Description, MsgBoxStyle.OkOnly + MsgBoxStyle.Exclamation, "Save Error")
         ' Resume clears the error state before the cursor is reset at get_out.
         Resume get_out
     End Sub

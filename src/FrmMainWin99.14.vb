@@ -44,6 +44,7 @@ Partial Friend Class FrmMainWin99
         e.Graphics.ResetTransform()
         fg.Dispose()
         bg.Dispose()
+        sf.Dispose()
     End Sub
 
     Private Sub _Label32_26_Click(sender As Object, e As EventArgs) Handles _Label32_26.Click
@@ -58,8 +59,9 @@ Partial Friend Class FrmMainWin99
         Dim Ret_Val As Integer = 0
         Dim tmp_Str As Integer
 
-        ' Bounds are saved only when not maximized; negative positions are stored as 0.
-        If Me.WindowState <> System.Windows.Forms.FormWindowState.Maximized Then
+        ' Bounds are saved only in the normal state (not maximized or minimized); negative
+        ' positions are stored as 0.
+        If Me.WindowState = System.Windows.Forms.FormWindowState.Normal Then
             tmp_Str = Me.Left
             If tmp_Str < 0 Then
                 tmp_Str = 0

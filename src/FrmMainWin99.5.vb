@@ -358,7 +358,7 @@ Partial Friend Class FrmMainWin99
 		If eventArgs.keyAscii = 13 Then
 			' Only a non-empty entry is checked as a date. An empty one goes to the clearing
 			' branch below.
-			If Trim(CHILD1BIRTHDATE.Text <> "") Then
+			If Trim(CHILD1BIRTHDATE.Text) <> "" Then
 				If (IsDate(CHILD1BIRTHDATE.Text)) Then
 					If CHILD1BIRTHDATE.Text < Now Then
 						' The date is parsed with CDate and converted back to text, so the

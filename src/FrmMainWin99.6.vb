@@ -57,8 +57,8 @@ Partial Friend Class FrmMainWin99
     End Sub
     Private Sub CHILD2DAYCAREDADAMT_KeyPressEvent(ByVal eventSender As System.Object, ByVal eventArgs As AxSftMaskLib70._ISftMaskEvents_KeyPressEvent) Handles CHILD2DAYCAREDADAMT.KeyPressEvent
         On Error Resume Next
-        ' Unlike children 3 to 6, this blank check runs on every key press, not only on Enter.
-        If CHILD2DAYCAREDADAMT.TextDisplay = "" Then
+        ' As for children 3 to 6, a blank amount becomes 0 on Enter.
+        If eventArgs.keyAscii = 13 And CHILD2DAYCAREDADAMT.TextDisplay = "" Then
             CHILD2DAYCAREDADAMT.Text = "0"
         End If
 
@@ -341,9 +341,8 @@ Partial Friend Class FrmMainWin99
     Public Sub CHILD2BIRTHDATE_KeyPressEvent(ByVal eventSender As System.Object, ByVal eventArgs As AxSftMaskLib70._ISftMaskEvents_KeyPressEvent) Handles CHILD2BIRTHDATE.KeyPressEvent
         If eventArgs.keyAscii = 13 Then
             Dim DisabledFlag, Ans As Object
-            ' Trim is applied to the Boolean result, not to the text. A display holding only
-            ' spaces therefore counts as entered and fails IsDate below.
-            If CBool(Trim(CHILD2BIRTHDATE.TextDisplay <> "")) Then
+            ' A display holding only spaces counts as empty and is cleared below.
+            If CBool(Trim(CHILD2BIRTHDATE.TextDisplay) <> "") Then
                 If IsDate(CHILD2BIRTHDATE.TextDisplay) Then
                     ' A date-only value is midnight and Now includes the time of day. Today's
                     ' date is therefore accepted, while tomorrow's is refused.

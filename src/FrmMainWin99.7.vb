@@ -15,9 +15,9 @@ Partial Friend Class FrmMainWin99
     ''' </summary>
     Public Sub CHILD3BIRTHDATE_KeyPressEvent(ByVal eventSender As Object, ByVal eventArgs As AxSftMaskLib70._ISftMaskEvents_KeyPressEvent) Handles CHILD3BIRTHDATE.KeyPressEvent
         If eventArgs.keyAscii = System.Windows.Forms.Keys.Enter Then
-            ' This branch is taken whenever TextDisplay is non-empty; the empty branch below runs
-            ' only for an exactly empty display.
-            If Trim(CHILD3BIRTHDATE.TextDisplay <> "") Then
+            ' This branch is taken whenever TextDisplay holds more than spaces; the empty branch
+            ' below runs for a blank display.
+            If Trim(CHILD3BIRTHDATE.TextDisplay) <> "" Then
                 If IsDate(CHILD3BIRTHDATE.TextDisplay) Then
                     ' Comparison is against the current date and time, so today's date passes: its
                     ' midnight value is earlier than Now() at any later moment, while any future
@@ -171,7 +171,7 @@ Partial Friend Class FrmMainWin99
     End Sub
     Public Sub CHILD4BIRTHDATE_KeyPressEvent(ByVal eventSender As Object, ByVal eventArgs As AxSftMaskLib70._ISftMaskEvents_KeyPressEvent) Handles CHILD4BIRTHDATE.KeyPressEvent
         If eventArgs.keyAscii = System.Windows.Forms.Keys.Enter Then
-            If Trim(CHILD4BIRTHDATE.TextDisplay <> "") Then
+            If Trim(CHILD4BIRTHDATE.TextDisplay) <> "" Then
                 If IsDate(CHILD4BIRTHDATE.TextDisplay) Then
                     If CDate(CHILD4BIRTHDATE.TextDisplay) < Now() Then
                         ResetFieldInF1Book(CHILD4BIRTHDATE.Name, CDate(CHILD4BIRTHDATE.TextDisplay), True)
@@ -289,7 +289,7 @@ Partial Friend Class FrmMainWin99
     End Sub
     Public Sub CHILD5BIRTHDATE_KeyPressEvent(ByVal eventSender As Object, ByVal eventArgs As AxSftMaskLib70._ISftMaskEvents_KeyPressEvent) Handles CHILD5BIRTHDATE.KeyPressEvent
         If eventArgs.keyAscii = System.Windows.Forms.Keys.Enter Then
-            If Trim(CHILD5BIRTHDATE.TextDisplay <> "") Then
+            If Trim(CHILD5BIRTHDATE.TextDisplay) <> "" Then
                 If IsDate(CHILD5BIRTHDATE.TextDisplay) Then
                     If CDate(CHILD5BIRTHDATE.TextDisplay) < Now() Then
                         ResetFieldInF1Book(CHILD5BIRTHDATE.Name, CDate(CHILD5BIRTHDATE.TextDisplay), True)

@@ -136,9 +136,10 @@ Partial Friend Class FrmMainWin99
     End Sub
     ''' <summary>
     ''' Overnights must be 0 to 183. A value outside that range raises the custody warning and is
-    ''' replaced with 0. CShort needs numeric text that fits a Short.
+    ''' replaced with 0. Text that CShort cannot convert, such as an empty box, ends the routine.
     ''' </summary>
     Public Sub DADOVERNIGHTS_Change(eventSender As System.Object, eventArgs As System.EventArgs) Handles DADOVERNIGHTS.Change
+        On Error GoTo Change
 
         If CShort(DADOVERNIGHTS.TextDisplay) > 183 Or CShort(DADOVERNIGHTS.TextDisplay) < 0 Then
 
@@ -161,7 +162,7 @@ Partial Friend Class FrmMainWin99
             End If
 
         End If
-
+Change:
     End Sub
     ''' <summary>
     ''' This has no Handles clause, so it runs only when called directly. Its upper bound is 182,

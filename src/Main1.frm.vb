@@ -29,9 +29,8 @@ Partial Friend Class FrmMainWin99
 		Dim ctlIgnore As Boolean
 		Dim strControlName As String
 		Dim strControlSettings As String
-		' Text is compared with an empty string before Trim is applied, so this branch runs
-		' whenever the mask holds any characters at all.
-		If Trim(CHILD1BIRTHDATE.Text <> "") Then
+		' This branch runs whenever the mask holds more than spaces.
+		If Trim(CHILD1BIRTHDATE.Text) <> "" Then
 			If IsDate(CHILD1BIRTHDATE.Text) = True Then
                 ' A birthdate is kept only when child 1 has a name. Otherwise the date is cleared
                 ' with no message.
@@ -618,8 +617,7 @@ Partial Friend Class FrmMainWin99
 			Dim strControlName As String
 			Dim strControlSettings As String
 			strControlName = CHILD1DAYCAREDADAMT.Name
-			' Unlike the mother's amount handlers, this passes Text rather than TextDisplay.
-			strControlSettings = CHILD1DAYCAREDADAMT.Text
+			strControlSettings = CHILD1DAYCAREDADAMT.TextDisplay
 			Call ResetFieldInF1Book(strControlName, strControlSettings, True)
 			CHILD1DAYCAREDADAMT.Name = strControlName
 			UpdateTotalChildCareCostLabels()

@@ -11,7 +11,7 @@ Partial Friend Class FrmMainWin99
 		' here.
 		If eventArgs.keyAscii = System.Windows.Forms.Keys.Return Then
 			
-			If Trim(CHILD6BIRTHDATE.TextDisplay <> "") Then
+			If Trim(CHILD6BIRTHDATE.TextDisplay) <> "" Then
 				If IsDate(CHILD6BIRTHDATE.TextDisplay) Then
 					' A date-only entry converts to midnight, so today's date still passes this
 					' test once the day has begun; only later dates are rejected.

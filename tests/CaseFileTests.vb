@@ -163,6 +163,31 @@ Public Class CaseFileTests
             Assert.Equal(6, Seen.Where(Function(s) s.Contains(ASK)).Count())
             Assert.DoesNotContain("Open", Shown)
             Assert.True(Ui(Function() Form.Visible))
+            ' Save, Save As and the save before the case notes, each cancelled, leave it changed.
+            For Each item As ToolStripMenuItem In {Form.mnuFileSave, Form.mnuSaveAs, Form.mnuCaseNotes}
+                Answer("Save data first?", "Yes")
+                Answer("Save As:", "Cancel")
+                Menu(item)
+                Assert.True(Modified())
+            Next
+        Finally
+            Prog.Stop()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub AnOpenedCaseKeepsNothingOfAChildRowItDoesNotShow()
+        ' Child 2's name was cleared, its child care cost left: the row is not shown, nor counted.
+        Dim sCase As String = TempFolder() & "case.MO8"
+        File.WriteAllText(sCase, File.ReadAllText(BinDir() & "Default.MO8").Replace("""CHILD1NAME"",""""", """CHILD1NAME"",""Ann""").Replace("""CHILD2DAYCAREMOMAMT"",""0""", """CHILD2DAYCAREMOMAMT"",""50"""))
+        Prog.Start(bLicensed:=True)
+        Try
+            Answer("Open:", "Open", sCase)
+            Menu(Form.mnuFileOpen)
+            Assert.Equal("Ann", Field("CHILD1NAME"))
+            Assert.False(Ui(Function() Form.CHILDNAME(2).Visible))
+            Assert.Equal("", Field("CHILD2DAYCAREMOMAMT"))
+            Assert.True(Ui(Function() Form.SSTab1.Enabled))
         Finally
             Prog.Stop()
         End Try

@@ -115,6 +115,52 @@ Public Class EntryTests
             Enter(Ui(Function() Form.OVERNIGHTS), "200")
             Assert.Contains(Seen, Function(s) s.Contains("Non-custodian has more than 50% of child's time"))
             Assert.Equal("0", Ui(Function() Form.OVERNIGHTS.Text))
+            ' A split custody box that is cleared is no error.
+            For Each box As AxSftMaskLib70.AxSftMask In {Form.MOMOVERNIGHTS, Form.DADOVERNIGHTS}
+                Ui(Sub() box.Text = "40")
+                Ui(Sub() box.Text = "")
+                Assert.Equal("", Ui(Function() box.Text))
+            Next
+            Assert.Equal(1, Seen.Where(Function(s) s.Contains("Non-custodian has more than 50% of child's time")).Count())
+        Finally
+            Prog.Stop()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub AnAsOfDateBeforeTheOrderIsWarnedAboutAndStillKept()
+        Prog.Start(bLicensed:=True)
+        Try
+            Ui(Sub() Form.USETODAY.SelectedIndex = 1)
+            Answer("Invalid Date?", "OK")
+            EnterKey(Ui(Function() Form.ASOFDATE), "01/15/2020")
+            Assert.Equal(CStr(CDate("01/15/2020")), Field("ASOFDATE"))
+            Answer("Invalid Date?", "OK")
+            Enter(Ui(Function() Form.ASOFDATE), "02/03/2019")
+            Assert.Equal(CStr(CDate("02/03/2019")), Field("ASOFDATE"))
+            Assert.Equal(2, Seen.Where(Function(s) s.Contains("may not be a correct application")).Count())
+        Finally
+            Prog.Stop()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub TheDisabilityListGainsAndLosesItsNAEntryAndKeepsItWhenAChildMovesToRow6()
+        Prog.Start(bLicensed:=True)
+        Try
+            Dim items = Function(box As ComboBox) Ui(Function() box.Items.Cast(Of Object)().Select(Function(o) CStr(o)).ToArray())
+            Ui(Sub() CSC_MO_UTILITIES.SetDiabledListContents(False, Form.CHILD5APPDE))
+            Assert.Equal("N/A", items(Form.CHILD5APPDE).Last())
+            Ui(Sub() CSC_MO_UTILITIES.SetDiabledListContents(True, Form.CHILD6APPDE))
+            Assert.Equal(3, items(Form.CHILD6APPDE).Length)
+            Ui(Sub()
+                   Form.CHILD5APPDE.SelectedIndex = 3
+                   CSC_MO_UTILITIES.movechild(5, 6)
+               End Sub)
+            Assert.Equal(3, Ui(Function() Form.CHILD6APPDE.SelectedIndex))
+            Ui(Sub() CSC_MO_UTILITIES.SetDiabledListContents(True, Form.CHILD5APPDE))
+            Assert.DoesNotContain("N/A", items(Form.CHILD5APPDE))
+            Assert.True(Ui(Function() Form.CHILD5APPDE.Enabled))
         Finally
             Prog.Stop()
         End Try

@@ -99,6 +99,25 @@ Public Class OnlineTests
     End Sub
 
     <Fact>
+    Public Sub AnErrorDuringTheSaveIsReported()
+        Using svc As New ServicesStandIn("--account alice:secret:101")
+            ResetSettings()
+            SaveSetting(App, "Preferences", "ASSOCIATEDKEYCODE", "CSTID101")
+            svc.StartProgram()
+            Try
+                ' The case file's folder is gone (a drive removed), so its copy cannot be written.
+                SaveSetting(App, "FILELIST", "Currentfile", TempFolder() & "gone/case.MO8")
+                Answer("account name", "OK")
+                Answer("Enter name of case", "OK", "Roe v Roe")
+                SaveOnline()
+                Assert.Contains(Seen, Function(s) s.StartsWith("Save Error: Error while saving to Fabrikam Cloud:"))
+            Finally
+                Prog.Stop()
+            End Try
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub HelpTellsHowTheFeatureWorks()
         Prog.Start()
         Try

@@ -130,6 +130,21 @@ Public Class OptionsTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub AJanuaryVersionTakesTheFirmDetailsKeptByTheDecemberOneBefore()
+        Prog.Start()
+        Try
+            SaveSetting("2512", "Preferences", "SettingsInReg", "True")
+            SaveSetting("2512", "Preferences", "firm", "December Firm")
+            Ui(Sub() CSC_MO_UTILITIES.SetPrefsFromOlderVersion("2601"))
+            Assert.Equal("December Firm", GetSetting(App, "Preferences", "firm"))
+            Assert.Equal("December Firm", Field("FIRM"))
+        Finally
+            Prog.Stop()
+            DeleteSetting("2512")
+        End Try
+    End Sub
+
     ' The windows that the start shows before its evaluation notice: the splash screen, if any.
     Private Function BeforeTheEvaluationNotice() As String()
         Return Shown.TakeWhile(Function(s) Not s.EndsWith("Evaluation Version")).ToArray()

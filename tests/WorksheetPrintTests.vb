@@ -222,6 +222,8 @@ Public Class WorksheetPrintTests
             Assert.Equal(CCTC, PrintItem(Ui(Function() Form.mnuPrtWorksheet(3))))
             Assert.Equal(CLIENT, PrintItem(Ui(Function() Form.mnuPrtWorksheet(4))))
             Assert.Equal(BOTH_PAGES, PrintItem(Ui(Function() Form.mnuPrtDefSet)))
+            SaveSetting(App, "Preferences", "printcriteria", "True")
+            Assert.Equal(BOTH_PAGES & " + " & CLIENT, PrintItem(Ui(Function() Form.mnuPrtDefSet)))
             ShowTab(4)
             Assert.Equal(BOTH_PAGES, PrintItem(Ui(Function() Form.mnuPrintThisPage)))
             Assert.Equal(COVER, PrintItem(Ui(Function() Form.mnuPrtCoverPage)))
@@ -302,7 +304,9 @@ Public Class WorksheetPrintTests
                End Sub)
             Dim jobs = Printed(Sub() Ui(Sub() Form.mnuPrtPage1.PerformClick()))
             Assert.Equal("Printer: Lab Printer", jobs.Single()(0))
-            ' The device's default printer is put back after the job.
+            ' The device's default printer is put back after the job, a worksheet's too.
+            Assert.Equal(sDefault, MOPrinter.PrinterDevice.DefaultPrinter)
+            Assert.Equal("Printer: Lab Printer", Printed(Sub() Ui(Sub() Form.mnuPrtWorksheet(0).PerformClick())).Single()(0))
             Assert.Equal(sDefault, MOPrinter.PrinterDevice.DefaultPrinter)
             Ui(Sub() Form.mnuPrinterSetup.PerformClick())
             dlg = OpenForm(Of frmPRINTERSETUP)()
