@@ -14,7 +14,7 @@ Friend Class frmCSTSettings
     End Sub
 	
     Private Sub cmdSave_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdSave.Click
-        On Error GoTo error_Renamed
+        On Error GoTo ErrorHandler
         Dim DataDisplayName As String, x As Object
         Dim alogin As String, apwd As String
         Dim rData(,) As String
@@ -147,7 +147,7 @@ Friend Class frmCSTSettings
             MsgBox("Both a username and password are required.", MsgBoxStyle.Information, "Invalid entry")
         End If
         Exit Sub
-error_Renamed:
+ErrorHandler:
         MsgBox("Unable to validate the login. " & Err.Description, MsgBoxStyle.Exclamation, "Validate")
     End Sub
 	
@@ -162,7 +162,7 @@ error_Renamed:
 	End Sub
 	
 	Private Sub frmCSTSettings_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
-		On Error GoTo error_Renamed
+		On Error GoTo ErrorHandler
         Dim rstr As String
 
         Me.Check1.CheckState = System.Windows.Forms.CheckState.Unchecked
@@ -177,23 +177,15 @@ error_Renamed:
         Me.Tag = 0
 
         Exit Sub
-error_Renamed:
+ErrorHandler:
 
 	End Sub
 	
 	Private Sub Image2_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Image2.MouseDown
-		Dim Button As Short = eventArgs.Button \ &H100000
-		Dim Shift As Short = System.Windows.Forms.Control.ModifierKeys \ &H10000
-		Dim X As Single = VB6.PixelsToTwipsX(eventArgs.X)
-		Dim Y As Single = VB6.PixelsToTwipsY(eventArgs.Y)
 		txtPass.PasswordChar = Chr(0)
 	End Sub
 	
 	Private Sub Image2_MouseUp(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Image2.MouseUp
-		Dim Button As Short = eventArgs.Button \ &H100000
-		Dim Shift As Short = System.Windows.Forms.Control.ModifierKeys \ &H10000
-		Dim X As Single = VB6.PixelsToTwipsX(eventArgs.X)
-		Dim Y As Single = VB6.PixelsToTwipsY(eventArgs.Y)
 
 		txtPass.PasswordChar = "*"c
 	End Sub
@@ -203,10 +195,10 @@ error_Renamed:
     End Sub
 
     Private Sub Label4_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Label4.Click
-        On Error GoTo error_Renamed
+        On Error GoTo ErrorHandler
         frmCSTHelp.ShowDialog()
         Exit Sub
-error_Renamed:
+ErrorHandler:
 
     End Sub
 
@@ -221,9 +213,7 @@ error_Renamed:
     End Sub
 
     Private Sub txtPass_KeyUp(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs) Handles txtPass.KeyUp
-        Dim KeyCode As Short = eventArgs.KeyCode
-        Dim Shift As Short = eventArgs.KeyData \ &H10000
-        If KeyCode = 13 Then
+        If eventArgs.KeyCode = Keys.Return Then
             Call cmdSave_Click(cmdSave, New System.EventArgs())
         End If
     End Sub

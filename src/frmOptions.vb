@@ -82,7 +82,6 @@ Partial Friend Class frmOptions
         'version date name etc****************************************************
         Dim FullVerName As String    ' container for Version
         Dim RoundVerName As String
-        Dim response As Short        ' Container for response from message protocol
         Dim VersionArea As String = ""   'container for version area(OK Department, etc)
 
         RoundVerName = Get_sVersion()
@@ -129,15 +128,12 @@ Partial Friend Class frmOptions
         ' make sure the window is fully displayed by comparing it
         ' with the screen size and maximize it if necessary
         If VB6.PixelsToTwipsX(System.Windows.Forms.Screen.PrimaryScreen.Bounds.Width) < VB6.PixelsToTwipsX((Me.Width)) Or VB6.PixelsToTwipsY(System.Windows.Forms.Screen.PrimaryScreen.Bounds.Height) < VB6.PixelsToTwipsY((Me.Height)) Then
-            response = MsgBox("Screen width or height is less than window. Resetting the display.",, "maxing it out")
-            ' 2 is FormWindowState.Maximized.
-            Me.WindowState = 2
+            MsgBox("Screen width or height is less than window. Resetting the display.",, "maxing it out")
+            Me.WindowState = FormWindowState.Maximized
         End If
 
-        Dim app_path As String = GetAppPath()
-        ' No separator is added, so app_path must already end with one.
-        Dim str As String = app_path & RoundVerName & "w.chm"
-        Me.HelpProvider1.HelpNamespace = str
+        ' No separator is added, so GetAppPath's result must already end with one.
+        Me.HelpProvider1.HelpNamespace = GetAppPath() & RoundVerName & "w.chm"
 
         frmOptions_Resize(Me, New System.EventArgs())
 
@@ -222,9 +218,8 @@ Partial Friend Class frmOptions
 
         Dim response = MsgBox("The program will close if you continue. Continue?", MsgBoxStyle.YesNo + MsgBoxStyle.Question, "Continue?")
 
-        ' 6 is vbYes.
-        If response = 6 Then ' reset display
-            Dim ver As String = CStr(Get_sVersion())
+        If response = MsgBoxResult.Yes Then ' reset display
+            Dim ver As String = Get_sVersion()
             ' DeleteSetting raises an error when a key is missing. Resume Next lets the remaining
             ' keys still be deleted.
             On Error Resume Next
@@ -243,8 +238,8 @@ Partial Friend Class frmOptions
     End Sub
 
     Private Sub CheckBox1_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBox1.CheckedChanged
-        ' CheckState 0 is Unchecked, so this branch runs when the user clears the box.
-        If CheckBox1.CheckState = 0 Then ' turning off display resizer
+        ' This branch runs when the user clears the box.
+        If CheckBox1.CheckState = CheckState.Unchecked Then ' turning off display resizer
             Dim intAnswer = MsgBox("Are you CERTAIN you want to turn off resizing?", vbQuestion + vbYesNo, "Resizer")
             If intAnswer = vbYes Then
                 ' The stored flag is inverted: ResizerSet 1 means the resizer is off, 0 means it

@@ -13,35 +13,28 @@ Friend Class frmPageSetup
 
     '32972    Write the page header and footer fields to the def file.
     Private Sub bOK_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles bOK.Click
-        Dim FieldType As String = "CUSTODIAL"
         ' Index 1 holds Dad's texts under the DK keys and index 2 holds Mom's under the MK keys.
         ' This mapping must match the Load handler.
-        If GetSpecificField(FieldType) = "S" Then
-            FieldType = "FOOTERTEXTDK"
+        If GetSpecificField("CUSTODIAL") = "S" Then
             With PageFooter.Item(1)
-                SetValInDefName(FieldType, .Text)
+                SetValInDefName("FOOTERTEXTDK", .Text)
             End With
-            FieldType = "HEADERTEXTDK"
             With PageHeader.Item(1)
-                SetValInDefName(FieldType, .Text)
+                SetValInDefName("HEADERTEXTDK", .Text)
             End With
-            FieldType = "FOOTERTEXTMK"
             With PageFooter.Item(2)
-                SetValInDefName(FieldType, .Text)
+                SetValInDefName("FOOTERTEXTMK", .Text)
             End With
-            FieldType = "HEADERTEXTMK"
             With PageHeader.Item(2)
-                SetValInDefName(FieldType, .Text)
+                SetValInDefName("HEADERTEXTMK", .Text)
             End With
         Else
             ' The index 0 boxes are used only outside custodial mode.
-            FieldType = "FOOTERTEXT"
             With PageFooter.Item(0)
-                SetValInDefName(FieldType, .Text)
+                SetValInDefName("FOOTERTEXT", .Text)
             End With
-            FieldType = "HEADERTEXT"
             With PageHeader.Item(0)
-                SetValInDefName(FieldType, .Text)
+                SetValInDefName("HEADERTEXT", .Text)
             End With
         End If
         Me.Close()
@@ -67,22 +60,17 @@ Friend Class frmPageSetup
     End Sub
 
     Private Sub frmPageSetup_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
-        Dim s As String = "CUSTODIAL"
-        If GetSpecificField(s) = "S" Then '''''ADDED 2/20/25
+        If GetSpecificField("CUSTODIAL") = "S" Then '''''ADDED 2/20/25
             Option1.Item(1).Visible = True
             Option1.Item(2).Visible = True
             PageHeader.Item(2).Visible = False
             PageHeader.Item(1).Visible = False
             PageFooter.Item(2).Visible = False
             PageFooter.Item(1).Visible = False
-            s = "HEADERTEXTMK"
-            PageHeader.Item(2).Text = GetSpecificField(s)
-            s = "HEADERTEXTDK"
-            PageHeader.Item(1).Text = GetSpecificField(s)
-            s = "FOOTERTEXTMK"
-            PageFooter.Item(2).Text = GetSpecificField(s)
-            s = "FOOTERTEXTDK"
-            PageFooter.Item(1).Text = GetSpecificField(s)
+            PageHeader.Item(2).Text = GetSpecificField("HEADERTEXTMK")
+            PageHeader.Item(1).Text = GetSpecificField("HEADERTEXTDK")
+            PageFooter.Item(2).Text = GetSpecificField("FOOTERTEXTMK")
+            PageFooter.Item(1).Text = GetSpecificField("FOOTERTEXTDK")
             cmdApplyToAll.Visible = True
             ' All parent boxes are hidden above, so this call is what shows Mom's pair and colours
             ' her option. It relies on Mom being index 2 and checked at start, since the handler
@@ -97,10 +85,8 @@ Friend Class frmPageSetup
             PageFooter.Item(0).Visible = True
             PageFooter.Item(2).Visible = False
             PageFooter.Item(1).Visible = False
-            s = "HEADERTEXT"
-            PageHeader.Item(0).Text = GetSpecificField(s)
-            s = "FOOTERTEXT"
-            PageFooter.Item(0).Text = GetSpecificField(s)
+            PageHeader.Item(0).Text = GetSpecificField("HEADERTEXT")
+            PageFooter.Item(0).Text = GetSpecificField("FOOTERTEXT")
             cmdApplyToAll.Visible = False
         End If
     End Sub
@@ -110,12 +96,12 @@ Friend Class frmPageSetup
         ' late-bound Checked call needs Option Strict Off.
         If eventSender.Checked Then
             Dim Index As Short = Option1.GetIndex(eventSender)
-            Dim SwitchMK As Boolean = False, SwitchMom As Boolean = False, SwitchDad As Boolean = False
+            Dim SwitchDad As Boolean = False, SwitchMom As Boolean = False
             Select Case Index
                 Case 1
                     Me.Option1.Item(1).ForeColor = System.Drawing.ColorTranslator.FromOle(OPRED)
                     Me.Option1.Item(2).ForeColor = System.Drawing.ColorTranslator.FromOle(OPBLACK)
-                    SwitchMK = True
+                    SwitchDad = True
                 Case 2
                     Me.Option1.Item(1).ForeColor = System.Drawing.ColorTranslator.FromOle(OPBLACK)
                     Me.Option1.Item(2).ForeColor = System.Drawing.ColorTranslator.FromOle(OPRED)
@@ -124,9 +110,9 @@ Friend Class frmPageSetup
             ' Only one parent's pair is shown at a time, because both pairs sit at the same
             ' location.
             PageHeader.Item(2).Visible = SwitchMom
-            PageHeader.Item(1).Visible = SwitchMK
+            PageHeader.Item(1).Visible = SwitchDad
             PageFooter.Item(2).Visible = SwitchMom
-            PageFooter.Item(1).Visible = SwitchMK
+            PageFooter.Item(1).Visible = SwitchDad
         End If
     End Sub
 
