@@ -16,7 +16,7 @@ Module CSC_GLOBALS
     Public glGenLogFile As Boolean
     Public gRepaintOff As Boolean
     ' Set by savefile when the user cancels the save dialog.
-    Public gbTemp As Boolean
+    Public gbSaveCancelled As Boolean
     Public gcurrent_row As Integer
     Public gcurrent_col As Integer
     Public gbAUTOSAVE As Boolean

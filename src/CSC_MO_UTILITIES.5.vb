@@ -112,7 +112,7 @@ Partial Module CSC_MO_UTILITIES
                 ' ArgumentOutOfRangeException. sFAppDE is text here and is converted for the
                 ' compare under Option Strict Off.
                 If FrmMainWin99.CHILD1APPDE.Items.Count < 4 And sFAppDE = 3 Then
-                    SetDiabledListContents(FrmMainWin99.CHILD2APPDE.Enabled, (FrmMainWin99.CHILD1APPDE))
+                    SetDisabledListContents(FrmMainWin99.CHILD2APPDE.Enabled, (FrmMainWin99.CHILD1APPDE))
                 End If
                 FrmMainWin99.CHILD1APPDE.SelectedIndex = CInt(sFAppDE)
                 FrmMainWin99.CHILD1DAYCAREMOMAMT.Text = sFDayCareMom
@@ -128,7 +128,7 @@ Partial Module CSC_MO_UTILITIES
                 writeLogItem("     calling add_removechild2fromspread", False)
                 FrmMainWin99.CHILD2CUSTODIAN.SelectedIndex = CInt(sFcustodian)
                 If FrmMainWin99.CHILD2APPDE.Items.Count < 4 And sFAppDE = 3 Then
-                    SetDiabledListContents(FrmMainWin99.CHILD3APPDE.Enabled, (FrmMainWin99.CHILD2APPDE))
+                    SetDisabledListContents(FrmMainWin99.CHILD3APPDE.Enabled, (FrmMainWin99.CHILD2APPDE))
                 End If
                 FrmMainWin99.CHILD2APPDE.SelectedIndex = CInt(sFAppDE)
                 FrmMainWin99.CHILD2DAYCAREMOMAMT.Text = sFDayCareMom
@@ -141,7 +141,7 @@ Partial Module CSC_MO_UTILITIES
                 writeLogItem("     calling add_removechild3fromspread", False)
                 FrmMainWin99.CHILD3CUSTODIAN.SelectedIndex = CInt(sFcustodian)
                 If FrmMainWin99.CHILD3APPDE.Items.Count < 4 And sFAppDE = 3 Then
-                    SetDiabledListContents(FrmMainWin99.CHILD4APPDE.Enabled, (FrmMainWin99.CHILD3APPDE))
+                    SetDisabledListContents(FrmMainWin99.CHILD4APPDE.Enabled, (FrmMainWin99.CHILD3APPDE))
                 End If
                 FrmMainWin99.CHILD3APPDE.SelectedIndex = CInt(sFAppDE)
                 FrmMainWin99.CHILD3DAYCAREMOMAMT.Text = sFDayCareMom
@@ -154,7 +154,7 @@ Partial Module CSC_MO_UTILITIES
                 writeLogItem("     calling add_removechild4fromspread", False)
                 FrmMainWin99.CHILD4CUSTODIAN.SelectedIndex = CInt(sFcustodian)
                 If FrmMainWin99.CHILD4APPDE.Items.Count < 4 And sFAppDE = 3 Then
-                    SetDiabledListContents(FrmMainWin99.CHILD5APPDE.Enabled, (FrmMainWin99.CHILD4APPDE))
+                    SetDisabledListContents(FrmMainWin99.CHILD5APPDE.Enabled, (FrmMainWin99.CHILD4APPDE))
                 End If
                 FrmMainWin99.CHILD4APPDE.SelectedIndex = CInt(sFAppDE)
                 FrmMainWin99.CHILD4DAYCAREMOMAMT.Text = sFDayCareMom
@@ -166,7 +166,7 @@ Partial Module CSC_MO_UTILITIES
                 FrmMainWin99.CHILDNAME(5).Text = sFname
                 FrmMainWin99.CHILD5CUSTODIAN.SelectedIndex = CInt(sFcustodian)
                 If FrmMainWin99.CHILD5APPDE.Items.Count < 4 And sFAppDE = 3 Then
-                    SetDiabledListContents(FrmMainWin99.CHILD6APPDE.Enabled, (FrmMainWin99.CHILD5APPDE))
+                    SetDisabledListContents(FrmMainWin99.CHILD6APPDE.Enabled, (FrmMainWin99.CHILD5APPDE))
                 End If
                 FrmMainWin99.CHILD5APPDE.SelectedIndex = CInt(sFAppDE)
                 writeLogItem("     calling add_removechild5fromspread", False)
@@ -180,7 +180,7 @@ Partial Module CSC_MO_UTILITIES
                 writeLogItem("     calling add_removechild6fromspread", False)
                 ' Slot 6 has no slot after it, so a short list is given its "N/A" entry.
                 If FrmMainWin99.CHILD6APPDE.Items.Count < 4 And sFAppDE = 3 Then
-                    SetDiabledListContents(False, (FrmMainWin99.CHILD6APPDE))
+                    SetDisabledListContents(False, (FrmMainWin99.CHILD6APPDE))
                 End If
                 FrmMainWin99.CHILD6APPDE.SelectedIndex = CInt(sFAppDE)
                 FrmMainWin99.CHILD6CUSTODIAN.SelectedIndex = CInt(sFcustodian)

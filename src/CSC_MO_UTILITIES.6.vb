@@ -11,7 +11,7 @@ Partial Module CSC_MO_UTILITIES
                 Case 1
                     If bDisabVisible = False Then
                         ' Index 3 is the fourth entry. That is the "N/A" added by
-                        ' SetDiabledListContents or the blank added by SetMOBlankOptionOnCSCTab.
+                        ' SetDisabledListContents or the blank added by SetMOBlankOptionOnCSCTab.
                         ' It is selected before the list is disabled, so a disabled list never
                         ' shows a real choice.
                         FrmMainWin99.CHILD1APPDE.SelectedIndex = 3
@@ -51,7 +51,7 @@ ErrHandle:
 
 	End Sub
 	
-	Public Sub SetDiabledListContents(ByVal bDisabVisible As Boolean, ByRef ChildAPPDElistbox As System.Windows.Forms.ComboBox)
+	Public Sub SetDisabledListContents(ByVal bDisabVisible As Boolean, ByRef ChildAPPDElistbox As System.Windows.Forms.ComboBox)
 
 		' These thresholds keep the list at three or four entries. The "N/A" entry is added only
 		' when it is missing, so repeated calls do not duplicate it.
@@ -386,7 +386,7 @@ ErrHandler:
 						System.Windows.Forms.Application.DoEvents()
 						' The list contents are adjusted first so that index 3 exists when
 						' SetDisabledFieldStatus selects it.
-						SetDiabledListContents(bDisableOn, conChildAppdeControl)
+						SetDisabledListContents(bDisableOn, conChildAppdeControl)
 						System.Windows.Forms.Application.DoEvents()
 						SetDisabledFieldStatus(CShort(nChildNum), bDisableOn)
 						System.Windows.Forms.Application.DoEvents()

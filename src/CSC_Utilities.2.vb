@@ -59,20 +59,20 @@ Partial Module CSC_Utilities
     End Sub
 
     ''' <summary>
-    ''' Writes the case to the current file (bResave) or to a file the user names. gbTemp is set
+    ''' Writes the case to the current file (bResave) or to a file the user names. gbSaveCancelled is set
     ''' when the user cancels.
     ''' </summary>
     Public Sub savefile(ByVal bResave As Boolean, ByVal n As Short)
         Dim sPath As String = GetSetting(Get_sVersion(), "FILELIST", "Currentfile", "")
         Dim hFile As Integer
-        gbTemp = False
+        gbSaveCancelled = False
         If Not bResave Or sPath = "" Then
             With FrmMainWin99.SaveFileDialog1
                 .Filter = CASE_FILTER
                 .DefaultExt = "MO8"
                 .FileName = IO.Path.GetFileName(sPath)
                 If .ShowDialog(FrmMainWin99) <> DialogResult.OK Then
-                    gbTemp = True
+                    gbSaveCancelled = True
                     Exit Sub
                 End If
                 sPath = .FileName
@@ -144,7 +144,7 @@ Partial Module CSC_Utilities
             Select Case MsgBox("Do you want to save your changes?", MsgBoxStyle.YesNoCancel + MsgBoxStyle.Question, Get_sFullVersionName("") & "-File Modified")
                 Case MsgBoxResult.Yes
                     savefile(GetSetting(Get_sVersion(), "FILELIST", "Currentfile", "") <> "", 0)
-                    If gbTemp Then
+                    If gbSaveCancelled Then
                         iRet = 2
                         Exit Sub
                     End If

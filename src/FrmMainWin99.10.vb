@@ -138,7 +138,7 @@ Partial Friend Class FrmMainWin99
 				x = MsgBox("Current data must be saved first before viewing case notes." & Chr(13) & "Do you want to save the current data?", MsgBoxStyle.Question + MsgBoxStyle.YesNo, "Save data first?")
 				If x = MsgBoxResult.Yes Then
 					savefile(False, 0)
-					If Not gbTemp Then F1Book1.Modified = False
+					If Not gbSaveCancelled Then F1Book1.Modified = False
 					' The setting is read again so the name picked during the save is used. If it
 					' is still empty, the step above fails into the error handler.
 					strfileName = GetSetting(Get_sVersion, "FILELIST", "Currentfile", "")
@@ -208,8 +208,8 @@ ErrorHandler:
 				Select Case y
 					Case MsgBoxResult.Yes
 						mnuFileSave_Click(mnuFileSave, New System.EventArgs())
-						' When the save leaves gbTemp set, the update check is skipped.
-						If gbTemp = True Then GoTo ResetCursor
+						' When the save leaves gbSaveCancelled set, the update check is skipped.
+						If gbSaveCancelled = True Then GoTo ResetCursor
 					Case MsgBoxResult.No
 						'DO NOTHING
 					Case MsgBoxResult.Cancel
@@ -607,9 +607,9 @@ ResetCursor:
 						FyiFile = True
 					End If
 					savefile((FyiFile), 0)
-					' When the save leaves gbTemp set, the open is abandoned and the book stays
+					' When the save leaves gbSaveCancelled set, the open is abandoned and the book stays
 					' marked as modified.
-					If gbTemp Then
+					If gbSaveCancelled Then
 						Exit Sub
 					Else
 						F1Book1.Modified = False

@@ -30,8 +30,8 @@ Partial Friend Class FrmMainWin99
         Call savefile(newfile, 0)
 
         ' Clearing Modified here stops mnuNewFile from offering to save the same changes again.
-        ' A cancelled save (gbTemp) leaves the changes marked.
-        If Not gbTemp Then F1Book1.Modified = False
+        ' A cancelled save (gbSaveCancelled) leaves the changes marked.
+        If Not gbSaveCancelled Then F1Book1.Modified = False
     End Sub
 
     Public Sub mnuFilePrintPreview_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuFilePrintPreview.Click
@@ -105,10 +105,10 @@ cmdViewKeyPreview_Err:
 
                     Call savefile(newfile, 0)
 
-                    ' When gbTemp is True the method leaves before clearing Modified and before
+                    ' When gbSaveCancelled is True the method leaves before clearing Modified and before
                     ' loading the default file, so the current case stays open and still counts as
                     ' changed.
-                    If gbTemp = True Then Exit Sub
+                    If gbSaveCancelled = True Then Exit Sub
 
                     F1Book1.Modified = False
 
@@ -451,7 +451,7 @@ cmdViewkeyPrintWK_Err:
     Public Sub mnuSaveAs_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuSaveAs.Click
         Call savefile(False, 0)
 
-        If Not gbTemp Then F1Book1.Modified = False
+        If Not gbSaveCancelled Then F1Book1.Modified = False
     End Sub
 
     Public Sub mnuUpdate_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuUpdate.Click

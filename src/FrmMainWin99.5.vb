@@ -375,7 +375,7 @@ Partial Friend Class FrmMainWin99
 						System.Windows.Forms.Application.DoEvents()
 						' The list contents are rebuilt only on the dated path. An empty entry
 						' below refreshes the field status but leaves the list as it is.
-						CSC_MO_UTILITIES.SetDiabledListContents(disableStatus, CHILD1APPDE)
+						CSC_MO_UTILITIES.SetDisabledListContents(disableStatus, CHILD1APPDE)
 						System.Windows.Forms.Application.DoEvents()
 						CSC_MO_UTILITIES.SetDisabledFieldStatus(1, disableStatus)
 						System.Windows.Forms.Application.DoEvents()

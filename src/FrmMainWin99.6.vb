@@ -358,7 +358,7 @@ Partial Friend Class FrmMainWin99
                         ' the list contents, then the field status.
                         DisabledFlag = getDisableStatus(2)
                         System.Windows.Forms.Application.DoEvents()
-                        SetDiabledListContents(DisabledFlag, CHILD2APPDE)
+                        SetDisabledListContents(DisabledFlag, CHILD2APPDE)
                         System.Windows.Forms.Application.DoEvents()
                         SetDisabledFieldStatus(2, DisabledFlag)
                         System.Windows.Forms.Application.DoEvents()
@@ -412,7 +412,7 @@ Partial Friend Class FrmMainWin99
                         System.Windows.Forms.Application.DoEvents()
                         DisabledFlag = getDisableStatus(2)
                         System.Windows.Forms.Application.DoEvents()
-                        SetDiabledListContents(DisabledFlag, CHILD2APPDE)
+                        SetDisabledListContents(DisabledFlag, CHILD2APPDE)
                         System.Windows.Forms.Application.DoEvents()
                         SetDisabledFieldStatus(2, DisabledFlag)
                         System.Windows.Forms.Application.DoEvents()

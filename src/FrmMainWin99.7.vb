@@ -34,7 +34,7 @@ Partial Friend Class FrmMainWin99
                         Dim iDisableStatus As Object = getDisableStatus(3)
                         Application.DoEvents()
 
-                        SetDiabledListContents(iDisableStatus, CHILD3APPDE)
+                        SetDisabledListContents(iDisableStatus, CHILD3APPDE)
                         Application.DoEvents()
 
                         SetDisabledFieldStatus(3, iDisableStatus)
@@ -97,7 +97,7 @@ Partial Friend Class FrmMainWin99
                         Dim iDisableStatus As Object = getDisableStatus(3)
                         Application.DoEvents()
 
-                        SetDiabledListContents(iDisableStatus, CHILD3APPDE)
+                        SetDisabledListContents(iDisableStatus, CHILD3APPDE)
                         Application.DoEvents()
 
                         SetDisabledFieldStatus(3, iDisableStatus)
@@ -180,7 +180,7 @@ Partial Friend Class FrmMainWin99
                         Dim iDisableStatus As Object = getDisableStatus(4)
                         Application.DoEvents()
 
-                        SetDiabledListContents(iDisableStatus, CHILD4APPDE)
+                        SetDisabledListContents(iDisableStatus, CHILD4APPDE)
                         Application.DoEvents()
 
                         SetDisabledFieldStatus(4, iDisableStatus)
@@ -229,7 +229,7 @@ Partial Friend Class FrmMainWin99
                         Dim iDisableStatus As Object = getDisableStatus(4)
                         Application.DoEvents()
 
-                        SetDiabledListContents(iDisableStatus, CHILD4APPDE)
+                        SetDisabledListContents(iDisableStatus, CHILD4APPDE)
                         Application.DoEvents()
 
                         SetDisabledFieldStatus(4, iDisableStatus)
@@ -298,7 +298,7 @@ Partial Friend Class FrmMainWin99
                         Dim iDisableStatus As Object = getDisableStatus(5)
                         Application.DoEvents()
 
-                        SetDiabledListContents(iDisableStatus, CHILD5APPDE)
+                        SetDisabledListContents(iDisableStatus, CHILD5APPDE)
                         Application.DoEvents()
 
                         SetDisabledFieldStatus(5, iDisableStatus)
@@ -350,7 +350,7 @@ Partial Friend Class FrmMainWin99
                         Dim iDisableStatus As Object = getDisableStatus(5)
                         Application.DoEvents()
 
-                        SetDiabledListContents(iDisableStatus, CHILD5APPDE)
+                        SetDisabledListContents(iDisableStatus, CHILD5APPDE)
                         Application.DoEvents()
 
                         SetDisabledFieldStatus(5, iDisableStatus)

@@ -53,7 +53,7 @@ Partial Friend Class FrmMainWin99
 					' whether focus moves to CHILD1APPDE.
 					ctlIgnore = getDisableStatus(1)
 					System.Windows.Forms.Application.DoEvents()
-					SetDiabledListContents((ctlIgnore), CHILD1APPDE)
+					SetDisabledListContents((ctlIgnore), CHILD1APPDE)
 					System.Windows.Forms.Application.DoEvents()
 					SetDisabledFieldStatus(1, ctlIgnore)
 					System.Windows.Forms.Application.DoEvents()

@@ -23,7 +23,7 @@ Partial Friend Class FrmMainWin99
 						System.Windows.Forms.Application.DoEvents()
 						Dim CHILDDisableStatus As Object = CSC_MO_UTILITIES.getDisableStatus(6)
 						System.Windows.Forms.Application.DoEvents()
-						Call CSC_MO_UTILITIES.SetDiabledListContents(CBool(CHILDDisableStatus), CHILD6APPDE)
+						Call CSC_MO_UTILITIES.SetDisabledListContents(CBool(CHILDDisableStatus), CHILD6APPDE)
 						System.Windows.Forms.Application.DoEvents()
 						Call CSC_MO_UTILITIES.SetDisabledFieldStatus(6, CBool(CHILDDisableStatus))
 						System.Windows.Forms.Application.DoEvents()
@@ -45,7 +45,7 @@ Partial Friend Class FrmMainWin99
 				End If
 			Else
 				' When the date is cleared, an empty value is written and the field status is
-				' refreshed, but SetDiabledListContents is not called, so the list keeps its
+				' refreshed, but SetDisabledListContents is not called, so the list keeps its
 				' current contents.
 				CSC_Utilities.ResetFieldInF1Book(CHILD6BIRTHDATE.Name, CStr(""), True)
 				Dim CHILDDisableStatus As Object = CSC_MO_UTILITIES.getDisableStatus(6)
@@ -78,7 +78,7 @@ Partial Friend Class FrmMainWin99
 						System.Windows.Forms.Application.DoEvents()
 						Dim CHILDDisableStatus As Object = CSC_MO_UTILITIES.getDisableStatus(6)
 						System.Windows.Forms.Application.DoEvents()
-						Call CSC_MO_UTILITIES.SetDiabledListContents(CBool(CHILDDisableStatus), CHILD6APPDE)
+						Call CSC_MO_UTILITIES.SetDisabledListContents(CBool(CHILDDisableStatus), CHILD6APPDE)
 						System.Windows.Forms.Application.DoEvents()
 						Call CSC_MO_UTILITIES.SetDisabledFieldStatus(6, CBool(CHILDDisableStatus))
 						System.Windows.Forms.Application.DoEvents()

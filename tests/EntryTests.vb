@@ -149,16 +149,16 @@ Public Class EntryTests
         Prog.Start(bLicensed:=True)
         Try
             Dim items = Function(box As ComboBox) Ui(Function() box.Items.Cast(Of Object)().Select(Function(o) CStr(o)).ToArray())
-            Ui(Sub() CSC_MO_UTILITIES.SetDiabledListContents(False, Form.CHILD5APPDE))
+            Ui(Sub() CSC_MO_UTILITIES.SetDisabledListContents(False, Form.CHILD5APPDE))
             Assert.Equal("N/A", items(Form.CHILD5APPDE).Last())
-            Ui(Sub() CSC_MO_UTILITIES.SetDiabledListContents(True, Form.CHILD6APPDE))
+            Ui(Sub() CSC_MO_UTILITIES.SetDisabledListContents(True, Form.CHILD6APPDE))
             Assert.Equal(3, items(Form.CHILD6APPDE).Length)
             Ui(Sub()
                    Form.CHILD5APPDE.SelectedIndex = 3
                    CSC_MO_UTILITIES.movechild(5, 6)
                End Sub)
             Assert.Equal(3, Ui(Function() Form.CHILD6APPDE.SelectedIndex))
-            Ui(Sub() CSC_MO_UTILITIES.SetDiabledListContents(True, Form.CHILD5APPDE))
+            Ui(Sub() CSC_MO_UTILITIES.SetDisabledListContents(True, Form.CHILD5APPDE))
             Assert.DoesNotContain("N/A", items(Form.CHILD5APPDE))
             Assert.True(Ui(Function() Form.CHILD5APPDE.Enabled))
         Finally
