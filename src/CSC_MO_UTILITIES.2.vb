@@ -63,9 +63,6 @@ Partial Module CSC_MO_UTILITIES
         On Error GoTo ErrorHandler
         Dim sTextString As String
         Dim sSection As String    'section in .ini file to write to or read from
-        Dim sKey As String    ' key with that section
-        Dim sINIfile As String    'name of .ini file
-        Dim sDefault As String    'default value
         '*********************************************************************************************************
         Dim iResp As Object
 
@@ -299,7 +296,7 @@ SetVisChildRowsError:
             .MAINTDAD.TabStop = True
             .OTHERMAINTMOM.TabStop = True
             .OTHERMAINTDAD.TabStop = True
-            setContengentIncomeAdjustmentsTabs()
+            setContingentIncomeAdjustmentsTabs()
             .bNextPage4.TabStop = True
         End With
 
@@ -313,39 +310,27 @@ SetVisChildRowsError:
     End Sub
     Public Sub SetMOChildErrorFocus(ByVal iInvalidChild As Short, ByVal iLeftMostFieldError As Short)
 
-        Dim j As Short
-        Dim iRowVisibility_Num As Short
-        Dim bCustodial As Boolean
-        Dim bDayCare As Boolean
-        Dim bAppliesDE As Boolean
-        Dim bChildName As Boolean
-        Dim bChildBirthDate As Boolean
-
     End Sub
     Public Sub SetMoSplitcustodyLabelVisibility()
 
-        Dim svalue As Object
-        svalue = GetSpecificField("CUSTODIAL")
 
         ' Label33 is shown only for split custody ("S" or "s" under Option Compare Text).
-        If svalue = "S" Then
+        If GetSpecificField("CUSTODIAL") = "S" Then
             FrmMainWin99.Label33.Visible = True
         Else
             FrmMainWin99.Label33.Visible = False
         End If
     End Sub
 
-    Public Sub setContengentIncomeAdjustmentsTabs()
+    Public Sub setContingentIncomeAdjustmentsTabs()
         Dim sValue As Object
-        Dim blnAdjustCohabit As Boolean
         sValue = GetSpecificField("CUSTODIAL")
 
         With FrmMainWin99
             ' Option Compare Text makes these comparisons case-insensitive, so "m" and "M" both
             ' pick the single-custodian tab set. Any value other than M, F or S sets no tab stops
             ' at all.
-            blnAdjustCohabit = sValue = "M" OrElse sValue = "F"
-            If blnAdjustCohabit Then
+            If sValue = "M" OrElse sValue = "F" Then
                 .OVERNIGHTS.TabStop = True
                 .USEOPTIONALAMT.TabStop = True
                 .MOMMEDINS.TabStop = True
@@ -359,9 +344,8 @@ SetVisChildRowsError:
             Else
                 ' Split custody uses the per-parent DK/MK field set instead of the single fields
                 ' above.
-                blnAdjustCohabit = sValue = "S"
 
-                If blnAdjustCohabit Then
+                If sValue = "S" Then
 
                     .MOMOVERNIGHTS.TabStop = True
                     .DADOVERNIGHTS.TabStop = True
@@ -391,10 +375,8 @@ SetVisChildRowsError:
 
     End Sub
     Public Sub SetChildCustodianVisibility()
-        Dim sCust As Object
 
-        sCust = GetSpecificField("CUSTODIAL")
-        If sCust = "S" Then
+        If GetSpecificField("CUSTODIAL") = "S" Then
             FrmMainWin99.Label36(0).Visible = True
             ' Select Case True takes the first matching row, checked from 6 down, so the highest
             ' visible name row decides how many custodian boxes show. If no name row is visible,

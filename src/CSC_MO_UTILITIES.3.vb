@@ -14,13 +14,12 @@ Partial Module CSC_MO_UTILITIES
 	''' hidden.
 	''' </summary>
 	Public Sub SetCohabitAdjustmentVisibility()
-		Dim tempX As Integer
-		Dim tempY As Integer
+		Dim dadColumnLeft As Integer
+		Dim momColumnLeft As Integer
 
-		' tempY holds the mom column's Left and tempX the dad column's, despite the names. Both
-		' are kept in twips and turned back into pixels when assigned.
-		tempY = VB6.PixelsToTwipsX(FrmMainWin99.MOMUSEOPTIONALAMT.Left)
-		tempX = VB6.PixelsToTwipsX(FrmMainWin99.DADUSEOPTIONALAMT.Left)
+		' Both column positions are kept in twips and turned back into pixels when assigned.
+		momColumnLeft = VB6.PixelsToTwipsX(FrmMainWin99.MOMUSEOPTIONALAMT.Left)
+		dadColumnLeft = VB6.PixelsToTwipsX(FrmMainWin99.DADUSEOPTIONALAMT.Left)
 
 		' Hidden first so the label shows only if at least one combo below is made visible.
 		FrmMainWin99.lblCohabit.Visible = False
@@ -34,9 +33,9 @@ Partial Module CSC_MO_UTILITIES
 
 
 				If GetSpecificField("DISPLAYMOMCOHABIT") = "Y" Then
-					' The mom combo is placed in the dad column (tempX), and the dad combo in the
-					' mom column (tempY).
-					FrmMainWin99.MOMCOHABIT.Left = VB6.TwipsToPixelsX(tempX)
+					' The mom combo is placed in the dad column, and the dad combo in the mom
+					' column.
+					FrmMainWin99.MOMCOHABIT.Left = VB6.TwipsToPixelsX(dadColumnLeft)
 					FrmMainWin99.lblCohabit.Visible = True
 					FrmMainWin99.MOMCOHABIT.Visible = True
 					' The handler is run directly with a Nothing sender so dependent fields update
@@ -51,7 +50,7 @@ Partial Module CSC_MO_UTILITIES
 				End If
 
 				If GetSpecificField("DISPLAYDADCOHABIT") = "Y" Then
-					FrmMainWin99.DADCOHABIT.Left = VB6.TwipsToPixelsX(tempY)
+					FrmMainWin99.DADCOHABIT.Left = VB6.TwipsToPixelsX(momColumnLeft)
 					FrmMainWin99.lblCohabit.Visible = True
 					FrmMainWin99.DADCOHABIT.Visible = True
 					FrmMainWin99.DADCOHABIT_SelectedIndexChanged(Nothing, New System.EventArgs())
@@ -67,7 +66,7 @@ Partial Module CSC_MO_UTILITIES
 				If GetSpecificField("DISPLAYCOHABIT") = "Y" Then
 					' With M custody the single combo goes in the dad column; with F it goes in
 					' the mom column.
-					FrmMainWin99.COHABIT.Left = VB6.TwipsToPixelsX(tempX)
+					FrmMainWin99.COHABIT.Left = VB6.TwipsToPixelsX(dadColumnLeft)
 					FrmMainWin99.lblCohabit.Visible = True
 					FrmMainWin99.COHABIT.Visible = True
 					FrmMainWin99.COHABIT.TabStop = True
@@ -82,7 +81,7 @@ Partial Module CSC_MO_UTILITIES
 				FrmMainWin99.DADCOHABIT.Visible = False
 
 				If GetSpecificField("DISPLAYCOHABIT") = "Y" Then
-					FrmMainWin99.COHABIT.Left = VB6.TwipsToPixelsX(tempY)
+					FrmMainWin99.COHABIT.Left = VB6.TwipsToPixelsX(momColumnLeft)
 					FrmMainWin99.lblCohabit.Visible = True
 					FrmMainWin99.COHABIT.Visible = True
 					FrmMainWin99.COHABIT.TabStop = True

@@ -18,8 +18,7 @@ Partial Module CSC_MO_UTILITIES
         Dim sLoadInfo As Object
         Dim sBOverdate As Object
         Dim SecretLastDate As Date
-        Dim BSrefrenceDLL As Object
-        Dim gs1stTimeMessage As Boolean
+        Dim bShowFirstTimeDialog As Boolean
         Dim sInstallType As Object
         Dim sPrintOverdate As Object
         Dim dExpires As Object
@@ -59,12 +58,12 @@ Partial Module CSC_MO_UTILITIES
             ' "99gt" is returned only when AtrnyName is absent. The first-time dialog therefore
             ' appears only when no attorney name was ever saved and NoOneTime is "1" or missing.
             If (GetSetting(acSetInfo, "Preferences", "AtrnyName", "99gt") = "99gt") Then
-                gs1stTimeMessage = True
+                bShowFirstTimeDialog = True
             Else
-                gs1stTimeMessage = False
+                bShowFirstTimeDialog = False
             End If
         Else
-            gs1stTimeMessage = False
+            bShowFirstTimeDialog = False
         End If
 
 
@@ -334,8 +333,7 @@ Partial Module CSC_MO_UTILITIES
         End If
 
         ' The help file name is the version string followed by "w.chm".
-        BSrefrenceDLL = sLoadInfo & acSetInfo & "w.chm"
-        FrmMainWin99.HelpProvider1.HelpNamespace = BSrefrenceDLL
+        FrmMainWin99.HelpProvider1.HelpNamespace = sLoadInfo & acSetInfo & "w.chm"
 
         'sets up defult printing
 
@@ -371,7 +369,7 @@ Partial Module CSC_MO_UTILITIES
             Call ResetFieldInF1Book("CITY", " ", False)
             Call ResetFieldInF1Book("PHONE", " ", False)
         Else
-            If gs1stTimeMessage Then
+            If bShowFirstTimeDialog Then
                 frmFirstTime.ShowDialog()
             End If
         End If
@@ -381,8 +379,6 @@ Partial Module CSC_MO_UTILITIES
             ' Time-based licences cannot be transferred, so the menu item is hidden.
             FrmMainWin99.mnuTransferLicense.Visible = False
         End If
-
-        Dim ControlNameInCursorFocus As String
 
         'Checks to see if there is a default printer.
         'If there is not a default printer, this function saves the registry and exits.

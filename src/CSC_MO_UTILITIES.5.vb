@@ -16,7 +16,6 @@ Partial Module CSC_MO_UTILITIES
         Dim sFBirth, sFname As String
         Dim sFcustodian, sFAppDE As String
         Dim sFDayCareMom, sFdayCareDad As String
-        Dim bTrash As Boolean
 
         writeLogItem("     starting movechild2,1", False)
         Select Case iFrom
@@ -117,10 +116,7 @@ Partial Module CSC_MO_UTILITIES
                 FrmMainWin99.CHILD1APPDE.SelectedIndex = CInt(sFAppDE)
                 FrmMainWin99.CHILD1DAYCAREMOMAMT.Text = sFDayCareMom
                 FrmMainWin99.CHILD1DAYCAREDADAMT.Text = sFdayCareDad
-                bTrash = True
-                ' The extra parentheses pass bTrash by value, so the callee cannot change it even
-                ' if its parameter is ByRef.
-                add_removeChild1FromSpread((bTrash))
+                add_removeChild1FromSpread(True)
             Case 2
                 writeLogItem("     to case 2", False)
                 FrmMainWin99.CHILD2BIRTHDATE.Text = sFBirth
@@ -209,11 +205,8 @@ Partial Module CSC_MO_UTILITIES
     ''' 1 name, 2 birth date, 3 disabled, 4 custodian.
     ''' </summary>
     Public Sub validateMOChildData(ByRef scurrentName As String, ByRef bIssueValidation As Boolean, ByRef iInvalidChild As Short, ByRef iLeftMostFieldError As Short, ByVal bShowWarning As Boolean)
-        Dim iReply As Object
         Dim sMOchildName As String
         Dim sMOchildDOB As String
-        Dim sMOchildCustodian As String
-        Dim sMOchildDisabled As String
         Dim bChildNameEntered As Boolean
         Dim bChildDOBEntered As Boolean
         Dim bChildCustodianEntered As Boolean
@@ -243,8 +236,6 @@ Partial Module CSC_MO_UTILITIES
             If FrmMainWin99.SSTab1.Tag = 1 Then
                 sMOchildName = Trim(FrmMainWin99.CHILDNAME(1).Text)
                 sMOchildDOB = Trim(FrmMainWin99.CHILD1BIRTHDATE.TextDisplayNoLiterals)
-                sMOchildCustodian = CStr(FrmMainWin99.CHILD1CUSTODIAN.SelectedIndex)
-                sMOchildDisabled = CStr(FrmMainWin99.CHILD1APPDE.SelectedIndex)
                 If sMOchildName = "" Then
                     bChildNameEntered = False
                 End If
@@ -267,8 +258,6 @@ Partial Module CSC_MO_UTILITIES
             ElseIf FrmMainWin99.SSTab1.Tag = 2 Then
                 sMOchildName = Trim(FrmMainWin99.CHILDNAME(2).Text)
                 sMOchildDOB = Trim(FrmMainWin99.CHILD2BIRTHDATE.TextDisplayNoLiterals)
-                sMOchildCustodian = CStr(FrmMainWin99.CHILD2CUSTODIAN.SelectedIndex)
-                sMOchildDisabled = CStr(FrmMainWin99.CHILD2APPDE.SelectedIndex)
                 If sMOchildName = "" Then
                     bChildNameEntered = False
                 End If
@@ -285,8 +274,6 @@ Partial Module CSC_MO_UTILITIES
             ElseIf FrmMainWin99.SSTab1.Tag = 3 Then
                 sMOchildName = Trim(FrmMainWin99.CHILDNAME(3).Text)
                 sMOchildDOB = Trim(FrmMainWin99.CHILD3BIRTHDATE.TextDisplayNoLiterals)
-                sMOchildCustodian = CStr(FrmMainWin99.CHILD3CUSTODIAN.SelectedIndex)
-                sMOchildDisabled = CStr(FrmMainWin99.CHILD3APPDE.SelectedIndex)
                 If sMOchildName = "" Then
                     bChildNameEntered = False
                 End If
@@ -303,8 +290,6 @@ Partial Module CSC_MO_UTILITIES
             ElseIf FrmMainWin99.SSTab1.Tag = 4 Then
                 sMOchildName = Trim(FrmMainWin99.CHILDNAME(4).Text)
                 sMOchildDOB = Trim(FrmMainWin99.CHILD4BIRTHDATE.TextDisplayNoLiterals)
-                sMOchildCustodian = CStr(FrmMainWin99.CHILD4CUSTODIAN.SelectedIndex)
-                sMOchildDisabled = CStr(FrmMainWin99.CHILD4APPDE.SelectedIndex)
                 If sMOchildName = "" Then
                     bChildNameEntered = False
                 End If
@@ -321,8 +306,6 @@ Partial Module CSC_MO_UTILITIES
             ElseIf FrmMainWin99.SSTab1.Tag = 5 Then
                 sMOchildName = Trim(FrmMainWin99.CHILDNAME(5).Text)
                 sMOchildDOB = Trim(FrmMainWin99.CHILD5BIRTHDATE.TextDisplayNoLiterals)
-                sMOchildCustodian = CStr(FrmMainWin99.CHILD5CUSTODIAN.SelectedIndex)
-                sMOchildDisabled = CStr(FrmMainWin99.CHILD5APPDE.SelectedIndex)
                 If sMOchildName = "" Then
                     bChildNameEntered = False
                 End If
@@ -339,8 +322,6 @@ Partial Module CSC_MO_UTILITIES
             ElseIf FrmMainWin99.SSTab1.Tag = 6 Then
                 sMOchildName = Trim(FrmMainWin99.CHILDNAME(6).Text)
                 sMOchildDOB = Trim(FrmMainWin99.CHILD6BIRTHDATE.TextDisplayNoLiterals)
-                sMOchildCustodian = CStr(FrmMainWin99.CHILD6CUSTODIAN.SelectedIndex)
-                sMOchildDisabled = CStr(FrmMainWin99.CHILD6APPDE.SelectedIndex)
                 If sMOchildName = "" Then
                     bChildNameEntered = False
                 End If
@@ -401,7 +382,7 @@ Partial Module CSC_MO_UTILITIES
             ' bIssueValidation is set whether or not the box is shown, so callers can check
             ' silently by passing bShowWarning False.
             If bShowWarning = True Then
-                iReply = MsgBox(sMOchildName, MsgBoxStyle.Exclamation, sProductVersion)
+                MsgBox(sMOchildName, MsgBoxStyle.Exclamation, sProductVersion)
             End If
             bIssueValidation = True
 
@@ -417,25 +398,24 @@ ErrHand:
     ''' F1 book and registry entries, so they carry over to the new version.
     ''' </summary>
     Public Sub SetPrefsFromOlderVersion(ByVal sCurrentVersion As String)
-        Dim iCntrlLoop As Integer
         ' Use this to set the new version preferences
         ' to options that were set in a prior version of the program.
         ' Use only when you need to keep user from re-setting all prefs
         ' when they upgrade to a newer version
 
-        Dim sSavedMultiplier As String
-        Dim scustodianWs As String
-        Dim sjurisdiction As String
-        Dim sSavePathAndFileName As String
-        Dim sSchedFSkipLine2 As String
-        Dim sSaveDirectory As String
-        Dim sSaveDirOne As String
-        Dim sSaveOtherPaymentsPayorFICSNumber As String
-        Dim sSaveOtherPaymentsPayeeFICSNumber As String
-        Dim sSaveTotalIncomeLine1IsTotal As String
-        Dim sSaveUseTotalsLines5and6ForChildExp As String
-        Dim sSaveUseTotalBasicObligationAndTotalTax As String
-        Dim sSaveDefaultForMinMaxCalcs As String
+        Dim sAddressLn2 As String
+        Dim sCityState As String
+        Dim sFirm As String
+        Dim sPhone As String
+        Dim sStAddress As String
+        Dim sPrintWks As String
+        Dim sPrintDetails As String
+        Dim sDefFileLocs As String
+        Dim sPrintCover As String
+        Dim sShowSplash As String
+        Dim sApplySettings As String
+        Dim sPrintOneFile As String
+        Dim sJurisTypePref As String
 
         Dim sCurrentYear As String
         Dim sCurrentMonth As String
@@ -455,17 +435,17 @@ ErrHand:
             sPrevMonth = "0" & sPrevMonth
         End If
 
-        Call getMOPrefs(sCurrentYear & sPrevMonth, sjurisdiction, sSchedFSkipLine2, sSavedMultiplier, scustodianWs, sSavePathAndFileName)
+        Call getMOPrefs(sCurrentYear & sPrevMonth, sFirm, sStAddress, sAddressLn2, sCityState, sPhone)
 
         ' For these reg settings, we want to make sure only select prefs are passed on to new version
-        Call getOtherMOPrefs(sCurrentYear & sPrevMonth, sSaveDirectory, sSaveDirOne, sSaveOtherPaymentsPayeeFICSNumber, sSaveOtherPaymentsPayorFICSNumber, sSaveTotalIncomeLine1IsTotal, sSaveUseTotalsLines5and6ForChildExp, sSaveUseTotalBasicObligationAndTotalTax)
+        Call getOtherMOPrefs(sCurrentYear & sPrevMonth, sPrintWks, sPrintDetails, sPrintCover, sDefFileLocs, sShowSplash, sApplySettings, sPrintOneFile)
 
 
-        Call SaveMOPrefToF1Book(sjurisdiction, sSchedFSkipLine2, sSavedMultiplier, scustodianWs, sSavePathAndFileName)
+        Call SaveMOPrefToF1Book(sFirm, sStAddress, sAddressLn2, sCityState, sPhone)
         ' Arguments in parentheses are passed by value, so the save routines cannot alter these
         ' locals.
-        Call SaveMOPrefToReg((sjurisdiction), (sSchedFSkipLine2), (sSavedMultiplier), (scustodianWs), (sSavePathAndFileName))
-        Call SavePrefToReg((sSaveDirectory), (sSaveDirOne), (sSaveOtherPaymentsPayeeFICSNumber), (sSaveOtherPaymentsPayorFICSNumber), (sSaveTotalIncomeLine1IsTotal), (sSaveUseTotalsLines5and6ForChildExp), (sSaveUseTotalBasicObligationAndTotalTax), (sSaveDefaultForMinMaxCalcs))
+        Call SaveMOPrefToReg((sFirm), (sStAddress), (sAddressLn2), (sCityState), (sPhone))
+        Call SavePrefToReg((sPrintWks), (sPrintDetails), (sPrintCover), (sDefFileLocs), (sShowSplash), (sApplySettings), (sPrintOneFile), (sJurisTypePref))
 
         Exit Sub
 

@@ -69,12 +69,10 @@ ErrHandle:
 	End Sub
 	
 	Public Function getDisableStatus(ByVal iChildNum As Short) As Boolean
-		Dim sField As String
 		Dim sTemp As String
 			' For child 2 the field is "CH2ASKDE". Only an exact "0" returns True; an empty or any
 			' other value returns False.
-			sField = "CH" & CStr(iChildNum) & "ASKDE"
-			sTemp = GetSpecificField(sField)
+			sTemp = GetSpecificField("CH" & CStr(iChildNum) & "ASKDE")
 
 			If sTemp = "0" Then
 				getDisableStatus = True
@@ -207,8 +205,6 @@ ErrHandle:
 
         Dim sAppName As String = Get_sVersion()
 
-        Dim sCheckSetting As String
-        Dim sTempPath As String
         Dim sLocs As Object
         Dim sDefaultFileName As String
         Dim sDefaultFileNameOld As String
@@ -216,10 +212,9 @@ ErrHandle:
         Dim hDefaultFileNew As Object
         Dim iIndex As Object
         Dim sMR As Object
-        sCheckSetting = GetSetting(sAppName, "Preferences", "UpdateDefaultFile", "0")
         ' A value of "0" means no update is pending. It is also the default when the setting is
         ' absent.
-        If sCheckSetting = "0" Then
+        If GetSetting(sAppName, "Preferences", "UpdateDefaultFile", "0") = "0" Then
             writeLogItem("No Update required for Default File", False)
             GoTo endit
         End If
@@ -227,10 +222,9 @@ ErrHandle:
         'check file version and then update if required    
         On Error GoTo ErrHandler
 
-        sTempPath = "C:\program files\alvotra\Support\"
         ' The stored location is joined directly to the file names, so it must end with a
         ' backslash.
-        sLocs = GetSetting(sAppName, "Preferences", "Def_file_locs", sTempPath)
+        sLocs = GetSetting(sAppName, "Preferences", "Def_file_locs", "C:\program files\alvotra\Support\")
 
         sDefaultFileName = sLocs & "Default.Mo8"
         sDefaultFileNameOld = sLocs & "Default_old_v34.Mo8"

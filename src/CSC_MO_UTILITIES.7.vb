@@ -77,18 +77,15 @@ Partial Module CSC_MO_UTILITIES
         ' Any error while reading the fields reports that low-income limits do not apply.
         On Error GoTo Err_
 
-        Dim s As String
         LowIncomeLimitsApply = False
 
 
-        s = "CUSTODIAL"
         ' Option Compare Text makes this test case-insensitive, so "s" also selects the
         ' shared-custody path.
-        If GetSpecificField(s) = "S" Then
-            s = "LOWINCOMEAPPLIESMK"
+        If GetSpecificField("CUSTODIAL") = "S" Then
             ' In shared custody the limits apply when either parent's flag holds anything other
             ' than "0".
-            If (GetSpecificField(s) <> "0") Or
+            If (GetSpecificField("LOWINCOMEAPPLIESMK") <> "0") Or
          (GetSpecificField("LOWINCOMEAPPLIESDK") <> "0") Then
 
                 LowIncomeLimitsApply = True
@@ -96,9 +93,8 @@ Partial Module CSC_MO_UTILITIES
                 LowIncomeLimitsApply = False
             End If
         Else
-            s = "LOWINCOMEAPPLIES"
             ' Otherwise a single flag decides; any value other than "0" turns the limits on.
-            If GetSpecificField(s) <> "0" Then
+            If GetSpecificField("LOWINCOMEAPPLIES") <> "0" Then
                 LowIncomeLimitsApply = True
             Else
                 LowIncomeLimitsApply = False

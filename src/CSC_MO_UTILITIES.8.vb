@@ -163,11 +163,11 @@ Partial Module CSC_MO_UTILITIES
         On Error Resume Next
 
 
-        Dim sBMark, sFile, ShowSplash As String
+        Dim sPrintWks, sPrintDetails, sPrintCover As String
         Dim sFirm, sStAddress, sAddressLn2, sCityState, sPhone As String
         Dim sDefFileLocs, sSplash, sApply, sAuto, sOneFile As String
 
-        Call getprefFromReg(get_sVersion, sBMark, sFile, ShowSplash, sDefFileLocs, sSplash, sApply, sAuto, sOneFile)
+        Call getprefFromReg(get_sVersion, sPrintWks, sPrintDetails, sPrintCover, sDefFileLocs, sSplash, sApply, sAuto, sOneFile)
         Call getMOPrefs(get_sVersion, sFirm, sStAddress, sAddressLn2, sCityState, sPhone)
 
         'get prefs from registry or F1 book
@@ -253,9 +253,9 @@ Partial Module CSC_MO_UTILITIES
     ''' gives matching values on the next load.
     ''' </summary>
     Public Sub SvPrefs() ' writes prefs to registry and F1book as appropriate
-        Dim sFirmNa As String
-        Dim sStAdd As String
-        Dim sBMarks As String
+        Dim sPrintDetails As String
+        Dim sPrintCover As String
+        Dim sPrintWks As String
         Dim sDefFileLoc As String
         Dim sShowSplas As String
         Dim sApplySetting As String
@@ -288,10 +288,10 @@ Partial Module CSC_MO_UTILITIES
         sDefFileLoc = frmOptions.Def_directory.Text
 
         'save preferences from preferences form
-        sBMarks = ""
+        sPrintWks = ""
         ' These are sent to SavePrefToReg as empty strings on every save.
-        sFirmNa = ""
-        sStAdd = ""
+        sPrintDetails = ""
+        sPrintCover = ""
 
         If frmOptions.ckShowSplash(0).CheckState = System.Windows.Forms.CheckState.Checked Then
             sShowSplas = "True"
@@ -314,7 +314,7 @@ Partial Module CSC_MO_UTILITIES
 
         'save most to registry
         SaveMOPrefToReg(sFirm, sStAddress, sAddressLn2, sCityState, sPhone)
-        Call SavePrefToReg(sBMarks, sFirmNa, sStAdd, sDefFileLoc, sShowSplas, sApplySetting, sAutoFilenameP, sJurisTypePref)
+        Call SavePrefToReg(sPrintWks, sPrintDetails, sPrintCover, sDefFileLoc, sShowSplas, sApplySetting, sAutoFilenameP, sJurisTypePref)
 
 
     End Sub
@@ -365,7 +365,7 @@ errorH:
     ''' <summary>
     ''' Passes True to each of the six helpers, whereas the removal routines pass False.
     ''' </summary>
-    Public Sub RemoveEveryChildFromSpread()
+    Public Sub AddEveryChildToSpread()
         add_removeChild1FromSpread(True)
         add_removeChild2FromSpread(True)
         add_removechild3FromSpread(True)

@@ -22,16 +22,15 @@ Partial Module CSC_MO_UTILITIES
     ''' </summary>
     Public Sub add_removeChild1FromSpread(ByRef bAdd As Boolean)
 
-        ' Item(1) is child 1's name box. Each routine uses its own child number here, in the
-        ' literal book key and in the birthdate call.
-        Dim txtClient As AxSftMaskLib70.AxSftMask = frmMainWin99.CHILDNAME.Item(1)
+        ' CHILDNAME.Item(1) is child 1's name box. Each routine uses its own child number in that
+        ' index, in the literal book key and in the birthdate call.
 
         If bAdd Then
             ' The name's book key is a literal, while every other field is keyed by its control's
             ' Name, so renaming a control changes which book field it writes. The custodian and
             ' designation handlers below are called directly with a Nothing sender, so they must
             ' not read sender.
-            ResetFieldInF1Book("CHILD1NAME", txtClient.Text, False)
+            ResetFieldInF1Book("CHILD1NAME", frmMainWin99.CHILDNAME.Item(1).Text, False)
 
             ' set the custody CODE
             frmMainWin99.CHILD1CUSTODIAN_SelectedIndexChanged(Nothing, New System.EventArgs())
@@ -91,10 +90,9 @@ Partial Module CSC_MO_UTILITIES
     ''' instead.
     ''' </summary>
     Public Sub add_removeChild2FromSpread(ByRef bAdd As Object)
-        Dim txtClient As AxSftMaskLib70.AxSftMask = frmMainWin99.CHILDNAME.Item(2)
 
         If bAdd Then
-            ResetFieldInF1Book("CHILD2NAME", txtClient.Text, False)
+            ResetFieldInF1Book("CHILD2NAME", frmMainWin99.CHILDNAME.Item(2).Text, False)
 
             ' set the custody CODE
             frmMainWin99.CHILD2CUSTODIAN_SelectedIndexChanged(Nothing, New System.EventArgs())
@@ -143,10 +141,9 @@ Partial Module CSC_MO_UTILITIES
     ''' bAdd is converted to Boolean at run time, the same way as in the child 2 routine.
     ''' </summary>
     Public Sub add_removechild3FromSpread(ByRef bAdd As Object)
-        Dim txtClient As AxSftMaskLib70.AxSftMask = frmMainWin99.CHILDNAME.Item(3)
 
         If bAdd Then
-            ResetFieldInF1Book("CHILD3NAME", txtClient.Text, False)
+            ResetFieldInF1Book("CHILD3NAME", frmMainWin99.CHILDNAME.Item(3).Text, False)
 
             ' set the custody CODE
             frmMainWin99.CHILD3CUSTODIAN_SelectedIndexChanged(Nothing, New System.EventArgs())
@@ -196,10 +193,9 @@ Partial Module CSC_MO_UTILITIES
     ''' </summary>
     Public Sub add_removechild4FromSpread(ByRef bAdd As Object)
 
-        Dim txtClient As AxSftMaskLib70.AxSftMask = frmMainWin99.CHILDNAME.Item(4)
 
         If bAdd Then
-            ResetFieldInF1Book("CHILD4NAME", txtClient.Text, False)
+            ResetFieldInF1Book("CHILD4NAME", frmMainWin99.CHILDNAME.Item(4).Text, False)
 
             ' set the custody CODE
             frmMainWin99.CHILD4CUSTODIAN_SelectedIndexChanged(Nothing, New System.EventArgs())
@@ -248,10 +244,9 @@ Partial Module CSC_MO_UTILITIES
     ''' bAdd is converted to Boolean at run time, the same way as in the child 2 routine.
     ''' </summary>
     Public Sub add_removechild5FromSpread(ByRef bAdd As Object)
-        Dim txtClient As AxSftMaskLib70.AxSftMask = frmMainWin99.CHILDNAME.Item(5)
 
         If bAdd Then
-            ResetFieldInF1Book("CHILD5NAME", txtClient.Text, False)
+            ResetFieldInF1Book("CHILD5NAME", frmMainWin99.CHILDNAME.Item(5).Text, False)
 
             ' set the custody CODE
             frmMainWin99.CHILD5CUSTODIAN_SelectedIndexChanged(Nothing, New System.EventArgs())
@@ -300,10 +295,9 @@ Partial Module CSC_MO_UTILITIES
     ''' bAdd is converted to Boolean at run time, the same way as in the child 2 routine.
     ''' </summary>
     Public Sub add_removechild6FromSpread(ByRef bAdd As Object)
-        Dim txtClient As AxSftMaskLib70.AxSftMask = frmMainWin99.CHILDNAME.Item(6)
 
         If bAdd Then
-            ResetFieldInF1Book("CHILD6NAME", txtClient.Text, False)
+            ResetFieldInF1Book("CHILD6NAME", frmMainWin99.CHILDNAME.Item(6).Text, False)
 
             ' set the custody CODE
             frmMainWin99.CHILD6CUSTODIAN_SelectedIndexChanged(Nothing, New System.EventArgs())

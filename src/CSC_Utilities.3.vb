@@ -23,7 +23,7 @@ Partial Module CSC_Utilities
     ''' message; the other names and values go to Arguments and ArgumentVals from index 1.
     ''' False when the service cannot be reached or does not answer OK.
     ''' </summary>
-    Public Function GetCSTData(ByVal sURL As String, ByVal sUser As String, ByRef rData(,) As String, ByRef Arguments() As String, ByRef ArgumentVals() As String, ByRef TheResponse As String, ByRef DataDisplayName As String) As Boolean
+    Public Function GetCSTData(ByVal sURL As String, ByVal sUser As String, ByRef rData(,) As String, ByRef Arguments() As String, ByRef ArgumentVals() As String, ByRef sResponse As String, ByRef sMessage As String) As Boolean
         Dim i As Integer
         If sURL.StartsWith(VENDOR_SERVICE) Then sURL = ServiceAddress() & sURL.Substring(VENDOR_SERVICE.Length)
         Dim uri As New Uri(sURL)
@@ -34,21 +34,21 @@ Partial Module CSC_Utilities
         Next i
         Dim response As IRestResponse = client.Execute(request)
         If response.StatusCode <> Net.HttpStatusCode.OK Then
-            DataDisplayName = If(response.ErrorMessage, response.StatusDescription)
-            writeLogItem("GetCSTData " & sURL & " - " & DataDisplayName, False)
+            sMessage = If(response.ErrorMessage, response.StatusDescription)
+            writeLogItem("GetCSTData " & sURL & " - " & sMessage, False)
             Return False
         End If
         ReDim Arguments(0)
         ReDim ArgumentVals(0)
-        TheResponse = ""
-        DataDisplayName = ""
+        sResponse = ""
+        sMessage = ""
         For Each sLine As String In Split(Replace(response.Content, vbCr, ""), vbLf)
             Dim iEq As Integer = InStr(sLine, "=")
             If iEq > 1 Then
                 Dim sName As String = Left(sLine, iEq - 1), sValue As String = Mid(sLine, iEq + 1)
                 Select Case sName
-                    Case "RESPONSE" : TheResponse = sValue
-                    Case "MESSAGE" : DataDisplayName = sValue
+                    Case "RESPONSE" : sResponse = sValue
+                    Case "MESSAGE" : sMessage = sValue
                     Case Else
                         ReDim Preserve Arguments(UBound(Arguments) + 1)
                         ReDim Preserve ArgumentVals(UBound(ArgumentVals) + 1)

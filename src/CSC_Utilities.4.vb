@@ -77,14 +77,14 @@ Partial Module CSC_Utilities
     ''' <summary>
     ''' Asks the case store which account the association key names. The key is the licence
     ''' keycode or "CSTID" and the account number; with iUserOK 2 the account just logged in
-    ''' names itself by its number in pID or rfam, and serror may carry its user name. nCSTcase
+    ''' names itself by its number in pID or EntityID, and UserName may carry its user name. nCSTcase
     ''' gets the state: 1 the key names the account; 2 the licence keycode is not yet associated
     ''' with the account named (call SetCSTAssociation); 3 or 4 the account has other keys
     ''' associated or none, and AssociatedKeycode becomes its own key "CSTID" and number; 5 no
-    ''' such account; 0 the request was refused. pID gets the account number, serror its user
-    ''' name, rfam its entity number. False when the service cannot be reached.
+    ''' such account; 0 the request was refused. pID gets the account number, UserName its user
+    ''' name, EntityID its entity number. False when the service cannot be reached.
     ''' </summary>
-    Public Function GetCSTAssociation(ByRef iUserOK As Object, ByRef pID As Object, ByRef AssociatedKeycode As Object, ByRef rfam As Object, ByRef nCSTcase As Object, ByRef serror As Object) As Boolean
+    Public Function GetCSTAssociation(ByRef iUserOK As Object, ByRef pID As Object, ByRef AssociatedKeycode As Object, ByRef EntityID As Object, ByRef nCSTcase As Object, ByRef UserName As Object) As Boolean
         Dim Arguments(0) As String, ArgumentVals(0) As String
         Dim sResponse As String = "", sMessage As String = ""
         Dim sCSTID As String = ""
@@ -93,11 +93,11 @@ Partial Module CSC_Utilities
         If Val(NzText(iUserOK)) = 2 Then
             If IsNumeric(pID) Then
                 sCSTID = CStr(pID)
-            ElseIf IsNumeric(rfam) Then
-                sCSTID = CStr(rfam)
+            ElseIf IsNumeric(EntityID) Then
+                sCSTID = CStr(EntityID)
             End If
         End If
-        If Not CallCSTPage("getcstassociation.aspx", CSTFields("key", NzText(AssociatedKeycode), "cstid", sCSTID, "username", Trim(NzText(serror))), Arguments, ArgumentVals, sResponse, sMessage) Then
+        If Not CallCSTPage("getcstassociation.aspx", CSTFields("key", NzText(AssociatedKeycode), "cstid", sCSTID, "username", Trim(NzText(UserName))), Arguments, ArgumentVals, sResponse, sMessage) Then
             writeLogItem("GetCSTAssociation - " & sMessage, False)
             Return False
         End If
@@ -105,9 +105,9 @@ Partial Module CSC_Utilities
         sValue = CSTArgument(Arguments, ArgumentVals, "CSTID")
         If IsNumeric(sValue) Then pID = CInt(sValue)
         sValue = CSTArgument(Arguments, ArgumentVals, "ENTITYID")
-        If IsNumeric(sValue) Then rfam = CInt(sValue)
+        If IsNumeric(sValue) Then EntityID = CInt(sValue)
         sValue = CSTArgument(Arguments, ArgumentVals, "USERNAME")
-        If sValue <> "" Then serror = sValue
+        If sValue <> "" Then UserName = sValue
         sValue = CSTArgument(Arguments, ArgumentVals, "KEY")
         If sValue <> "" Then AssociatedKeycode = sValue
         If sMessage <> "" Then writeLogItem("GetCSTAssociation " & sResponse & " - " & sMessage, False)
@@ -115,11 +115,11 @@ Partial Module CSC_Utilities
     End Function
 
     ''' <summary>
-    ''' Associates the key (licence keycode) with the account whose number pID (or else rfam)
-    ''' holds. True when the case store did: pID gets the account number, rfam the entity number
-    ''' (above 0), serror the user name.
+    ''' Associates the key (licence keycode) with the account whose number pID (or else EntityID)
+    ''' holds. True when the case store did: pID gets the account number, EntityID the entity number
+    ''' (above 0), UserName the user name.
     ''' </summary>
-    Public Function SetCSTAssociation(ByRef pID As Object, ByRef AssociatedKeycode As Object, ByRef rfam As Object, ByRef serror As Object) As Boolean
+    Public Function SetCSTAssociation(ByRef pID As Object, ByRef AssociatedKeycode As Object, ByRef EntityID As Object, ByRef UserName As Object) As Boolean
         Dim Arguments(0) As String, ArgumentVals(0) As String
         Dim sResponse As String = "", sMessage As String = ""
         Dim sCSTID As String = ""
@@ -127,8 +127,8 @@ Partial Module CSC_Utilities
 
         If IsNumeric(pID) Then
             sCSTID = CStr(pID)
-        ElseIf IsNumeric(rfam) Then
-            sCSTID = CStr(rfam)
+        ElseIf IsNumeric(EntityID) Then
+            sCSTID = CStr(EntityID)
         End If
         If Not CallCSTPage("setcstassociation.aspx", CSTFields("cstid", sCSTID, "key", NzText(AssociatedKeycode)), Arguments, ArgumentVals, sResponse, sMessage) OrElse sResponse <> "1" Then
             writeLogItem("SetCSTAssociation " & sResponse & " - " & sMessage, False)
@@ -137,9 +137,9 @@ Partial Module CSC_Utilities
         sValue = CSTArgument(Arguments, ArgumentVals, "CSTID")
         If IsNumeric(sValue) Then pID = CInt(sValue)
         sValue = CSTArgument(Arguments, ArgumentVals, "ENTITYID")
-        If IsNumeric(sValue) Then rfam = CInt(sValue)
+        If IsNumeric(sValue) Then EntityID = CInt(sValue)
         sValue = CSTArgument(Arguments, ArgumentVals, "USERNAME")
-        If sValue <> "" Then serror = sValue
+        If sValue <> "" Then UserName = sValue
         sValue = CSTArgument(Arguments, ArgumentVals, "KEY")
         If sValue <> "" Then AssociatedKeycode = sValue
         SetCSTAssociation = True
