@@ -20,8 +20,6 @@ Partial Friend Class FrmMainWin99
 	Public WithEvents mnuCST As System.Windows.Forms.ToolStripMenuItem
 
 	Public Sub all_Click()
-		Dim All As VCF150.F1RangeRef
-
 		' Repaint stays off while the visible range and active cell change, so the sheet redraws
 		' once instead of after each property.
 		DisplayF1Book.Repaint = False
@@ -54,9 +52,9 @@ Partial Friend Class FrmMainWin99
 		ATTORNEYFOR.SelLength = Len(ATTORNEYFOR.Text)
 	End Sub
 	Public Sub ATTORNEYFOR_KeyPressEvent(ByVal eventSender As System.Object, ByVal eventArgs As AxSftMaskLib70._ISftMaskEvents_KeyPressEvent) Handles ATTORNEYFOR.KeyPressEvent
-		' Key code 13 is Enter. It commits the value to the workbook without leaving the field.
+		' Enter commits the value to the workbook without leaving the field.
 		' Leave commits it again, so both paths must write the same thing.
-		If eventArgs.keyAscii = 13 Then
+		If eventArgs.keyAscii = Keys.Return Then
 			CSC_Utilities.ResetFieldInF1Book(ATTORNEYFOR.Name, (ATTORNEYFOR.Text), False)
 		End If
 		
@@ -85,7 +83,7 @@ Partial Friend Class FrmMainWin99
 		CAPTIONLINE1.SelLength = Len(CAPTIONLINE1.Text)
 	End Sub
 	Public Sub CAPTIONLINE1_KeyPressEvent(ByVal eventSender As System.Object, ByVal eventArgs As AxSftMaskLib70._ISftMaskEvents_KeyPressEvent) Handles CAPTIONLINE1.KeyPressEvent
-		If eventArgs.keyAscii = 13 Then
+		If eventArgs.keyAscii = Keys.Return Then
 			CSC_Utilities.ResetFieldInF1Book(CAPTIONLINE1.Name, (CAPTIONLINE1.Text), False)
 		End If
 		
@@ -98,7 +96,7 @@ Partial Friend Class FrmMainWin99
 		CASENO.SelLength = Len(CASENO.Text)
 	End Sub
 	Public Sub CASENO_KeyPressEvent(ByVal eventSender As System.Object, ByVal eventArgs As AxSftMaskLib70._ISftMaskEvents_KeyPressEvent) Handles CASENO.KeyPressEvent
-		If eventArgs.keyAscii = 13 Then
+		If eventArgs.keyAscii = Keys.Return Then
 			CSC_Utilities.ResetFieldInF1Book(CASENO.Name, (CASENO.Text), False)
 		End If
 		
@@ -355,7 +353,7 @@ Partial Friend Class FrmMainWin99
 	Public Sub CHILD1BIRTHDATE_KeyPressEvent(ByVal eventSender As System.Object, ByVal eventArgs As AxSftMaskLib70._ISftMaskEvents_KeyPressEvent) Handles CHILD1BIRTHDATE.KeyPressEvent
 		Dim holdanswer As Object
 		Dim disableStatus As Boolean
-		If eventArgs.keyAscii = 13 Then
+		If eventArgs.keyAscii = Keys.Return Then
 			' Only a non-empty entry is checked as a date. An empty one goes to the clearing
 			' branch below.
 			If Trim(CHILD1BIRTHDATE.Text) <> "" Then

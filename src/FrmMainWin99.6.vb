@@ -37,19 +37,19 @@ Partial Friend Class FrmMainWin99
     ''' SetMOChildErrorFocus, and Tag is only updated on success.
     ''' </summary>
     Private Sub CHILD2DAYCAREDADAMT_Enter(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles CHILD2DAYCAREDADAMT.Enter
-        Dim Handled As Boolean
-        Dim PrevIndex As Short
+        Dim bValidationFails As Boolean
+        Dim intErrorIndex As Short
         ' These outputs start at zero and are filled by validateMOChildData.
-        Dim ButtonKihr As Short = 0
+        Dim intErrorChild As Short = 0
 
         ' Tab 1 is selected before validation and again after, so the child tab stays shown
         ' even if validation or the focus change switches tabs.
         SSTab1.SelectedIndex = 1
-        Handled = False
-        PrevIndex = 0
-        validateMOChildData("2", Handled, ButtonKihr, PrevIndex, True)
-        If Handled Then
-            SetMOChildErrorFocus(ButtonKihr, PrevIndex)
+        bValidationFails = False
+        intErrorIndex = 0
+        validateMOChildData("2", bValidationFails, intErrorChild, intErrorIndex, True)
+        If bValidationFails Then
+            SetMOChildErrorFocus(intErrorChild, intErrorIndex)
         Else
             SSTab1.Tag = 2
         End If
@@ -58,14 +58,14 @@ Partial Friend Class FrmMainWin99
     Private Sub CHILD2DAYCAREDADAMT_KeyPressEvent(ByVal eventSender As System.Object, ByVal eventArgs As AxSftMaskLib70._ISftMaskEvents_KeyPressEvent) Handles CHILD2DAYCAREDADAMT.KeyPressEvent
         On Error Resume Next
         ' As for children 3 to 6, a blank amount becomes 0 on Enter.
-        If eventArgs.keyAscii = 13 And CHILD2DAYCAREDADAMT.TextDisplay = "" Then
+        If eventArgs.keyAscii = Keys.Return And CHILD2DAYCAREDADAMT.TextDisplay = "" Then
             CHILD2DAYCAREDADAMT.Text = "0"
         End If
 
 
-        ' Key code 13 is Enter. It commits the cost the same way Leave does, so the value is
+        ' Enter commits the cost the same way Leave does, so the value is
         ' stored without leaving the field.
-        If eventArgs.keyAscii = 13 Then
+        If eventArgs.keyAscii = Keys.Return Then
 
             'If child has been entered but does not have birthdate or name:
             'Edit Child Data now
@@ -97,16 +97,16 @@ Partial Friend Class FrmMainWin99
         Call UpdateTotalChildCareCostLabels()
     End Sub
     Private Sub CHILD3DAYCAREDADAMT_Enter(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles CHILD3DAYCAREDADAMT.Enter
-        Dim Handled As Boolean
-        Dim PrevIndex As Short
-        Dim ButtonKihr As Short = 0
+        Dim bValidationFails As Boolean
+        Dim intErrorIndex As Short
+        Dim intErrorChild As Short = 0
 
         SSTab1.SelectedIndex = 1
-        Handled = False
-        PrevIndex = 0
-        validateMOChildData("3", Handled, ButtonKihr, PrevIndex, True)
-        If Handled Then
-            SetMOChildErrorFocus(ButtonKihr, PrevIndex)
+        bValidationFails = False
+        intErrorIndex = 0
+        validateMOChildData("3", bValidationFails, intErrorChild, intErrorIndex, True)
+        If bValidationFails Then
+            SetMOChildErrorFocus(intErrorChild, intErrorIndex)
         Else
             SSTab1.Tag = 3
         End If
@@ -115,7 +115,7 @@ Partial Friend Class FrmMainWin99
     End Sub
     Private Sub CHILD3DAYCAREDADAMT_KeyPressEvent(ByVal eventSender As System.Object, ByVal eventArgs As AxSftMaskLib70._ISftMaskEvents_KeyPressEvent) Handles CHILD3DAYCAREDADAMT.KeyPressEvent
         ' Only Enter commits. Other keys pass to the control untouched.
-        If eventArgs.keyAscii = 13 Then
+        If eventArgs.keyAscii = Keys.Return Then
 
             On Error Resume Next
             If CHILD3DAYCAREDADAMT.TextDisplay = "" Then
@@ -153,23 +153,23 @@ Partial Friend Class FrmMainWin99
         Call UpdateTotalChildCareCostLabels()
     End Sub
     Private Sub CHILD4DAYCAREDADAMT_Enter(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles CHILD4DAYCAREDADAMT.Enter
-        Dim Handled As Boolean
-        Dim PrevIndex As Short
-        Dim ButtonKihr As Short = 0
+        Dim bValidationFails As Boolean
+        Dim intErrorIndex As Short
+        Dim intErrorChild As Short = 0
 
         SSTab1.SelectedIndex = 1
-        Handled = False
-        PrevIndex = 0
-        validateMOChildData("4", Handled, ButtonKihr, PrevIndex, True)
-        If Handled Then
-            SetMOChildErrorFocus(ButtonKihr, PrevIndex)
+        bValidationFails = False
+        intErrorIndex = 0
+        validateMOChildData("4", bValidationFails, intErrorChild, intErrorIndex, True)
+        If bValidationFails Then
+            SetMOChildErrorFocus(intErrorChild, intErrorIndex)
         Else
             SSTab1.Tag = 4
         End If
         SSTab1.SelectedIndex = 1
     End Sub
     Private Sub CHILD4DAYCAREDADAMT_KeyPressEvent(ByVal eventSender As System.Object, ByVal eventArgs As AxSftMaskLib70._ISftMaskEvents_KeyPressEvent) Handles CHILD4DAYCAREDADAMT.KeyPressEvent
-        If eventArgs.keyAscii = 13 Then
+        If eventArgs.keyAscii = Keys.Return Then
 
             On Error Resume Next
             If CHILD4DAYCAREDADAMT.TextDisplay = "" Then
@@ -207,16 +207,16 @@ Partial Friend Class FrmMainWin99
         Call UpdateTotalChildCareCostLabels()
     End Sub
     Private Sub CHILD5DAYCAREDADAMT_Enter(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles CHILD5DAYCAREDADAMT.Enter
-        Dim Handled As Boolean
-        Dim PrevIndex As Short
-        Dim ButtonKihr As Short = 0
+        Dim bValidationFails As Boolean
+        Dim intErrorIndex As Short
+        Dim intErrorChild As Short = 0
 
         SSTab1.SelectedIndex = 1
-        Handled = False
-        PrevIndex = 0
-        validateMOChildData("5", Handled, ButtonKihr, PrevIndex, True)
-        If Handled Then
-            SetMOChildErrorFocus(ButtonKihr, PrevIndex)
+        bValidationFails = False
+        intErrorIndex = 0
+        validateMOChildData("5", bValidationFails, intErrorChild, intErrorIndex, True)
+        If bValidationFails Then
+            SetMOChildErrorFocus(intErrorChild, intErrorIndex)
         Else
             SSTab1.Tag = 5
         End If
@@ -224,7 +224,7 @@ Partial Friend Class FrmMainWin99
 
     End Sub
     Private Sub CHILD5DAYCAREDADAMT_KeyPressEvent(ByVal eventSender As System.Object, ByVal eventArgs As AxSftMaskLib70._ISftMaskEvents_KeyPressEvent) Handles CHILD5DAYCAREDADAMT.KeyPressEvent
-        If eventArgs.keyAscii = 13 Then
+        If eventArgs.keyAscii = Keys.Return Then
 
             On Error Resume Next
             If CHILD5DAYCAREDADAMT.TextDisplay = "" Then
@@ -261,22 +261,22 @@ Partial Friend Class FrmMainWin99
         Call UpdateTotalChildCareCostLabels()
     End Sub
     Private Sub CHILD6DAYCAREDADAMT_Enter(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles CHILD6DAYCAREDADAMT.Enter
-        Dim Handled As Boolean
-        Dim PrevIndex As Short
-        Dim ButtonKihr As Short = 0
+        Dim bValidationFails As Boolean
+        Dim intErrorIndex As Short
+        Dim intErrorChild As Short = 0
         SSTab1.SelectedIndex = 1
-        Handled = False
-        PrevIndex = 0
-        validateMOChildData("6", Handled, ButtonKihr, PrevIndex, True)
-        If Handled Then
-            SetMOChildErrorFocus(ButtonKihr, PrevIndex)
+        bValidationFails = False
+        intErrorIndex = 0
+        validateMOChildData("6", bValidationFails, intErrorChild, intErrorIndex, True)
+        If bValidationFails Then
+            SetMOChildErrorFocus(intErrorChild, intErrorIndex)
         Else
             SSTab1.Tag = 6
         End If
         SSTab1.SelectedIndex = 1
     End Sub
     Private Sub CHILD6DAYCAREDADAMT_KeyPressEvent(ByVal eventSender As System.Object, ByVal eventArgs As AxSftMaskLib70._ISftMaskEvents_KeyPressEvent) Handles CHILD6DAYCAREDADAMT.KeyPressEvent
-        If eventArgs.keyAscii = 13 Then
+        If eventArgs.keyAscii = Keys.Return Then
 
             On Error Resume Next
             If CHILD6DAYCAREDADAMT.TextDisplay = "" Then
@@ -317,20 +317,20 @@ Partial Friend Class FrmMainWin99
 
     Public Sub CHILD2BIRTHDATE_Enter(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles CHILD2BIRTHDATE.Enter
 
-        Dim Handled As Boolean
-        Dim ButtonKihr As Short = 0
+        Dim bValidationFails As Boolean
+        Dim intErrorChild As Short = 0
         SSTab1.SelectedIndex = 1
         ' A blank or invalid birthdate is prefilled with yesterday, a value that passes the
         ' "before now" check on commit.
         If Not IsDate(CHILD2BIRTHDATE.Text) Then
             CHILD2BIRTHDATE.Text = CStr(DateAdd(Microsoft.VisualBasic.DateInterval.Day, -1, Microsoft.VisualBasic.DateAndTime.Today))
         End If
-        Handled = False
-        Dim PrevIndex As Short
-        PrevIndex = 0
-        validateMOChildData("2", Handled, ButtonKihr, PrevIndex, True)
-        If Handled Then
-            SetMOChildErrorFocus(ButtonKihr, PrevIndex)
+        bValidationFails = False
+        Dim intErrorIndex As Short
+        intErrorIndex = 0
+        validateMOChildData("2", bValidationFails, intErrorChild, intErrorIndex, True)
+        If bValidationFails Then
+            SetMOChildErrorFocus(intErrorChild, intErrorIndex)
         Else
             ' Highlights the field while it is being edited. Leave restores white (&HFFFFFF).
             CHILD2BIRTHDATE.CtlBackColor = System.Drawing.ColorTranslator.FromOle(&HC0FFFF)
@@ -339,10 +339,10 @@ Partial Friend Class FrmMainWin99
         End If
     End Sub
     Public Sub CHILD2BIRTHDATE_KeyPressEvent(ByVal eventSender As System.Object, ByVal eventArgs As AxSftMaskLib70._ISftMaskEvents_KeyPressEvent) Handles CHILD2BIRTHDATE.KeyPressEvent
-        If eventArgs.keyAscii = 13 Then
+        If eventArgs.keyAscii = Keys.Return Then
             Dim DisabledFlag, Ans As Object
             ' A display holding only spaces counts as empty and is cleared below.
-            If CBool(Trim(CHILD2BIRTHDATE.TextDisplay) <> "") Then
+            If Trim(CHILD2BIRTHDATE.TextDisplay) <> "" Then
                 If IsDate(CHILD2BIRTHDATE.TextDisplay) Then
                     ' A date-only value is midnight and Now includes the time of day. Today's
                     ' date is therefore accepted, while tomorrow's is refused.
@@ -472,19 +472,19 @@ Partial Friend Class FrmMainWin99
     ''' yesterday.
     ''' </summary>
     Public Sub CHILD3BIRTHDATE_Enter(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles CHILD3BIRTHDATE.Enter
-        Dim Handled As Boolean
-        Dim ButtonKihr As Short = 0
+        Dim bValidationFails As Boolean
+        Dim intErrorChild As Short = 0
 
         SSTab1.SelectedIndex = 1
         If Not IsDate(CHILD3BIRTHDATE.Text) Then
             CHILD3BIRTHDATE.Text = CStr(DateAdd(Microsoft.VisualBasic.DateInterval.Day, -1, Microsoft.VisualBasic.DateAndTime.Today))
         End If
-        Handled = False
-        Dim PrevIndex As Short
-        PrevIndex = 0
-        validateMOChildData("3", Handled, ButtonKihr, PrevIndex, True)
-        If Handled Then
-            SetMOChildErrorFocus(ButtonKihr, PrevIndex)
+        bValidationFails = False
+        Dim intErrorIndex As Short
+        intErrorIndex = 0
+        validateMOChildData("3", bValidationFails, intErrorChild, intErrorIndex, True)
+        If bValidationFails Then
+            SetMOChildErrorFocus(intErrorChild, intErrorIndex)
         Else
             CHILD3BIRTHDATE.CtlBackColor = System.Drawing.ColorTranslator.FromOle(&HC0FFFF)
             SSTab1.Tag = 3

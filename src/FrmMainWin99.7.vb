@@ -142,8 +142,8 @@ Partial Friend Class FrmMainWin99
     Public Sub CHILD4BIRTHDATE_Enter(ByVal eventSender As Object, ByVal eventArgs As System.EventArgs) Handles CHILD4BIRTHDATE.Enter
         Dim iErrorField As Short
         Dim vErrvalue As Boolean
-        Dim inewTabs As Short
-        inewTabs = 0
+        Dim iErrorChild As Short
+        iErrorChild = 0
         ' Shows the second tab so the field being entered is visible.
         SSTab1.SelectedIndex = 1
         If Not IsDate(CHILD4BIRTHDATE.Text) Then
@@ -155,11 +155,11 @@ Partial Friend Class FrmMainWin99
         vErrvalue = False
         iErrorField = 0
         ' The child number is passed as text, matching the control's number.
-        validateMOChildData("4", vErrvalue, inewTabs, iErrorField, True)
+        validateMOChildData("4", vErrvalue, iErrorChild, iErrorField, True)
         ' When vErrvalue is True after the check, focus goes to the field SetMOChildErrorFocus
         ' selects. This field is then neither highlighted nor tagged.
         If vErrvalue Then
-            SetMOChildErrorFocus(inewTabs, iErrorField)
+            SetMOChildErrorFocus(iErrorChild, iErrorField)
             Exit Sub
         End If
 
@@ -268,8 +268,8 @@ Partial Friend Class FrmMainWin99
     Public Sub CHILD5BIRTHDATE_Enter(ByVal eventSender As Object, ByVal eventArgs As System.EventArgs) Handles CHILD5BIRTHDATE.Enter
         Dim iErrorField As Short
         Dim vErrvalue As Boolean
-        Dim inewTabs As Short
-        inewTabs = 0
+        Dim iErrorChild As Short
+        iErrorChild = 0
         SSTab1.SelectedIndex = 1
         If Not IsDate(CHILD5BIRTHDATE.Text) Then
             CHILD5BIRTHDATE.Text = DateAdd(Microsoft.VisualBasic.DateInterval.Day, -1, Today)
@@ -277,9 +277,9 @@ Partial Friend Class FrmMainWin99
         'Check for valid date
         vErrvalue = False
         iErrorField = 0
-        validateMOChildData("5", vErrvalue, inewTabs, iErrorField, True)
+        validateMOChildData("5", vErrvalue, iErrorChild, iErrorField, True)
         If vErrvalue Then
-            SetMOChildErrorFocus(inewTabs, iErrorField)
+            SetMOChildErrorFocus(iErrorChild, iErrorField)
             Exit Sub
         End If
 
@@ -389,8 +389,8 @@ Partial Friend Class FrmMainWin99
     Public Sub CHILD6BIRTHDATE_Enter(ByVal eventSender As Object, ByVal eventArgs As System.EventArgs) Handles CHILD6BIRTHDATE.Enter
         Dim iErrorField As Short
         Dim vErrvalue As Boolean
-        Dim inewTabs As Short
-        inewTabs = 0
+        Dim iErrorChild As Short
+        iErrorChild = 0
         SSTab1.SelectedIndex = 1
         ' Only an empty field is prefilled here. Unlike children 4 and 5, non-empty text that is
         ' not a date is kept as it is.
@@ -400,9 +400,9 @@ Partial Friend Class FrmMainWin99
         'Check for valid date
         vErrvalue = False
         iErrorField = 0
-        validateMOChildData("6", vErrvalue, inewTabs, iErrorField, True)
+        validateMOChildData("6", vErrvalue, iErrorChild, iErrorField, True)
         If vErrvalue Then
-            SetMOChildErrorFocus(inewTabs, iErrorField)
+            SetMOChildErrorFocus(iErrorChild, iErrorField)
             Exit Sub
         End If
 

@@ -76,8 +76,7 @@ Partial Friend Class FrmMainWin99
 		Else
 			' An empty birthdate clears the sheet cell for this control.
 			strControlName = CHILD1BIRTHDATE.Name
-			strControlSettings = ""
-			Call ResetFieldInF1Book(strControlName, strControlSettings, True)
+			Call ResetFieldInF1Book(strControlName, "", True)
 			CHILD1BIRTHDATE.Name = strControlName
 			System.Windows.Forms.Application.DoEvents()
 			' ctlIgnore is never assigned on this path, so it is still False when passed here.
@@ -96,23 +95,13 @@ Partial Friend Class FrmMainWin99
 	''' Writes the chosen custodian to the sheet: index 0 as a space, 1 as "M", 2 as "F".
 	''' </summary>
 	Public Sub CHILD1CUSTODIAN_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles CHILD1CUSTODIAN.SelectedIndexChanged
-		Dim strControlName As String
-		Dim strControlSettings As String
         If CHILD1CUSTODIAN.SelectedIndex = 0 Then
-            strControlName = CHILD1CUSTODIAN.Name
             ' "None" is written as a single space, not as an empty string.
-            strControlSettings = " "
-            Call ResetFieldInF1Book(strControlName, strControlSettings, False)
+            Call ResetFieldInF1Book(CHILD1CUSTODIAN.Name, " ", False)
         ElseIf CHILD1CUSTODIAN.SelectedIndex = 1 Then
-            ' The variable names are swapped in this branch, but the call still receives the
-            ' control name first and "M" second, matching the other branches.
-            strControlSettings = CHILD1CUSTODIAN.Name
-            strControlName = "M"
-            Call ResetFieldInF1Book(strControlSettings, strControlName, False)
+            Call ResetFieldInF1Book(CHILD1CUSTODIAN.Name, "M", False)
         ElseIf CHILD1CUSTODIAN.SelectedIndex = 2 Then
-            strControlName = CHILD1CUSTODIAN.Name
-            strControlSettings = "F"
-            Call ResetFieldInF1Book(strControlName, strControlSettings, False)
+            Call ResetFieldInF1Book(CHILD1CUSTODIAN.Name, "F", False)
 		End If
 		' Both visibility updates run after every selection change, including an index with no
 		' matching branch, such as -1.
@@ -198,13 +187,11 @@ Partial Friend Class FrmMainWin99
     End Sub
 	
 	''' <summary>
-	''' Pressing Enter (KeyAscii 13) checks and writes the amount straight away, without waiting for
+	''' Pressing Enter checks and writes the amount straight away, without waiting for
 	''' focus to leave.
 	''' </summary>
 	Private Sub CHILD1DAYCAREMOMAMT_KeyPressEvent(ByVal eventSender As System.Object, ByVal eventArgs As AxSftMaskLib70._ISftMaskEvents_KeyPressEvent) Handles CHILD1DAYCAREMOMAMT.KeyPressEvent
-		Dim KeyAscii As Short = eventArgs.keyAscii
-		
-		If KeyAscii = 13 Then
+		If eventArgs.keyAscii = Keys.Return Then
 			' Under On Error Resume Next, a conversion that fails inside an If condition carries
 			' on with the first statement of its Then block. An empty or unparseable birthdate
 			' therefore counts as missing, and an unparseable amount also gets the message and is
@@ -214,7 +201,7 @@ Partial Friend Class FrmMainWin99
 			If CHILD1DAYCAREMOMAMT.TextDisplay = "" Then
 				CHILD1DAYCAREMOMAMT.Text = "0"
 			End If
-			If CStr(CHILDNAME(1).TextDisplay) = "" Or CDate(CHILD1BIRTHDATE.Text) = CDate("00:00:00") Then
+			If CHILDNAME(1).TextDisplay = "" Or CDate(CHILD1BIRTHDATE.Text) = CDate("00:00:00") Then
 				' A positive cost needs both a name and a birthdate. A zero amount passes even
 				' without them.
 				If CDbl(CHILD1DAYCAREMOMAMT.TextDisplay) > 0 Then
@@ -224,11 +211,9 @@ Partial Friend Class FrmMainWin99
 				End If
 			End If
 			Dim strControlName As String
-			Dim strControlSettings As String
 			strControlName = CHILD1DAYCAREMOMAMT.Name
 			' The formatted TextDisplay is sent to the sheet, not the raw Text.
-			strControlSettings = CHILD1DAYCAREMOMAMT.TextDisplay
-			Call ResetFieldInF1Book(strControlName, strControlSettings, True)
+			Call ResetFieldInF1Book(strControlName, CHILD1DAYCAREMOMAMT.TextDisplay, True)
 			CHILD1DAYCAREMOMAMT.Name = strControlName
 			' Totals are refreshed only after the new value has been written.
 			UpdateTotalChildCareCostLabels()
@@ -244,7 +229,7 @@ Partial Friend Class FrmMainWin99
 		If CHILD1DAYCAREMOMAMT.TextDisplay = "" Then
 			CHILD1DAYCAREMOMAMT.Text = "0"
 		End If
-		If CStr(CHILDNAME(1).TextDisplay) = "" Or CDate(CHILD1BIRTHDATE.Text) = CDate("00:00:00") Then
+		If CHILDNAME(1).TextDisplay = "" Or CDate(CHILD1BIRTHDATE.Text) = CDate("00:00:00") Then
 			If CDbl(CHILD1DAYCAREMOMAMT.TextDisplay) > 0 Then
 				Dim Resp As Object
 				Resp = MsgBox("A name and birthdate must be entered in order to enter child care costs", MsgBoxStyle.OkOnly + MsgBoxStyle.Critical, "Child Care Entry")
@@ -252,10 +237,8 @@ Partial Friend Class FrmMainWin99
 			End If
 		End If
 		Dim strControlName As String
-		Dim strControlSettings As String
 		strControlName = CHILD1DAYCAREMOMAMT.Name
-		strControlSettings = CHILD1DAYCAREMOMAMT.TextDisplay
-		Call ResetFieldInF1Book(strControlName, strControlSettings, True)
+		Call ResetFieldInF1Book(strControlName, CHILD1DAYCAREMOMAMT.TextDisplay, True)
 		CHILD1DAYCAREMOMAMT.Name = strControlName
 		UpdateTotalChildCareCostLabels()
     End Sub
@@ -283,13 +266,12 @@ Partial Friend Class FrmMainWin99
     End Sub
 	
 	Private Sub CHILD2DAYCAREMOMAMT_KeyPressEvent(ByVal eventSender As System.Object, ByVal eventArgs As AxSftMaskLib70._ISftMaskEvents_KeyPressEvent) Handles CHILD2DAYCAREMOMAMT.KeyPressEvent
-		Dim KeyAscii As Short = eventArgs.keyAscii
-		If KeyAscii = 13 Then
+		If eventArgs.keyAscii = Keys.Return Then
 			On Error Resume Next
 			If CHILD2DAYCAREMOMAMT.TextDisplay = "" Then
 				CHILD2DAYCAREMOMAMT.Text = "0"
 			End If
-			If CStr(CHILDNAME(2).TextDisplay) = "" Or CDate(CHILD2BIRTHDATE.Text) = CDate("00:00:00") Then
+			If CHILDNAME(2).TextDisplay = "" Or CDate(CHILD2BIRTHDATE.Text) = CDate("00:00:00") Then
 				If CDbl(CHILD2DAYCAREMOMAMT.TextDisplay) > 0 Then
 					Dim Resp As Object
 					Resp = MsgBox("A name and birthdate must be entered in order to enter child care costs", MsgBoxStyle.OkOnly + MsgBoxStyle.Critical, "Child Care Entry")
@@ -297,10 +279,8 @@ Partial Friend Class FrmMainWin99
 				End If
 			End If
 			Dim strControlName As String
-			Dim strControlSettings As String
 			strControlName = CHILD2DAYCAREMOMAMT.Name
-			strControlSettings = CHILD2DAYCAREMOMAMT.TextDisplay
-			Call ResetFieldInF1Book(strControlName, strControlSettings, True)
+			Call ResetFieldInF1Book(strControlName, CHILD2DAYCAREMOMAMT.TextDisplay, True)
 			CHILD2DAYCAREMOMAMT.Name = strControlName
 			UpdateTotalChildCareCostLabels()
 		End If
@@ -311,7 +291,7 @@ Partial Friend Class FrmMainWin99
 		If CHILD2DAYCAREMOMAMT.TextDisplay = "" Then
 			CHILD2DAYCAREMOMAMT.Text = "0"
 		End If
-		If CStr(CHILDNAME(2).TextDisplay) = "" Or CDate(CHILD2BIRTHDATE.Text) = CDate("00:00:00") Then
+		If CHILDNAME(2).TextDisplay = "" Or CDate(CHILD2BIRTHDATE.Text) = CDate("00:00:00") Then
 			If CDbl(CHILD2DAYCAREMOMAMT.TextDisplay) > 0 Then
 				Dim Resp As Object
 				Resp = MsgBox("A name and birthdate must be entered in order to enter child care costs", MsgBoxStyle.OkOnly + MsgBoxStyle.Critical, "Child Care Entry")
@@ -319,10 +299,8 @@ Partial Friend Class FrmMainWin99
 			End If
 		End If
 		Dim strControlName As String
-		Dim strControlSettings As String
 		strControlName = CHILD2DAYCAREMOMAMT.Name
-		strControlSettings = CHILD2DAYCAREMOMAMT.TextDisplay
-		Call ResetFieldInF1Book(strControlName, strControlSettings, True)
+		Call ResetFieldInF1Book(strControlName, CHILD2DAYCAREMOMAMT.TextDisplay, True)
 		CHILD2DAYCAREMOMAMT.Name = strControlName
 		UpdateTotalChildCareCostLabels()
     End Sub
@@ -346,13 +324,12 @@ Partial Friend Class FrmMainWin99
     End Sub
 	
 	Private Sub CHILD3DAYCAREMOMAMT_KeyPressEvent(ByVal eventSender As System.Object, ByVal eventArgs As AxSftMaskLib70._ISftMaskEvents_KeyPressEvent) Handles CHILD3DAYCAREMOMAMT.KeyPressEvent
-		Dim KeyAscii As Short = eventArgs.keyAscii
-		If KeyAscii = 13 Then
+		If eventArgs.keyAscii = Keys.Return Then
 			On Error Resume Next
 			If CHILD3DAYCAREMOMAMT.TextDisplay = "" Then
 				CHILD3DAYCAREMOMAMT.Text = "0"
 			End If
-			If CStr(CHILDNAME(3).TextDisplay) = "" Or CDate(CHILD3BIRTHDATE.Text) = CDate("00:00:00") Then
+			If CHILDNAME(3).TextDisplay = "" Or CDate(CHILD3BIRTHDATE.Text) = CDate("00:00:00") Then
 				If CDbl(CHILD3DAYCAREMOMAMT.TextDisplay) > 0 Then
 					Dim Resp As Object
 					Resp = MsgBox("A name and birthdate must be entered in order to enter child care costs", MsgBoxStyle.OkOnly + MsgBoxStyle.Critical, "Child Care Entry")
@@ -360,10 +337,8 @@ Partial Friend Class FrmMainWin99
 				End If
 			End If
 			Dim strControlName As String
-			Dim strControlSettings As String
 			strControlName = CHILD3DAYCAREMOMAMT.Name
-			strControlSettings = CHILD3DAYCAREMOMAMT.TextDisplay
-			Call ResetFieldInF1Book(strControlName, strControlSettings, True)
+			Call ResetFieldInF1Book(strControlName, CHILD3DAYCAREMOMAMT.TextDisplay, True)
 			CHILD3DAYCAREMOMAMT.Name = strControlName
 			UpdateTotalChildCareCostLabels()
 		End If
@@ -374,7 +349,7 @@ Partial Friend Class FrmMainWin99
 		If CHILD3DAYCAREMOMAMT.TextDisplay = "" Then
 			CHILD3DAYCAREMOMAMT.Text = "0"
 		End If
-		If CStr(CHILDNAME(3).TextDisplay) = "" Or CDate(CHILD3BIRTHDATE.Text) = CDate("00:00:00") Then
+		If CHILDNAME(3).TextDisplay = "" Or CDate(CHILD3BIRTHDATE.Text) = CDate("00:00:00") Then
 			If CDbl(CHILD3DAYCAREMOMAMT.TextDisplay) > 0 Then
 				Dim Resp As Object
 				Resp = MsgBox("A name and birthdate must be entered in order to enter child care costs", MsgBoxStyle.OkOnly + MsgBoxStyle.Critical, "Child Care Entry")
@@ -382,10 +357,8 @@ Partial Friend Class FrmMainWin99
 			End If
 		End If
 		Dim strControlName As String
-		Dim strControlSettings As String
 		strControlName = CHILD3DAYCAREMOMAMT.Name
-		strControlSettings = CHILD3DAYCAREMOMAMT.TextDisplay
-		Call ResetFieldInF1Book(strControlName, strControlSettings, True)
+		Call ResetFieldInF1Book(strControlName, CHILD3DAYCAREMOMAMT.TextDisplay, True)
 		CHILD3DAYCAREMOMAMT.Name = strControlName
 		UpdateTotalChildCareCostLabels()
     End Sub
@@ -409,13 +382,12 @@ Partial Friend Class FrmMainWin99
     End Sub
 	
 	Private Sub CHILD4DAYCAREMOMAMT_KeyPressEvent(ByVal eventSender As System.Object, ByVal eventArgs As AxSftMaskLib70._ISftMaskEvents_KeyPressEvent) Handles CHILD4DAYCAREMOMAMT.KeyPressEvent
-		Dim KeyAscii As Short = eventArgs.keyAscii
-		If KeyAscii = 13 Then
+		If eventArgs.keyAscii = Keys.Return Then
 			On Error Resume Next
 			If CHILD4DAYCAREMOMAMT.TextDisplay = "" Then
 				CHILD4DAYCAREMOMAMT.Text = "0"
 			End If
-			If CStr(CHILDNAME(4).TextDisplay) = "" Or CDate(CHILD4BIRTHDATE.Text) = CDate("00:00:00") Then
+			If CHILDNAME(4).TextDisplay = "" Or CDate(CHILD4BIRTHDATE.Text) = CDate("00:00:00") Then
 				If CDbl(CHILD4DAYCAREMOMAMT.TextDisplay) > 0 Then
 					Dim Resp As Object
 					Resp = MsgBox("A name and birthdate must be entered in order to enter child care costs", MsgBoxStyle.OkOnly + MsgBoxStyle.Critical, "Child Care Entry")
@@ -423,10 +395,8 @@ Partial Friend Class FrmMainWin99
 				End If
 			End If
 			Dim strControlName As String
-			Dim strControlSettings As String
 			strControlName = CHILD4DAYCAREMOMAMT.Name
-			strControlSettings = CHILD4DAYCAREMOMAMT.TextDisplay
-			Call ResetFieldInF1Book(strControlName, strControlSettings, True)
+			Call ResetFieldInF1Book(strControlName, CHILD4DAYCAREMOMAMT.TextDisplay, True)
 			CHILD4DAYCAREMOMAMT.Name = strControlName
 			UpdateTotalChildCareCostLabels()
 		End If
@@ -437,7 +407,7 @@ Partial Friend Class FrmMainWin99
 		If CHILD4DAYCAREMOMAMT.TextDisplay = "" Then
 			CHILD4DAYCAREMOMAMT.Text = "0"
 		End If
-		If CStr(CHILDNAME(4).TextDisplay) = "" Or CDate(CHILD4BIRTHDATE.Text) = CDate("00:00:00") Then
+		If CHILDNAME(4).TextDisplay = "" Or CDate(CHILD4BIRTHDATE.Text) = CDate("00:00:00") Then
 			If CDbl(CHILD4DAYCAREMOMAMT.TextDisplay) > 0 Then
 				Dim Resp As Object
 				Resp = MsgBox("A name and birthdate must be entered in order to enter child care costs", MsgBoxStyle.OkOnly + MsgBoxStyle.Critical, "Child Care Entry")
@@ -445,10 +415,8 @@ Partial Friend Class FrmMainWin99
 			End If
 		End If
 		Dim strControlName As String
-		Dim strControlSettings As String
 		strControlName = CHILD4DAYCAREMOMAMT.Name
-		strControlSettings = CHILD4DAYCAREMOMAMT.TextDisplay
-		Call ResetFieldInF1Book(strControlName, strControlSettings, True)
+		Call ResetFieldInF1Book(strControlName, CHILD4DAYCAREMOMAMT.TextDisplay, True)
 		CHILD4DAYCAREMOMAMT.Name = strControlName
 		UpdateTotalChildCareCostLabels()
     End Sub
@@ -472,13 +440,12 @@ Partial Friend Class FrmMainWin99
     End Sub
 	
 	Private Sub CHILD5DAYCAREMOMAMT_KeyPressEvent(ByVal eventSender As System.Object, ByVal eventArgs As AxSftMaskLib70._ISftMaskEvents_KeyPressEvent) Handles CHILD5DAYCAREMOMAMT.KeyPressEvent
-		Dim KeyAscii As Short = eventArgs.keyAscii
-		If KeyAscii = 13 Then
+		If eventArgs.keyAscii = Keys.Return Then
 			On Error Resume Next
 			If CHILD5DAYCAREMOMAMT.TextDisplay = "" Then
 				CHILD5DAYCAREMOMAMT.Text = "0"
 			End If
-			If CStr(CHILDNAME(5).TextDisplay) = "" Or CDate(CHILD5BIRTHDATE.Text) = CDate("00:00:00") Then
+			If CHILDNAME(5).TextDisplay = "" Or CDate(CHILD5BIRTHDATE.Text) = CDate("00:00:00") Then
 				If CDbl(CHILD5DAYCAREMOMAMT.TextDisplay) > 0 Then
 					Dim Resp As Object
 					Resp = MsgBox("A name and birthdate must be entered in order to enter child care costs", MsgBoxStyle.OkOnly + MsgBoxStyle.Critical, "Child Care Entry")
@@ -486,10 +453,8 @@ Partial Friend Class FrmMainWin99
 				End If
 			End If
 			Dim strControlName As String
-			Dim strControlSettings As String
 			strControlName = CHILD5DAYCAREMOMAMT.Name
-			strControlSettings = CHILD5DAYCAREMOMAMT.TextDisplay
-			Call ResetFieldInF1Book(strControlName, strControlSettings, True)
+			Call ResetFieldInF1Book(strControlName, CHILD5DAYCAREMOMAMT.TextDisplay, True)
 			CHILD5DAYCAREMOMAMT.Name = strControlName
 			UpdateTotalChildCareCostLabels()
 		End If
@@ -500,7 +465,7 @@ Partial Friend Class FrmMainWin99
 		If CHILD5DAYCAREMOMAMT.TextDisplay = "" Then
 			CHILD5DAYCAREMOMAMT.Text = "0"
 		End If
-		If CStr(CHILDNAME(5).TextDisplay) = "" Or CDate(CHILD5BIRTHDATE.Text) = CDate("00:00:00") Then
+		If CHILDNAME(5).TextDisplay = "" Or CDate(CHILD5BIRTHDATE.Text) = CDate("00:00:00") Then
 			If CDbl(CHILD5DAYCAREMOMAMT.TextDisplay) > 0 Then
 				Dim Resp As Object
 				Resp = MsgBox("A name and birthdate must be entered in order to enter child care costs", MsgBoxStyle.OkOnly + MsgBoxStyle.Critical, "Child Care Entry")
@@ -508,10 +473,8 @@ Partial Friend Class FrmMainWin99
 			End If
 		End If
 		Dim strControlName As String
-		Dim strControlSettings As String
 		strControlName = CHILD5DAYCAREMOMAMT.Name
-		strControlSettings = CHILD5DAYCAREMOMAMT.TextDisplay
-		Call ResetFieldInF1Book(strControlName, strControlSettings, True)
+		Call ResetFieldInF1Book(strControlName, CHILD5DAYCAREMOMAMT.TextDisplay, True)
 		CHILD5DAYCAREMOMAMT.Name = strControlName
 		UpdateTotalChildCareCostLabels()
     End Sub
@@ -535,13 +498,12 @@ Partial Friend Class FrmMainWin99
     End Sub
 	
 	Private Sub CHILD6DAYCAREMOMAMT_KeyPressEvent(ByVal eventSender As System.Object, ByVal eventArgs As AxSftMaskLib70._ISftMaskEvents_KeyPressEvent) Handles CHILD6DAYCAREMOMAMT.KeyPressEvent
-		Dim KeyAscii As Short = eventArgs.keyAscii
-		If KeyAscii = 13 Then
+		If eventArgs.keyAscii = Keys.Return Then
 			On Error Resume Next
 			If CHILD6DAYCAREMOMAMT.TextDisplay = "" Then
 				CHILD6DAYCAREMOMAMT.Text = "0"
 			End If
-			If CStr(CHILDNAME(6).TextDisplay) = "" Or CDate(CHILD6BIRTHDATE.Text) = CDate("00:00:00") Then
+			If CHILDNAME(6).TextDisplay = "" Or CDate(CHILD6BIRTHDATE.Text) = CDate("00:00:00") Then
 				If CDbl(CHILD6DAYCAREMOMAMT.TextDisplay) > 0 Then
 					Dim Resp As Object
 					Resp = MsgBox("A name and birthdate must be entered in order to enter child care costs", MsgBoxStyle.OkOnly + MsgBoxStyle.Critical, "Child Care Entry")
@@ -549,10 +511,8 @@ Partial Friend Class FrmMainWin99
 				End If
 			End If
 			Dim strControlName As String
-			Dim strControlSettings As String
 			strControlName = CHILD6DAYCAREMOMAMT.Name
-			strControlSettings = CHILD6DAYCAREMOMAMT.TextDisplay
-			Call ResetFieldInF1Book(strControlName, strControlSettings, True)
+			Call ResetFieldInF1Book(strControlName, CHILD6DAYCAREMOMAMT.TextDisplay, True)
 			CHILD6DAYCAREMOMAMT.Name = strControlName
 			UpdateTotalChildCareCostLabels()
 		End If
@@ -563,7 +523,7 @@ Partial Friend Class FrmMainWin99
 		If CHILD6DAYCAREMOMAMT.TextDisplay = "" Then
 			CHILD6DAYCAREMOMAMT.Text = "0"
 		End If
-		If CStr(CHILDNAME(6).TextDisplay) = "" Or CDate(CHILD6BIRTHDATE.Text) = CDate("00:00:00") Then
+		If CHILDNAME(6).TextDisplay = "" Or CDate(CHILD6BIRTHDATE.Text) = CDate("00:00:00") Then
 			If CDbl(CHILD6DAYCAREMOMAMT.TextDisplay) > 0 Then
 				Dim Resp As Object
 				Resp = MsgBox("A name and birthdate must be entered in order to enter child care costs", MsgBoxStyle.OkOnly + MsgBoxStyle.Critical, "Child Care Entry")
@@ -571,10 +531,8 @@ Partial Friend Class FrmMainWin99
 			End If
 		End If
 		Dim strControlName As String
-		Dim strControlSettings As String
 		strControlName = CHILD6DAYCAREMOMAMT.Name
-		strControlSettings = CHILD6DAYCAREMOMAMT.TextDisplay
-		Call ResetFieldInF1Book(strControlName, strControlSettings, True)
+		Call ResetFieldInF1Book(strControlName, CHILD6DAYCAREMOMAMT.TextDisplay, True)
 		CHILD6DAYCAREMOMAMT.Name = strControlName
 		UpdateTotalChildCareCostLabels()
     End Sub
@@ -601,13 +559,12 @@ Partial Friend Class FrmMainWin99
 	''' Same rules as the mother's amount, applied to the father's amount for child 1.
 	''' </summary>
 	Private Sub CHILD1DAYCAREDADAMT_KeyPressEvent(ByVal eventSender As System.Object, ByVal eventArgs As AxSftMaskLib70._ISftMaskEvents_KeyPressEvent) Handles CHILD1DAYCAREDADAMT.KeyPressEvent
-		Dim KeyAscii As Short = eventArgs.keyAscii
 		On Error Resume Next
-		If KeyAscii = 13 Then
+		If eventArgs.keyAscii = Keys.Return Then
 			If CHILD1DAYCAREDADAMT.TextDisplay = "" Then
 				CHILD1DAYCAREDADAMT.Text = "0"
 			End If
-			If CStr(CHILDNAME(1).TextDisplay) = "" Or CDate(CHILD1BIRTHDATE.Text) = CDate("00:00:00") Then
+			If CHILDNAME(1).TextDisplay = "" Or CDate(CHILD1BIRTHDATE.Text) = CDate("00:00:00") Then
 				If CDbl(CHILD1DAYCAREDADAMT.TextDisplay) > 0 Then
 					Dim Resp As Object
 					Resp = MsgBox("A name and birthdate must be entered in order to enter child care costs", MsgBoxStyle.OkOnly + MsgBoxStyle.Critical, "Child Care Entry")
@@ -615,10 +572,8 @@ Partial Friend Class FrmMainWin99
 				End If
 			End If
 			Dim strControlName As String
-			Dim strControlSettings As String
 			strControlName = CHILD1DAYCAREDADAMT.Name
-			strControlSettings = CHILD1DAYCAREDADAMT.TextDisplay
-			Call ResetFieldInF1Book(strControlName, strControlSettings, True)
+			Call ResetFieldInF1Book(strControlName, CHILD1DAYCAREDADAMT.TextDisplay, True)
 			CHILD1DAYCAREDADAMT.Name = strControlName
 			UpdateTotalChildCareCostLabels()
 		End If

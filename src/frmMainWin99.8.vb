@@ -47,7 +47,7 @@ Partial Friend Class FrmMainWin99
 				' When the date is cleared, an empty value is written and the field status is
 				' refreshed, but SetDisabledListContents is not called, so the list keeps its
 				' current contents.
-				CSC_Utilities.ResetFieldInF1Book(CHILD6BIRTHDATE.Name, CStr(""), True)
+				CSC_Utilities.ResetFieldInF1Book(CHILD6BIRTHDATE.Name, "", True)
 				Dim CHILDDisableStatus As Object = CSC_MO_UTILITIES.getDisableStatus(6)
 				System.Windows.Forms.Application.DoEvents()
 				Call CSC_MO_UTILITIES.SetDisabledFieldStatus(6, CBool(CHILDDisableStatus))
@@ -95,7 +95,7 @@ Partial Friend Class FrmMainWin99
 				CHILD6BIRTHDATE.Focus()
 			End If
 		Else
-			CSC_Utilities.ResetFieldInF1Book(CHILD6BIRTHDATE.Name, CStr(""), True)
+			CSC_Utilities.ResetFieldInF1Book(CHILD6BIRTHDATE.Name, "", True)
 		End If
 		' The white background is restored on every exit path, valid or not.
 		CHILD6BIRTHDATE.CtlBackColor = System.Drawing.ColorTranslator.FromOle(&HFFFFFF)
@@ -107,11 +107,11 @@ Partial Friend Class FrmMainWin99
 		' writes "M" and 2 writes "F". With no selection (-1), nothing is written, but both
 		' visibility refreshes below still run.
 		If CHILD2CUSTODIAN.SelectedIndex = 0 Then
-			CSC_Utilities.ResetFieldInF1Book(CStr(CHILD2CUSTODIAN.Name), " ", False)
+			CSC_Utilities.ResetFieldInF1Book(CHILD2CUSTODIAN.Name, " ", False)
 		ElseIf CHILD2CUSTODIAN.SelectedIndex = 1 Then 
-			CSC_Utilities.ResetFieldInF1Book(CStr(CHILD2CUSTODIAN.Name), "M", False)
+			CSC_Utilities.ResetFieldInF1Book(CHILD2CUSTODIAN.Name, "M", False)
 		ElseIf CHILD2CUSTODIAN.SelectedIndex = 2 Then 
-			CSC_Utilities.ResetFieldInF1Book(CStr(CHILD2CUSTODIAN.Name), "F", False)
+			CSC_Utilities.ResetFieldInF1Book(CHILD2CUSTODIAN.Name, "F", False)
 		End If
 		' Both visibility routines run after every change so the split-custody and overnight
 		' labels follow the current custodian choices.
@@ -122,20 +122,20 @@ Partial Friend Class FrmMainWin99
 	Private Sub CHILD2CUSTODIAN_Enter(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles CHILD2CUSTODIAN.Enter
 		Dim index As String
 		Dim Errorfound As Boolean
-		Dim mindexreset As Short
+		Dim ErrorChild As Short
 		Dim ErrorIndex As Short
 		
 		index = "2"
-		mindexreset = 0
+		ErrorChild = 0
 		Errorfound = False
 		ErrorIndex = 0
 		
 		' Earlier child entries are validated before the custodian list can take focus. On an
 		' error the focus is moved to the faulty field, and this list is neither highlighted nor
 		' recorded in SSTab1.Tag.
-		Call CSC_MO_UTILITIES.validateMOChildData(index, Errorfound, mindexreset, ErrorIndex, True)
+		Call CSC_MO_UTILITIES.validateMOChildData(index, Errorfound, ErrorChild, ErrorIndex, True)
 		If Errorfound = True Then
-			Call CSC_MO_UTILITIES.SetMOChildErrorFocus(mindexreset, ErrorIndex)
+			Call CSC_MO_UTILITIES.SetMOChildErrorFocus(ErrorChild, ErrorIndex)
 		Else
 			' FromOle reads the value as &HBBGGRR, so &HC0FFFF gives red 255, green 255, blue 192,
 			' a pale yellow that marks the active field.
@@ -175,11 +175,11 @@ Partial Friend Class FrmMainWin99
 	Public Sub CHILD3CUSTODIAN_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles CHILD3CUSTODIAN.SelectedIndexChanged
 		
 		If CHILD3CUSTODIAN.SelectedIndex = 0 Then
-			CSC_Utilities.ResetFieldInF1Book(CStr(CHILD3CUSTODIAN.Name), " ", False)
+			CSC_Utilities.ResetFieldInF1Book(CHILD3CUSTODIAN.Name, " ", False)
 		ElseIf CHILD3CUSTODIAN.SelectedIndex = 1 Then 
-			CSC_Utilities.ResetFieldInF1Book(CStr(CHILD3CUSTODIAN.Name), "M", False)
+			CSC_Utilities.ResetFieldInF1Book(CHILD3CUSTODIAN.Name, "M", False)
 		ElseIf CHILD3CUSTODIAN.SelectedIndex = 2 Then 
-			CSC_Utilities.ResetFieldInF1Book(CStr(CHILD3CUSTODIAN.Name), "F", False)
+			CSC_Utilities.ResetFieldInF1Book(CHILD3CUSTODIAN.Name, "F", False)
 		End If
 		CSC_MO_UTILITIES.SetMoSplitcustodyLabelVisibility()
 		Call CSC_MO_UTILITIES.SetOvernightAdjustmentVisibility()
@@ -188,17 +188,17 @@ Partial Friend Class FrmMainWin99
 	Private Sub CHILD3CUSTODIAN_Enter(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles CHILD3CUSTODIAN.Enter
 		Dim index As String
 		Dim Errorfound As Boolean
-		Dim mindexreset As Short
+		Dim ErrorChild As Short
 		Dim ErrorIndex As Short
 		
 		index = "3"
-		mindexreset = 0
+		ErrorChild = 0
 		Errorfound = False
 		ErrorIndex = 0
 		
-		Call CSC_MO_UTILITIES.validateMOChildData(index, Errorfound, mindexreset, ErrorIndex, True)
+		Call CSC_MO_UTILITIES.validateMOChildData(index, Errorfound, ErrorChild, ErrorIndex, True)
 		If Errorfound = True Then
-			Call CSC_MO_UTILITIES.SetMOChildErrorFocus(mindexreset, ErrorIndex)
+			Call CSC_MO_UTILITIES.SetMOChildErrorFocus(ErrorChild, ErrorIndex)
 		Else
 			CHILD3CUSTODIAN.BackColor = System.Drawing.ColorTranslator.FromOle(&HC0FFFF)
 			SSTab1.Tag = 3
@@ -231,11 +231,11 @@ Partial Friend Class FrmMainWin99
 	Public Sub CHILD4CUSTODIAN_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles CHILD4CUSTODIAN.SelectedIndexChanged
 		
 		If CHILD4CUSTODIAN.SelectedIndex = 0 Then
-			CSC_Utilities.ResetFieldInF1Book(CStr(CHILD4CUSTODIAN.Name), " ", False)
+			CSC_Utilities.ResetFieldInF1Book(CHILD4CUSTODIAN.Name, " ", False)
 		ElseIf CHILD4CUSTODIAN.SelectedIndex = 1 Then 
-			CSC_Utilities.ResetFieldInF1Book(CStr(CHILD4CUSTODIAN.Name), "M", False)
+			CSC_Utilities.ResetFieldInF1Book(CHILD4CUSTODIAN.Name, "M", False)
 		ElseIf CHILD4CUSTODIAN.SelectedIndex = 2 Then 
-			CSC_Utilities.ResetFieldInF1Book(CStr(CHILD4CUSTODIAN.Name), "F", False)
+			CSC_Utilities.ResetFieldInF1Book(CHILD4CUSTODIAN.Name, "F", False)
 		End If
 		CSC_MO_UTILITIES.SetMoSplitcustodyLabelVisibility()
 		Call CSC_MO_UTILITIES.SetOvernightAdjustmentVisibility()
@@ -244,17 +244,17 @@ Partial Friend Class FrmMainWin99
 	Private Sub CHILD4CUSTODIAN_Enter(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles CHILD4CUSTODIAN.Enter
 		Dim index As String
 		Dim Errorfound As Boolean
-		Dim mindexreset As Short
+		Dim ErrorChild As Short
 		Dim ErrorIndex As Short
 		
 		index = "4"
-		mindexreset = 0
+		ErrorChild = 0
 		Errorfound = False
 		ErrorIndex = 0
 		
-		Call CSC_MO_UTILITIES.validateMOChildData(index, Errorfound, mindexreset, ErrorIndex, True)
+		Call CSC_MO_UTILITIES.validateMOChildData(index, Errorfound, ErrorChild, ErrorIndex, True)
 		If Errorfound = True Then
-			Call CSC_MO_UTILITIES.SetMOChildErrorFocus(mindexreset, ErrorIndex)
+			Call CSC_MO_UTILITIES.SetMOChildErrorFocus(ErrorChild, ErrorIndex)
 		Else
 			CHILD4CUSTODIAN.BackColor = System.Drawing.ColorTranslator.FromOle(&HC0FFFF)
 			SSTab1.Tag = 4
@@ -289,11 +289,11 @@ Partial Friend Class FrmMainWin99
 	Public Sub CHILD5CUSTODIAN_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles CHILD5CUSTODIAN.SelectedIndexChanged
 		
 		If CHILD5CUSTODIAN.SelectedIndex = 0 Then
-			CSC_Utilities.ResetFieldInF1Book(CStr(CHILD5CUSTODIAN.Name), " ", False)
+			CSC_Utilities.ResetFieldInF1Book(CHILD5CUSTODIAN.Name, " ", False)
 		ElseIf CHILD5CUSTODIAN.SelectedIndex = 1 Then 
-			CSC_Utilities.ResetFieldInF1Book(CStr(CHILD5CUSTODIAN.Name), "M", False)
+			CSC_Utilities.ResetFieldInF1Book(CHILD5CUSTODIAN.Name, "M", False)
 		ElseIf CHILD5CUSTODIAN.SelectedIndex = 2 Then 
-			CSC_Utilities.ResetFieldInF1Book(CStr(CHILD5CUSTODIAN.Name), "F", False)
+			CSC_Utilities.ResetFieldInF1Book(CHILD5CUSTODIAN.Name, "F", False)
 		End If
 		CSC_MO_UTILITIES.SetMoSplitcustodyLabelVisibility()
 		Call CSC_MO_UTILITIES.SetOvernightAdjustmentVisibility()
@@ -302,17 +302,17 @@ Partial Friend Class FrmMainWin99
 	Private Sub CHILD5CUSTODIAN_Enter(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles CHILD5CUSTODIAN.Enter
 		Dim index As String
 		Dim Errorfound As Boolean
-		Dim mindexreset As Short
+		Dim ErrorChild As Short
 		Dim ErrorIndex As Short
 		
 		index = "5"
-		mindexreset = 0
+		ErrorChild = 0
 		Errorfound = False
 		ErrorIndex = 0
 		
-		Call CSC_MO_UTILITIES.validateMOChildData(index, Errorfound, mindexreset, ErrorIndex, True)
+		Call CSC_MO_UTILITIES.validateMOChildData(index, Errorfound, ErrorChild, ErrorIndex, True)
 		If Errorfound = True Then
-			Call CSC_MO_UTILITIES.SetMOChildErrorFocus(mindexreset, ErrorIndex)
+			Call CSC_MO_UTILITIES.SetMOChildErrorFocus(ErrorChild, ErrorIndex)
 		Else
 			CHILD5CUSTODIAN.BackColor = System.Drawing.ColorTranslator.FromOle(&HC0FFFF)
 			SSTab1.Tag = 5
@@ -347,11 +347,11 @@ Partial Friend Class FrmMainWin99
 	Public Sub CHILD6CUSTODIAN_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles CHILD6CUSTODIAN.SelectedIndexChanged
 		
 		If CHILD6CUSTODIAN.SelectedIndex = 0 Then
-			CSC_Utilities.ResetFieldInF1Book(CStr(CHILD6CUSTODIAN.Name), " ", False)
+			CSC_Utilities.ResetFieldInF1Book(CHILD6CUSTODIAN.Name, " ", False)
 		ElseIf CHILD6CUSTODIAN.SelectedIndex = 1 Then 
-			CSC_Utilities.ResetFieldInF1Book(CStr(CHILD6CUSTODIAN.Name), "M", False)
+			CSC_Utilities.ResetFieldInF1Book(CHILD6CUSTODIAN.Name, "M", False)
 		ElseIf CHILD6CUSTODIAN.SelectedIndex = 2 Then 
-			CSC_Utilities.ResetFieldInF1Book(CStr(CHILD6CUSTODIAN.Name), "F", False)
+			CSC_Utilities.ResetFieldInF1Book(CHILD6CUSTODIAN.Name, "F", False)
 		End If
 		CSC_MO_UTILITIES.SetMoSplitcustodyLabelVisibility()
 		Call CSC_MO_UTILITIES.SetOvernightAdjustmentVisibility()
@@ -360,17 +360,17 @@ Partial Friend Class FrmMainWin99
 	Private Sub CHILD6CUSTODIAN_Enter(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles CHILD6CUSTODIAN.Enter
 		Dim index As String
 		Dim Errorfound As Boolean
-		Dim mindexreset As Short
+		Dim ErrorChild As Short
 		Dim ErrorIndex As Short
 		
 		index = "6"
-		mindexreset = 0
+		ErrorChild = 0
 		Errorfound = False
 		ErrorIndex = 0
 		
-		Call CSC_MO_UTILITIES.validateMOChildData(index, Errorfound, mindexreset, ErrorIndex, True)
+		Call CSC_MO_UTILITIES.validateMOChildData(index, Errorfound, ErrorChild, ErrorIndex, True)
 		If Errorfound = True Then
-			Call CSC_MO_UTILITIES.SetMOChildErrorFocus(mindexreset, ErrorIndex)
+			Call CSC_MO_UTILITIES.SetMOChildErrorFocus(ErrorChild, ErrorIndex)
 		Else
 			CHILD6CUSTODIAN.BackColor = System.Drawing.ColorTranslator.FromOle(&HC0FFFF)
 			SSTab1.Tag = 6
@@ -403,8 +403,7 @@ Partial Friend Class FrmMainWin99
 		
 		Dim ErrorIndex As Short
 		Dim Errorfound As Boolean
-		Dim mindexreset As Short
-		Dim SSTabNo As Short
+		Dim ErrorChild As Short
 		
 		SSTab1.SelectedIndex = 1
 		Errorfound = False
@@ -419,15 +418,14 @@ Partial Friend Class FrmMainWin99
 			chk = True
 		End If
 		
-		Call CSC_MO_UTILITIES.validateMOChildData(CStr(Index), Errorfound, mindexreset, ErrorIndex, chk)
+		Call CSC_MO_UTILITIES.validateMOChildData(CStr(Index), Errorfound, ErrorChild, ErrorIndex, chk)
 		If Errorfound = True Then
-			Call CSC_MO_UTILITIES.SetMOChildErrorFocus(mindexreset, ErrorIndex)
+			Call CSC_MO_UTILITIES.SetMOChildErrorFocus(ErrorChild, ErrorIndex)
 		Else
 			CHILDNAME(Index).SelStart = 0
 			' The trimmed display text is selected so that typing replaces the whole name.
 			CHILDNAME(Index).SelLength = Len(Trim(CHILDNAME(Index).TextDisplay))
-			SSTabNo = Index
-			SSTab1.Tag = SSTabNo
+			SSTab1.Tag = Index
 		End If
 	End Sub
 	
@@ -441,8 +439,6 @@ Partial Friend Class FrmMainWin99
 	Private Sub CHILDNAME_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles CHILDNAME.Leave
 		Dim Index As Short = CHILDNAME.GetIndex(eventSender)
 		
-		Dim SSTabNo As Short
-		
 		' The worksheet field name is built from the index, so index 3 writes to "CHILD3NAME". The
 		' KeyPress handler builds the same name, and both must stay in step.
 		CSC_Utilities.ResetFieldInF1Book("CHILD" & CStr(Index) & "NAME", CHILDNAME(Index).Text, False)
@@ -451,8 +447,7 @@ Partial Friend Class FrmMainWin99
 			' index.
 			SSTab1.Tag = Label3.Tag
 		Else 
-			SSTabNo = Index
-			SSTab1.Tag = SSTabNo
+			SSTab1.Tag = Index
 		End If
 		Label13.Tag = "0"
 	End Sub
@@ -462,9 +457,9 @@ Partial Friend Class FrmMainWin99
 		' COHABIT position 0 writes "N" and position 1 writes "Y". Any other position writes
 		' nothing.
 		If COHABIT.SelectedIndex = 0 Then
-			CSC_Utilities.ResetFieldInF1Book(CStr(COHABIT.Name), "N", False)
+			CSC_Utilities.ResetFieldInF1Book(COHABIT.Name, "N", False)
 		ElseIf COHABIT.SelectedIndex = 1 Then 
-			CSC_Utilities.ResetFieldInF1Book(CStr(COHABIT.Name), "Y", False)
+			CSC_Utilities.ResetFieldInF1Book(COHABIT.Name, "Y", False)
 		End If
 	End Sub
 	
@@ -492,7 +487,7 @@ Partial Friend Class FrmMainWin99
 					UseOptional = CStr(MsgBox("Click YES to enter Override for PETITIONER" & vbCrLf & vbCrLf & "Click NO to enter Override for RESPONDENT", MsgBoxStyle.Question + MsgBoxStyle.AbortRetryIgnore + MsgBoxStyle.OkCancel, "Select Override"))
 					' Yes selects the petitioner (1), and every other answer selects the
 					' respondent (2).
-					If CStr(UseOptional) = CStr(MsgBoxResult.Yes) Then
+					If UseOptional = CStr(MsgBoxResult.Yes) Then
 						UseOptionalIndex = 1
 					Else
 						UseOptionalIndex = 2
@@ -526,14 +521,14 @@ Partial Friend Class FrmMainWin99
 		If eventArgs.keyAscii = System.Windows.Forms.Keys.Return Then
 			' Enter and Leave write the same value, so the worksheet is updated whether the user
 			' presses Enter or tabs away.
-			CSC_Utilities.ResetFieldInF1Book(COURTLINE2.Name, CStr(COURTLINE2.Text), False)
+			CSC_Utilities.ResetFieldInF1Book(COURTLINE2.Name, COURTLINE2.Text, False)
 		End If
 	End Sub
 	
 	
 	Public Sub COURTLINE2_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles COURTLINE2.Leave
 		
-		CSC_Utilities.ResetFieldInF1Book(COURTLINE2.Name, CStr(COURTLINE2.Text), False)
+		CSC_Utilities.ResetFieldInF1Book(COURTLINE2.Name, COURTLINE2.Text, False)
 	End Sub
 	
 	Public Sub COURTNAME_Enter(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles COURTNAME.Enter
@@ -543,13 +538,13 @@ Partial Friend Class FrmMainWin99
 	
 	Public Sub COURTNAME_KeyPressEvent(ByVal eventSender As System.Object, ByVal eventArgs As AxSftMaskLib70._ISftMaskEvents_KeyPressEvent) Handles COURTNAME.KeyPressEvent
 		If eventArgs.keyAscii = System.Windows.Forms.Keys.Return Then
-			CSC_Utilities.ResetFieldInF1Book(COURTNAME.Name, CStr(COURTNAME.Text), False)
+			CSC_Utilities.ResetFieldInF1Book(COURTNAME.Name, COURTNAME.Text, False)
 		End If
 	End Sub
 	
 	
 	Public Sub COURTNAME_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles COURTNAME.Leave
-		CSC_Utilities.ResetFieldInF1Book(COURTNAME.Name, CStr(COURTNAME.Text), False)
+		CSC_Utilities.ResetFieldInF1Book(COURTNAME.Name, COURTNAME.Text, False)
 	End Sub
 	
 	Public Sub COURTNO_Enter(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles COURTNO.Enter
@@ -562,13 +557,13 @@ Partial Friend Class FrmMainWin99
 	
 	Public Sub COURTNO_KeyPressEvent(ByVal eventSender As System.Object, ByVal eventArgs As AxSftMaskLib70._ISftMaskEvents_KeyPressEvent) Handles COURTNO.KeyPressEvent
 		If eventArgs.keyAscii = System.Windows.Forms.Keys.Return Then
-			CSC_Utilities.ResetFieldInF1Book(COURTNO.Name, CStr(COURTNO.Text), False)
+			CSC_Utilities.ResetFieldInF1Book(COURTNO.Name, COURTNO.Text, False)
 		End If
 	End Sub
 	
 	
 	Public Sub COURTNO_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles COURTNO.Leave
-		CSC_Utilities.ResetFieldInF1Book(COURTNO.Name, CStr(COURTNO.Text), False)
+		CSC_Utilities.ResetFieldInF1Book(COURTNO.Name, COURTNO.Text, False)
 	End Sub
 	
 	Public Sub CUSTODIAL_Click()
@@ -577,14 +572,14 @@ Partial Friend Class FrmMainWin99
 		If eventArgs.keyAscii = System.Windows.Forms.Keys.Return Then
 			' The low-income label is recomputed right after each write of this expense, on both
 			' Enter and leave, so it matches the value just stored.
-			CSC_Utilities.ResetFieldInF1Book(DADBUSEXP.Name, CStr(DADBUSEXP.TextDisplay), True)
+			CSC_Utilities.ResetFieldInF1Book(DADBUSEXP.Name, DADBUSEXP.TextDisplay, True)
 			
 			Label25(13).Visible = CSC_MO_UTILITIES.LowIncomeLimitsApply()
 		End If
 	End Sub
 	
 	Public Sub DADBUSEXP_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles DADBUSEXP.Leave
-		CSC_Utilities.ResetFieldInF1Book(DADBUSEXP.Name, CStr(DADBUSEXP.TextDisplay), True)
+		CSC_Utilities.ResetFieldInF1Book(DADBUSEXP.Name, DADBUSEXP.TextDisplay, True)
 		
 		Label25(13).Visible = CSC_MO_UTILITIES.LowIncomeLimitsApply()
 	End Sub
@@ -592,9 +587,9 @@ Partial Friend Class FrmMainWin99
 	Public Sub DADCOHABIT_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles DADCOHABIT.SelectedIndexChanged
 		
 		If DADCOHABIT.SelectedIndex = 0 Then
-			CSC_Utilities.ResetFieldInF1Book(CStr(DADCOHABIT.Name), "N", False)
+			CSC_Utilities.ResetFieldInF1Book(DADCOHABIT.Name, "N", False)
 		ElseIf DADCOHABIT.SelectedIndex = 1 Then 
-			CSC_Utilities.ResetFieldInF1Book(CStr(DADCOHABIT.Name), "Y", False)
+			CSC_Utilities.ResetFieldInF1Book(DADCOHABIT.Name, "Y", False)
 		End If
 		
 	End Sub
@@ -616,7 +611,7 @@ Partial Friend Class FrmMainWin99
 	
 	Public Sub DADEXMEDICAL_KeyPressEvent(ByVal eventSender As System.Object, ByVal eventArgs As AxSftMaskLib70._ISftMaskEvents_KeyPressEvent) Handles DADEXMEDICAL.KeyPressEvent
 		If eventArgs.keyAscii = System.Windows.Forms.Keys.Return Then
-			CSC_Utilities.ResetFieldInF1Book(DADEXMEDICAL.Name, CStr(DADEXMEDICAL.TextDisplay), False)
+			CSC_Utilities.ResetFieldInF1Book(DADEXMEDICAL.Name, DADEXMEDICAL.TextDisplay, False)
 			
 		End If
 	End Sub
