@@ -17,8 +17,6 @@ Module CSC_GLOBALS
     Public gRepaintOff As Boolean
     ' Set by savefile when the user cancels the save dialog.
     Public gbSaveCancelled As Boolean
-    Public gcurrent_row As Integer
-    Public gcurrent_col As Integer
     Public gbAUTOSAVE As Boolean
     ' Set by frmAskForUpdate: True when the user chose to get the update.
     Public gbUpdateCheck As Boolean

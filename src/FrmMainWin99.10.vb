@@ -3,9 +3,6 @@ Option Explicit On
 Imports VB6 = Microsoft.VisualBasic.Compatibility.VB6
 Partial Friend Class FrmMainWin99
 	Inherits System.Windows.Forms.Form
-#Region "Windows Code"
-
-#End Region
 
 	Public Sub FrmMainWin99_Resize(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Me.Resize
 		Cursor = System.Windows.Forms.Cursors.WaitCursor
@@ -40,10 +37,10 @@ Partial Friend Class FrmMainWin99
 			' The custom text is kept in Tag only while the box is visible. Moving between the
 			' fixed choices therefore does not overwrite it with "Petitioner", "Respondent" or
 			' "Court".
-			If CType(OTHERFORWHO, System.Windows.Forms.Control).Visible Then
-				CType(OTHERFORWHO, System.Windows.Forms.Control).Tag = OTHERFORWHO.Text
+			If OTHERFORWHO.Visible Then
+				OTHERFORWHO.Tag = OTHERFORWHO.Text
 			End If
-			CType(OTHERFORWHO, System.Windows.Forms.Control).Visible = False
+			OTHERFORWHO.Visible = False
 			' FORWHO is stored in the book as a one-letter code: M, F, C or O for choices 0 to 3.
 			ResetFieldInF1Book((FORWHO.Name), "M", False)
 			OTHERFORWHO.Text = "Petitioner"
@@ -51,30 +48,30 @@ Partial Friend Class FrmMainWin99
 			' get focus to raise Leave.
 			OTHERFORWHO_Leave(OTHERFORWHO, New System.EventArgs())
 		ElseIf FORWHO.SelectedIndex = 1 Then
-			If CType(OTHERFORWHO, System.Windows.Forms.Control).Visible Then
-				CType(OTHERFORWHO, System.Windows.Forms.Control).Tag = OTHERFORWHO.Text
+			If OTHERFORWHO.Visible Then
+				OTHERFORWHO.Tag = OTHERFORWHO.Text
 			End If
-			CType(OTHERFORWHO, System.Windows.Forms.Control).Visible = False
+			OTHERFORWHO.Visible = False
 			ResetFieldInF1Book((FORWHO.Name), "F", False)
 			OTHERFORWHO.Text = "Respondent"
 			OTHERFORWHO_Leave(OTHERFORWHO, New System.EventArgs())
 		ElseIf FORWHO.SelectedIndex = 2 Then
-			If CType(OTHERFORWHO, System.Windows.Forms.Control).Visible Then
-				CType(OTHERFORWHO, System.Windows.Forms.Control).Tag = OTHERFORWHO.Text
+			If OTHERFORWHO.Visible Then
+				OTHERFORWHO.Tag = OTHERFORWHO.Text
 			End If
-			CType(OTHERFORWHO, System.Windows.Forms.Control).Visible = False
+			OTHERFORWHO.Visible = False
 			ResetFieldInF1Book((FORWHO.Name), "C", False)
 			OTHERFORWHO.Text = "Court"
 			OTHERFORWHO_Leave(OTHERFORWHO, New System.EventArgs())
 		ElseIf FORWHO.SelectedIndex = 3 Then
 			' The text from Tag is restored only when the box was hidden, so text already showing
 			' is kept. An unset Tag gives an empty string through CStr.
-			If CType(OTHERFORWHO, System.Windows.Forms.Control).Visible = False Then
-				OTHERFORWHO.Text = CStr(CType(OTHERFORWHO, System.Windows.Forms.Control).Tag)
+			If OTHERFORWHO.Visible = False Then
+				OTHERFORWHO.Text = CStr(OTHERFORWHO.Tag)
 			End If
-			CType(OTHERFORWHO, System.Windows.Forms.Control).Visible = True
+			OTHERFORWHO.Visible = True
 			ResetFieldInF1Book((FORWHO.Name), "O", False)
-			CType(OTHERFORWHO, System.Windows.Forms.Control).Focus()
+			OTHERFORWHO.Focus()
 		End If
 
 	End Sub
@@ -86,34 +83,26 @@ Partial Friend Class FrmMainWin99
 	End Sub
 
 	Public Sub MAINTDAD_KeyPressEvent(ByVal eventSender As System.Object, ByVal eventArgs As AxSftMaskLib70._ISftMaskEvents_KeyPressEvent) Handles MAINTDAD.KeyPressEvent
-		Dim tmpstring As String
-		' keyAscii 13 is Enter, so the value reaches the book without leaving the field.
-		If eventArgs.keyAscii = 13 Then
-			tmpstring = MAINTDAD.TextDisplay()
-			ResetFieldInF1Book(MAINTDAD.Name, tmpstring, False)
+		' Enter sends the value to the book without leaving the field.
+		If eventArgs.keyAscii = Keys.Return Then
+			ResetFieldInF1Book(MAINTDAD.Name, MAINTDAD.TextDisplay(), False)
 		End If
 	End Sub
 
 	Public Sub MAINTDAD_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MAINTDAD.Leave
-		Dim tmpstring As String
-		tmpstring = MAINTDAD.TextDisplay()
-		ResetFieldInF1Book(MAINTDAD.Name, tmpstring, False)
+		ResetFieldInF1Book(MAINTDAD.Name, MAINTDAD.TextDisplay(), False)
 		' Only Leave refreshes the labels. Pressing Enter updates the book alone.
 		ReFreshLabels()
 	End Sub
 
 	Public Sub MAINTMOM_KeyPressEvent(ByVal eventSender As System.Object, ByVal eventArgs As AxSftMaskLib70._ISftMaskEvents_KeyPressEvent) Handles MAINTMOM.KeyPressEvent
-		Dim tmpstring As String
-		If eventArgs.keyAscii = 13 Then
-			tmpstring = MAINTMOM.TextDisplay()
-			ResetFieldInF1Book(MAINTMOM.Name, tmpstring, False)
+		If eventArgs.keyAscii = Keys.Return Then
+			ResetFieldInF1Book(MAINTMOM.Name, MAINTMOM.TextDisplay(), False)
 		End If
 	End Sub
 
 	Public Sub MAINTMOM_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MAINTMOM.Leave
-		Dim tmpstring As String
-		tmpstring = MAINTMOM.TextDisplay()
-		ResetFieldInF1Book(MAINTMOM.Name, tmpstring, False)
+		ResetFieldInF1Book(MAINTMOM.Name, MAINTMOM.TextDisplay(), False)
 		ReFreshLabels()
 	End Sub
 
@@ -297,59 +286,43 @@ ResetCursor:
 	End Sub
 
 	Private Sub MOMEXMEDICALDK_KeyPressEvent(ByVal eventSender As System.Object, ByVal eventArgs As AxSftMaskLib70._ISftMaskEvents_KeyPressEvent) Handles MOMEXMEDICALDK.KeyPressEvent
-		Dim tmpstring As String
-		If eventArgs.keyAscii = 13 Then
-			tmpstring = MOMEXMEDICALDK.TextDisplay()
-			ResetFieldInF1Book(MOMEXMEDICALDK.Name, tmpstring, False)
+		If eventArgs.keyAscii = Keys.Return Then
+			ResetFieldInF1Book(MOMEXMEDICALDK.Name, MOMEXMEDICALDK.TextDisplay(), False)
 		End If
 	End Sub
 
 	Private Sub MOMEXMEDICALDK_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MOMEXMEDICALDK.Leave
-		Dim tmpstring As String
-		tmpstring = MOMEXMEDICALDK.TextDisplay()
-		ResetFieldInF1Book(MOMEXMEDICALDK.Name, tmpstring, False)
+		ResetFieldInF1Book(MOMEXMEDICALDK.Name, MOMEXMEDICALDK.TextDisplay(), False)
 	End Sub
 
 	Private Sub MOMEXMEDICALMK_KeyPressEvent(ByVal eventSender As System.Object, ByVal eventArgs As AxSftMaskLib70._ISftMaskEvents_KeyPressEvent) Handles MOMEXMEDICALMK.KeyPressEvent
-		Dim tmpstring As String
-		If eventArgs.keyAscii = 13 Then
-			tmpstring = MOMEXMEDICALMK.TextDisplay()
-			ResetFieldInF1Book(MOMEXMEDICALMK.Name, tmpstring, False)
+		If eventArgs.keyAscii = Keys.Return Then
+			ResetFieldInF1Book(MOMEXMEDICALMK.Name, MOMEXMEDICALMK.TextDisplay(), False)
 		End If
 	End Sub
 
 	Private Sub MOMEXMEDICALMK_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MOMEXMEDICALMK.Leave
-		Dim tmpstring As String
-		tmpstring = MOMEXMEDICALMK.TextDisplay()
-		ResetFieldInF1Book(MOMEXMEDICALMK.Name, tmpstring, False)
+		ResetFieldInF1Book(MOMEXMEDICALMK.Name, MOMEXMEDICALMK.TextDisplay(), False)
 	End Sub
 
 	Private Sub MOMMEDINSDK_KeyPressEvent(ByVal eventSender As System.Object, ByVal eventArgs As AxSftMaskLib70._ISftMaskEvents_KeyPressEvent) Handles MOMMEDINSDK.KeyPressEvent
-		Dim tmpstring As String
-		If eventArgs.keyAscii = 13 Then
-			tmpstring = MOMMEDINSDK.TextDisplay()
-			ResetFieldInF1Book(MOMMEDINSDK.Name, tmpstring, False)
+		If eventArgs.keyAscii = Keys.Return Then
+			ResetFieldInF1Book(MOMMEDINSDK.Name, MOMMEDINSDK.TextDisplay(), False)
 		End If
 	End Sub
 
 	Private Sub MOMMEDINSDK_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MOMMEDINSDK.Leave
-		Dim tmpstring As String
-		tmpstring = MOMMEDINSDK.TextDisplay()
-		ResetFieldInF1Book(MOMMEDINSDK.Name, tmpstring, False)
+		ResetFieldInF1Book(MOMMEDINSDK.Name, MOMMEDINSDK.TextDisplay(), False)
 	End Sub
 
 	Private Sub MOMMEDINSMK_KeyPressEvent(ByVal eventSender As System.Object, ByVal eventArgs As AxSftMaskLib70._ISftMaskEvents_KeyPressEvent) Handles MOMMEDINSMK.KeyPressEvent
-		Dim tmpstring As String
-		If eventArgs.keyAscii = 13 Then
-			tmpstring = MOMMEDINSMK.TextDisplay()
-			ResetFieldInF1Book(MOMMEDINSMK.Name, tmpstring, False)
+		If eventArgs.keyAscii = Keys.Return Then
+			ResetFieldInF1Book(MOMMEDINSMK.Name, MOMMEDINSMK.TextDisplay(), False)
 		End If
 	End Sub
 
 	Private Sub MOMMEDINSMK_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MOMMEDINSMK.Leave
-		Dim tmpstring As String
-		tmpstring = MOMMEDINSMK.TextDisplay()
-		ResetFieldInF1Book(MOMMEDINSMK.Name, tmpstring, False)
+		ResetFieldInF1Book(MOMMEDINSMK.Name, MOMMEDINSMK.TextDisplay(), False)
 	End Sub
 
 	Public Sub MOMMFA_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MOMMFA.SelectedIndexChanged
@@ -364,16 +337,16 @@ ResetCursor:
 	Public Sub MOMMFA_Enter(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MOMMFA.Enter
 		Dim iTab As Short
 		Dim selCol As Short
-		Dim focusLeft_Renamed As Boolean
+		Dim errorFound As Boolean
 
 		iTab = 0
-		focusLeft_Renamed = False
+		errorFound = False
 		selCol = 0
-		' validateMOChildData returns its results through focusLeft_Renamed, iTab and selCol. When
-		' focusLeft_Renamed is set, focus goes to the reported tab and column, and the field is
+		' validateMOChildData returns its results through errorFound, iTab and selCol. When
+		' errorFound is set, focus goes to the reported tab and column, and the field is
 		' not marked as current.
-		validateMOChildData("MOMMFA", focusLeft_Renamed, iTab, selCol, True)
-		If focusLeft_Renamed Then
+		validateMOChildData("MOMMFA", errorFound, iTab, selCol, True)
+		If errorFound Then
 			SetMOChildErrorFocus(iTab, selCol)
 		Else
 			MOMMFA.BackColor = System.Drawing.ColorTranslator.FromOle(&HC0FFFF)
@@ -390,17 +363,17 @@ ResetCursor:
 	Public Sub MOMMFAKIDS_Enter(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MOMMFAKIDS.Enter
 		Dim iTab As Short
 		Dim selCol As Short
-		Dim focusLeft_Renamed As Boolean
+		Dim errorFound As Boolean
 		iTab = 0
 
 		' Entering this field brings tab 1 to the front.
 		SSTab1.SelectedIndex = 1
-		focusLeft_Renamed = False
+		errorFound = False
 		selCol = 0
-		validateMOChildData("MOMMFAKIDS", focusLeft_Renamed, iTab, selCol, True)
+		validateMOChildData("MOMMFAKIDS", errorFound, iTab, selCol, True)
 		' This copies the tag as it stands before the line below sets it to this field.
 		Label13.Tag = SSTab1.Tag
-		If focusLeft_Renamed Then
+		If errorFound Then
 			SetMOChildErrorFocus(iTab, selCol)
 		Else
 			SSTab1.Tag = "MOMMFAKIDS"
@@ -408,10 +381,8 @@ ResetCursor:
 	End Sub
 
 	Public Sub MOMMFAKIDS_KeyPressEvent(ByVal eventSender As System.Object, ByVal eventArgs As AxSftMaskLib70._ISftMaskEvents_KeyPressEvent) Handles MOMMFAKIDS.KeyPressEvent
-		Dim tmpstring As String
-		If eventArgs.keyAscii = 13 Then
-			tmpstring = MOMMFAKIDS.TextDisplay()
-			ResetFieldInF1Book(MOMMFAKIDS.Name, tmpstring, False)
+		If eventArgs.keyAscii = Keys.Return Then
+			ResetFieldInF1Book(MOMMFAKIDS.Name, MOMMFAKIDS.TextDisplay(), False)
 
 			' Non-numeric text leaves the enabled state as it was. CInt rounds, so text such as
 			' 0.4 counts as zero.
@@ -432,9 +403,7 @@ ResetCursor:
 	End Sub
 
 	Public Sub MOMMFAKIDS_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MOMMFAKIDS.Leave
-		Dim tmpstring As String
-		tmpstring = MOMMFAKIDS.TextDisplay()
-		ResetFieldInF1Book(MOMMFAKIDS.Name, tmpstring, False)
+		ResetFieldInF1Book(MOMMFAKIDS.Name, MOMMFAKIDS.TextDisplay(), False)
 		If IsNumeric(MOMMFAKIDS.TextDisplay) Then
 			If CInt(MOMMFAKIDS.TextDisplay) = 0 Then
 				MOMMFA.Enabled = False
@@ -455,18 +424,14 @@ ResetCursor:
 	End Sub
 
 	Public Sub MFASUPPORTMOM_KeyPressEvent(ByVal eventSender As System.Object, ByVal eventArgs As AxSftMaskLib70._ISftMaskEvents_KeyPressEvent) Handles MFASUPPORTMOM.KeyPressEvent
-		Dim tmpstring As String
-		If eventArgs.keyAscii = 13 Then
+		If eventArgs.keyAscii = Keys.Return Then
 			' This reads Text, where the other masked fields here read TextDisplay.
-			tmpstring = MFASUPPORTMOM.Text
-			ResetFieldInF1Book(MFASUPPORTMOM.Name, tmpstring, False)
+			ResetFieldInF1Book(MFASUPPORTMOM.Name, MFASUPPORTMOM.Text, False)
 		End If
 	End Sub
 
 	Public Sub MFASUPPORTMOM_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MFASUPPORTMOM.Leave
-		Dim tmpstring As String
-		tmpstring = MFASUPPORTMOM.Text
-		ResetFieldInF1Book(MFASUPPORTMOM.Name, tmpstring, False)
+		ResetFieldInF1Book(MFASUPPORTMOM.Name, MFASUPPORTMOM.Text, False)
 	End Sub
 
 	Public Sub mnufile1_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnufile1.Click
@@ -582,19 +547,16 @@ ResetCursor:
 
 	Public Sub mnuFileOpen_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuFileOpen.Click
 		Dim SrcWarning As Short
-		Dim svalue As String
 		Dim FyiFile As Boolean
 		Dim strfileName As String
 		Dim strVersion As String
 		Dim strMessage As String
-		Dim strTemp As String
 
 		strVersion = Get_sVersion()
 		strMessage = Get_sFullVersionName("")
 
 		If F1Book1.Modified Then
-			strTemp = "Do you want to save your changes?"
-			SrcWarning = MsgBox(strTemp, MsgBoxStyle.YesNoCancel + MsgBoxStyle.Question, strMessage & "-File Modified")
+			SrcWarning = MsgBox("Do you want to save your changes?", MsgBoxStyle.YesNoCancel + MsgBoxStyle.Question, strMessage & "-File Modified")
 
 			Select Case SrcWarning
 				Case MsgBoxResult.Yes
@@ -622,9 +584,8 @@ ResetCursor:
 		End If
 		' SetClickTags(True) and SetClickTags(False) bracket the load and the label updates.
 		SetClickTags(True)
-		svalue = ""
 		' Passing an empty value to openfile leaves the choice of file to openfile.
-		openfile((svalue), 0)
+		openfile("", 0)
 
 		SetCSTCaseNumVisibility()
 		UpdateTotalChildCareCostLabels()

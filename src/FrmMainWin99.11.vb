@@ -13,10 +13,6 @@ Partial Friend Class FrmMainWin99
 
         Sversionname = Get_sFullVersionName("")
 
-        Dim xxrow, xxcol As Object
-        xxrow = gcurrent_row
-        xxcol = gcurrent_col
-
 
         sCurrentFileName = GetSetting(sSavedVerName, "FILELIST", "Currentfile", "")
         ' newfile is True only when the registry holds a current file name. Save As always passes
@@ -42,18 +38,18 @@ Partial Friend Class FrmMainWin99
         CurView = F1Book1.DefinedName("ViewPage1")
         F1Book1.PrintArea = CurView
 
-        Dim dblFifth As Double
-        Dim iPages As Short
-        Dim iCopies As Short
-        Dim fCollate As Boolean
+        Dim dblScale As Double
+        Dim iVPages As Short
+        Dim iHPages As Short
+        Dim fFitToPage As Boolean
 
-        iPages = 1
-        iCopies = 1
-        fCollate = True
-        ' 4 * 100 = 400 is passed as the scale. One page, one copy and collation are passed along
-        ' with it.
-        dblFifth = 4 * 100
-        Call F1Book1.SetPrintScale(dblFifth, fCollate, iPages, iCopies)
+        iVPages = 1
+        iHPages = 1
+        fFitToPage = True
+        ' 4 * 100 = 400 is passed as the scale, with fit to page on for one page down and one
+        ' page across.
+        dblScale = 4 * 100
+        Call F1Book1.SetPrintScale(dblScale, fFitToPage, iVPages, iHPages)
         F1Book1.FilePrintPreview()
 
 ' Any error jumps here and ends the method without a message, so the preview is simply not shown.
@@ -164,16 +160,16 @@ cmdViewKeyPreview_Err:
 
         F1Book1.PrintArea = F1Book1.DefinedName("PageTax")
 
-        Dim dblFifth As Double
-        Dim iPages As Short
-        Dim iCopies As Short
-        Dim fCollate As Boolean
+        Dim dblScale As Double
+        Dim iVPages As Short
+        Dim iHPages As Short
+        Dim fFitToPage As Boolean
 
-        iPages = 1
-        iCopies = 1
-        fCollate = True
-        dblFifth = 4 * 100
-        Call F1Book1.SetPrintScale(dblFifth, fCollate, iPages, iCopies)
+        iVPages = 1
+        iHPages = 1
+        fFitToPage = True
+        dblScale = 4 * 100
+        Call F1Book1.SetPrintScale(dblScale, fFitToPage, iVPages, iHPages)
 
         F1Book1.FilePrint(False)
 
@@ -189,10 +185,8 @@ cmdVTSPrint_Err:
         sVer = Get_sVersion()
         Call SetTempDefPrinter(sVer, "")
 
-        Dim lowincomeapplies As String
-        lowincomeapplies = "CUSTODIAL"
         'UPGRADE_WARNING: Couldn't resolve default property of object GetSpecificField(). Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="6A50421D-15FE-4896-8A1B-2EC21E9037B2"'
-        If GetSpecificField(lowincomeapplies) = "S" Then
+        If GetSpecificField("CUSTODIAL") = "S" Then
             ' The mother's view (option 2) prints her page with code 2. Any other choice prints
             ' the father's page with code 1.
             If oViewName(2).Checked = True Then
@@ -221,16 +215,16 @@ cmdVTSPrint_Err:
         'UPGRADE_WARNING: Define a constant for row value 0 for the method call SetPrintAreaFromSelection of the child F1Book. Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="2EED02CB-5C0E-4DC1-AE94-4FAA3A30F51A"'
         F1Book1.SetPrintAreaFromSelection()
 
-        Dim dblFifth As Double
-        Dim iPages As Short
-        Dim iCopies As Short
-        Dim fCollate As Boolean
+        Dim dblScale As Double
+        Dim iVPages As Short
+        Dim iHPages As Short
+        Dim fFitToPage As Boolean
 
-        iPages = 1
-        iCopies = 1
-        fCollate = True
-        dblFifth = 4 * 100
-        Call F1Book1.SetPrintScale(dblFifth, fCollate, iPages, iCopies)
+        iVPages = 1
+        iHPages = 1
+        fFitToPage = True
+        dblScale = 4 * 100
+        Call F1Book1.SetPrintScale(dblScale, fFitToPage, iVPages, iHPages)
         ' DoEvents lets pending messages run after the selection change and before printing.
         System.Windows.Forms.Application.DoEvents()
         F1Book1.FilePrint(False)
@@ -252,16 +246,16 @@ cmdVTSPrint_Err:
 
         Call get_Print_Prefs(sDefPrint1and2, sDefprintTax, sDefPrintCriteria, sDefPrintCover)
 
-        Dim dblFifth As Double
-        Dim iPages As Short
-        Dim iCopies As Short
-        Dim fCollate As Boolean
+        Dim dblScale As Double
+        Dim iVPages As Short
+        Dim iHPages As Short
+        Dim fFitToPage As Boolean
 
-        iPages = 1
-        iCopies = 1
-        fCollate = True
-        dblFifth = 4 * 100
-        Call F1Book1.SetPrintScale(dblFifth, fCollate, iPages, iCopies)
+        iVPages = 1
+        iHPages = 1
+        fFitToPage = True
+        dblScale = 4 * 100
+        Call F1Book1.SetPrintScale(dblScale, fFitToPage, iVPages, iHPages)
 
         ' asPages becomes a comma-separated list of defined-name ranges. Each branch adds a comma
         ' only when the list already holds something, so there is never a leading comma. If no
@@ -316,16 +310,16 @@ cmdPrintByDefault_Err:
 
         F1Book1.PrintArea = F1Book1.DefinedName("PageCriteria")
 
-        Dim dblFifth As Double
-        Dim iPages As Short
-        Dim iCopies As Short
-        Dim fCollate As Boolean
+        Dim dblScale As Double
+        Dim iVPages As Short
+        Dim iHPages As Short
+        Dim fFitToPage As Boolean
 
-        iPages = 1
-        iCopies = 1
-        fCollate = True
-        dblFifth = 4 * 100
-        Call F1Book1.SetPrintScale(dblFifth, fCollate, iPages, iCopies)
+        iVPages = 1
+        iHPages = 1
+        fFitToPage = True
+        dblScale = 4 * 100
+        Call F1Book1.SetPrintScale(dblScale, fFitToPage, iVPages, iHPages)
 
         F1Book1.FilePrint(False)
 cmdViewkeyPrintWK_Err:
@@ -342,16 +336,16 @@ cmdViewkeyPrintWK_Err:
 
         F1Book1.PrintArea = F1Book1.DefinedName("PageOne")
 
-        Dim dblFifth As Double
-        Dim iPages As Short
-        Dim iCopies As Short
-        Dim fCollate As Boolean
+        Dim dblScale As Double
+        Dim iVPages As Short
+        Dim iHPages As Short
+        Dim fFitToPage As Boolean
 
-        iPages = 1
-        iCopies = 1
-        fCollate = True
-        dblFifth = 4 * 100
-        Call F1Book1.SetPrintScale(dblFifth, fCollate, iPages, iCopies)
+        iVPages = 1
+        iHPages = 1
+        fFitToPage = True
+        dblScale = 4 * 100
+        Call F1Book1.SetPrintScale(dblScale, fFitToPage, iVPages, iHPages)
 
         F1Book1.FilePrint(False)
 cmdViewkeyPrintWK_Err:
@@ -368,16 +362,16 @@ cmdViewkeyPrintWK_Err:
 
         F1Book1.PrintArea = F1Book1.DefinedName("PageTwo")
 
-        Dim dblFifth As Double
-        Dim iPages As Short
-        Dim iCopies As Short
-        Dim fCollate As Boolean
+        Dim dblScale As Double
+        Dim iVPages As Short
+        Dim iHPages As Short
+        Dim fFitToPage As Boolean
 
-        iPages = 1
-        iCopies = 1
-        fCollate = True
-        dblFifth = 4 * 100
-        Call F1Book1.SetPrintScale(dblFifth, fCollate, iPages, iCopies)
+        iVPages = 1
+        iHPages = 1
+        fFitToPage = True
+        dblScale = 4 * 100
+        Call F1Book1.SetPrintScale(dblScale, fFitToPage, iVPages, iHPages)
 
         F1Book1.FilePrint(False)
 cmdViewkeyPrintWK_Err:
@@ -389,7 +383,6 @@ cmdViewkeyPrintWK_Err:
         Dim Index As Short = mnuPrtWorksheet.GetIndex(eventSender)
         On Error GoTo cmdViewkeyPrintWK_Err
         Dim sVer As String
-        Dim lowincomeapplies As String
         sVer = Get_sVersion()
         Call SetTempDefPrinter(sVer, "")
 
@@ -397,9 +390,8 @@ cmdViewkeyPrintWK_Err:
         ' nothing, but the printer is still switched for them and back.
         Select Case Index
             Case 0
-                lowincomeapplies = "CUSTODIAL"
                 'UPGRADE_WARNING: Couldn't resolve default property of object GetSpecificField(). Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="6A50421D-15FE-4896-8A1B-2EC21E9037B2"'
-                If GetSpecificField(lowincomeapplies) = "S" Then
+                If GetSpecificField("CUSTODIAL") = "S" Then
                     ' In the "S" case the father's and mother's pages go out as two separate print
                     ' jobs, which is why the user is warned before printing starts.
                     MsgBox("Note: Each page will print as an individual file." & vbCrLf & "         If you are printing to a PDF file, you will be asked for " & vbCrLf & "         the file name for EACH form.", MsgBoxStyle.Information, "Printing Information")
@@ -408,9 +400,8 @@ cmdViewkeyPrintWK_Err:
                     System.Windows.Forms.Application.DoEvents()
                     Call PrintVTSPage("PRINTMOMPAGE1", 2)
                 Else
-                    lowincomeapplies = "LOWINCOMEAPPLIES"
                     'UPGRADE_WARNING: Couldn't resolve default property of object GetSpecificField(). Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="6A50421D-15FE-4896-8A1B-2EC21E9037B2"'
-                    If GetSpecificField(lowincomeapplies) = "0" Then
+                    If GetSpecificField("LOWINCOMEAPPLIES") = "0" Then
                         Call PrintVTSPage("PRINTPAGE1", 0)
                     Else
                         Call PrintVTSPage("PRINTPAGE1", 0)
@@ -423,9 +414,8 @@ cmdViewkeyPrintWK_Err:
             Case 2
                 Call PrintVTSPage("PRINTMOMPAGE1", 2)
             Case 3
-                lowincomeapplies = "CUSTODIAL"
                 'UPGRADE_WARNING: Couldn't resolve default property of object GetSpecificField(). Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="6A50421D-15FE-4896-8A1B-2EC21E9037B2"'
-                If GetSpecificField(lowincomeapplies) = "S" Then
+                If GetSpecificField("CUSTODIAL") = "S" Then
                     ' The worksheet and criteria views have separate "Split" and "DIVIDED" ranges
                     ' for the "S" custodial case.
                     Call PrintVTSPage("VIEWCCTCWKSHTSplit", 2)
@@ -434,9 +424,8 @@ cmdViewkeyPrintWK_Err:
                 End If
 
             Case 4
-                lowincomeapplies = "CUSTODIAL"
                 'UPGRADE_WARNING: Couldn't resolve default property of object GetSpecificField(). Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="6A50421D-15FE-4896-8A1B-2EC21E9037B2"'
-                If GetSpecificField(lowincomeapplies) = "S" Then
+                If GetSpecificField("CUSTODIAL") = "S" Then
                     Call PrintVTSPage("VIEWCRITERIADIVIDED", 2)
                 Else
                     Call PrintVTSPage("VIEWCRITERIA", 0)
@@ -486,9 +475,9 @@ cmdViewkeyPrintWK_Err:
     End Sub
 
     Public Sub MOMBUSEXP_KeyPressEvent(ByVal eventSender As System.Object, ByVal eventArgs As AxSftMaskLib70._ISftMaskEvents_KeyPressEvent) Handles MOMBUSEXP.KeyPressEvent
-        ' keyAscii 13 is Enter. Each field writes to the book on Enter and again on Leave, so an
+        ' Each field writes to the book on Enter and again on Leave, so an
         ' edit is stored however the user leaves the field.
-        If eventArgs.keyAscii = 13 Then
+        If eventArgs.keyAscii = Keys.Return Then
             Call ResetFieldInF1Book(MOMBUSEXP.Name, MOMBUSEXP.TextDisplay, True)
 
             ' Label25(13) is recomputed right after the write, so it reflects the value just
@@ -506,7 +495,7 @@ cmdViewkeyPrintWK_Err:
     End Sub
 
     Public Sub MOMAGI_KeyPressEvent(ByVal eventSender As System.Object, ByVal eventArgs As AxSftMaskLib70._ISftMaskEvents_KeyPressEvent) Handles MOMAGI.KeyPressEvent
-        If eventArgs.keyAscii = 13 Then
+        If eventArgs.keyAscii = Keys.Return Then
             Call ResetFieldInF1Book(MOMAGI.Name, MOMAGI.TextDisplay, False)
         End If
     End Sub
@@ -517,7 +506,7 @@ cmdViewkeyPrintWK_Err:
     End Sub
 
     Public Sub DADAGI_KeyPressEvent(ByVal eventSender As System.Object, ByVal eventArgs As AxSftMaskLib70._ISftMaskEvents_KeyPressEvent) Handles DADAGI.KeyPressEvent
-        If eventArgs.keyAscii = 13 Then
+        If eventArgs.keyAscii = Keys.Return Then
             Call ResetFieldInF1Book(DADAGI.Name, DADAGI.TextDisplay, False)
         End If
     End Sub
@@ -551,7 +540,7 @@ cmdViewkeyPrintWK_Err:
     End Sub
 
     Public Sub MOMEXMEDICAL_KeyPressEvent(ByVal eventSender As System.Object, ByVal eventArgs As AxSftMaskLib70._ISftMaskEvents_KeyPressEvent) Handles MOMEXMEDICAL.KeyPressEvent
-        If eventArgs.keyAscii = 13 Then
+        If eventArgs.keyAscii = Keys.Return Then
             Call ResetFieldInF1Book(MOMEXMEDICAL.Name, MOMEXMEDICAL.TextDisplay, False)
         End If
     End Sub
@@ -562,7 +551,7 @@ cmdViewkeyPrintWK_Err:
     End Sub
 
     Public Sub MOMMEDINS_KeyPressEvent(ByVal eventSender As System.Object, ByVal eventArgs As AxSftMaskLib70._ISftMaskEvents_KeyPressEvent) Handles MOMMEDINS.KeyPressEvent
-        If eventArgs.keyAscii = 13 Then
+        If eventArgs.keyAscii = Keys.Return Then
             Call ResetFieldInF1Book(MOMMEDINS.Name, MOMMEDINS.TextDisplay, False)
         End If
     End Sub
@@ -577,7 +566,7 @@ cmdViewkeyPrintWK_Err:
     End Sub
 
     Public Sub MOMOTHCS_KeyPressEvent(ByVal eventSender As System.Object, ByVal eventArgs As AxSftMaskLib70._ISftMaskEvents_KeyPressEvent) Handles MOMOTHCS.KeyPressEvent
-        If eventArgs.keyAscii = 13 Then
+        If eventArgs.keyAscii = Keys.Return Then
             ' A positive entry is flipped to negative before it is written, so 250 becomes -250.
             ' Zero and negative entries pass through unchanged. Enter and Leave both run this
             ' check, so a value that is already negative is not flipped back when the user presses
@@ -606,7 +595,7 @@ cmdViewkeyPrintWK_Err:
     End Sub
 
     Public Sub MOMOTHINCOME_KeyPressEvent(ByVal eventSender As System.Object, ByVal eventArgs As AxSftMaskLib70._ISftMaskEvents_KeyPressEvent) Handles MOMOTHINCOME.KeyPressEvent
-        If eventArgs.keyAscii = 13 Then
+        If eventArgs.keyAscii = Keys.Return Then
             Call ResetFieldInF1Book(MOMOTHINCOME.Name, MOMOTHINCOME.TextDisplay, False)
 
             ' Other income also feeds the low-income check, so the label is refreshed after each
@@ -622,7 +611,7 @@ cmdViewkeyPrintWK_Err:
     End Sub
 
     Public Sub MOMSPNEEDS_KeyPressEvent(ByVal eventSender As System.Object, ByVal eventArgs As AxSftMaskLib70._ISftMaskEvents_KeyPressEvent) Handles MOMSPNEEDS.KeyPressEvent
-        If eventArgs.keyAscii = 13 Then
+        If eventArgs.keyAscii = Keys.Return Then
             Call ResetFieldInF1Book(MOMSPNEEDS.Name, MOMSPNEEDS.TextDisplay, False)
         End If
     End Sub
@@ -632,7 +621,7 @@ cmdViewkeyPrintWK_Err:
     End Sub
 
     Private Sub MOMSPNEEDSDK_KeyPressEvent(ByVal eventSender As Object, ByVal eventArgs As AxSftMaskLib70._ISftMaskEvents_KeyPressEvent) Handles MOMSPNEEDSDK.KeyPressEvent
-        If eventArgs.keyAscii = 13 Then
+        If eventArgs.keyAscii = Keys.Return Then
             Call ResetFieldInF1Book(MOMSPNEEDSDK.Name, MOMSPNEEDSDK.TextDisplay, False)
         End If
     End Sub
@@ -642,7 +631,7 @@ cmdViewkeyPrintWK_Err:
     End Sub
 
     Private Sub MOMSPNEEDSMK_KeyPressEvent(ByVal eventSender As Object, ByVal eventArgs As AxSftMaskLib70._ISftMaskEvents_KeyPressEvent) Handles MOMSPNEEDSMK.KeyPressEvent
-        If eventArgs.keyAscii = 13 Then
+        If eventArgs.keyAscii = Keys.Return Then
             Call ResetFieldInF1Book(MOMSPNEEDSMK.Name, MOMSPNEEDSMK.TextDisplay, False)
         End If
     End Sub
@@ -653,7 +642,7 @@ cmdViewkeyPrintWK_Err:
 
 
     Public Sub MOMSSEGROSS_KeyPressEvent(ByVal eventSender As System.Object, ByVal eventArgs As AxSftMaskLib70._ISftMaskEvents_KeyPressEvent) Handles MOMSSEGROSS.KeyPressEvent
-        If eventArgs.keyAscii = 13 Then
+        If eventArgs.keyAscii = Keys.Return Then
             Call ResetFieldInF1Book(MOMSSEGROSS.Name, MOMSSEGROSS.TextDisplay, True)
 
             ' Self-employment gross is written with True, like business expenses, and then

@@ -133,7 +133,7 @@ Change:
 	Public Sub OTHERMAINTMOM_Click()
         Dim iKeyCode As Object
 
-        If iKeyCode = 13 Then
+        If iKeyCode = Keys.Return Then
 			Call ResetFieldInF1Book(OTHERMAINTMOM.Name, OTHERMAINTMOM.Text, False)
 			
 		End If
@@ -168,7 +168,7 @@ Change:
 	Public Sub OTHERMAINTDAD_Click()
         Dim iKeyCode As Object
 
-		If iKeyCode = 13 Then
+		If iKeyCode = Keys.Return Then
 			Call ResetFieldInF1Book(OTHERMAINTDAD.Name, OTHERMAINTDAD.Text, False)
 			
 		End If
@@ -253,7 +253,7 @@ Change:
 	Public Sub oViewName_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles oViewName.CheckedChanged
 		Dim Index As Short = oViewName.GetIndex(eventSender)
 		
-		Dim i, lBack_Color, lFore_color As Object
+		Dim i, lSelected_Color, lOther_Color As Object
 		
 		' CheckedChanged fires for the button losing its check too. Only the newly checked one
 		' recolors the set and loads a page.
@@ -261,18 +261,18 @@ Change:
 			
 			' OLE colors are in BGR order, so &HC0 is dark red for the selected view and &HC0C0 is
 			' dark yellow for the rest.
-			lBack_Color = &HC0
-			lFore_color = &HC0C0
+			lSelected_Color = &HC0
+			lOther_Color = &HC0C0
 			
 			' Resume Next skips indexes between 0 and UBound that have no control. Index 20 is in
 			' use while 5 to 19 are not.
 			On Error Resume Next
 			
 			For i = 0 To oViewName.UBound
-				oViewName(i).ForeColor = System.Drawing.ColorTranslator.FromOle(lFore_color)
+				oViewName(i).ForeColor = System.Drawing.ColorTranslator.FromOle(lOther_Color)
 			Next i
 			
-			oViewName(Index).ForeColor = System.Drawing.ColorTranslator.FromOle(lBack_Color)
+			oViewName(Index).ForeColor = System.Drawing.ColorTranslator.FromOle(lSelected_Color)
 			On Error GoTo 0
 			
             Dim sPageView As String
@@ -402,8 +402,6 @@ Change:
 		Static iPage As Short = 0
         Dim ZoomOutButton, ZoomInButton As ComctlLib.Button
 
-		Dim viewScale As Short
-		
 		If SSTab1.SelectedIndex = 4 Then
             If GetSpecificField("CUSTODIAL") = "S" Then
                 oViewName(2).Visible = True
@@ -440,8 +438,7 @@ Change:
 			' CheckedChanged, and the page must still be shown.
 			oViewName_CheckedChanged(oViewName(ViewIndex), New System.EventArgs())
 			
-			viewScale = DisplayF1Book.ViewScale
-			Call SetMODisplayViewScaleTag(viewScale)
+			Call SetMODisplayViewScaleTag(DisplayF1Book.ViewScale)
 
 			If sCurPackage <> "E" Then
 				mnuPrintThisPage.Enabled = True
@@ -618,8 +615,7 @@ GoTo_MSG:
 			Case 6 'Print
 				Call mnuPrtWorksheet_Click(mnuPrtWorksheet(0), New System.EventArgs())
 			Case 7
-				Dim index As Short = 7
-				setViewObligation(index)
+				setViewObligation(7)
 			Case 8 ' printer setup
 				Call mnuPageSetupDlg_Click(mnuPageSetupDlg, New System.EventArgs())
 			Case 9 ' zoom out

@@ -87,9 +87,9 @@ Partial Friend Class FrmMainWin99
 
 
 	Private Sub ASOFDATE_KeyPressEvent(ByVal eventSender As System.Object, ByVal eventArgs As AxSftMaskLib70._ISftMaskEvents_KeyPressEvent) Handles ASOFDATE.KeyPressEvent
-        ' Enter (ASCII 13) validates the date. Other keys pass through to the masked control
+        ' Enter validates the date. Other keys pass through to the masked control
         ' unchanged.
-        If eventArgs.keyAscii = 13 Then
+        If eventArgs.keyAscii = Keys.Return Then
             Select Case ASOFDATE.Text
                 Case "" ' This section added 1/24/2005
                     CSC_Utilities.ResetFieldInF1Book(ASOFDATE.Name, "", False)
@@ -295,9 +295,9 @@ Partial Friend Class FrmMainWin99
 
                     MSG = MsgBox("This Case File has been previously saved on Fabrikam Cloud. Save Over Existing case?", vbYesNoCancel + vbQuestion, "Overwrite?")
                     Cursor.Current = System.Windows.Forms.Cursors.WaitCursor
-                    ' MsgBox returns 6 for Yes and 7 for No. Yes overwrites the existing case, No
-                    ' offers a new one, and Cancel (2) falls to the last Else.
-                    If MSG = 6 Then
+                    ' Yes overwrites the existing case, No offers a new one, and Cancel falls to the
+                    ' last Else.
+                    If MSG = MsgBoxResult.Yes Then
                         If Not SaveToCST(pID, nCSTcase, derror) Then 'this upddates teh CST(nCSTCase).case data
                             MsgBox("Unable to save to Fabrikam Cloud! Error Code:" & derror & vbNewLine & "Contact Fabrikam Cloud", MsgBoxStyle.OkOnly + MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "Save Error")
                         Else
@@ -313,9 +313,9 @@ Partial Friend Class FrmMainWin99
                             End If
                             MsgBox("Save to Fabrikam Cloud Complete!")
                         End If
-                    ElseIf MSG = 7 Then
+                    ElseIf MSG = MsgBoxResult.No Then
                         MSG = MsgBox("Do you want to save this as a NEW case on Fabrikam Cloud?", vbQuestion + vbYesNo, "Save NEW case?")
-                        If MSG = 6 Then
+                        If MSG = MsgBoxResult.Yes Then
                             ' this is create new case
                             derror = ""
                             Dim sverprefix As String
@@ -353,7 +353,7 @@ ProcessAgain:
                             ' skips SetCSTCaseNumVisibility.
                             If sCurrentDEfFile = "" Then
                                 MSG = MsgBox("Cancel Save?", vbYesNo, "Cancel Save Case to Fabrikam Cloud?")
-                                If MSG = 7 Then
+                                If MSG = MsgBoxResult.No Then
                                     GoTo ProcessAgain
                                 Else
                                     MsgBox("Save Cancelled. If you need to change the Account to save to, please contact support@fabrikam.example.", vbInformation, "Cancel Save")
@@ -402,8 +402,8 @@ ProcessAgain:
             Else
                 ' create a new case
                 MSG = MsgBox("Saving to Fabrikam Cloud account name: " & vbNewLine & Trim(serror), MsgBoxStyle.Information + MsgBoxStyle.OkCancel, "Save to Fabrikam Cloud")
-                ' MsgBox returns 1 for OK. Cancel ends the save without creating a case.
-                If MSG = 1 Then
+                ' Cancel ends the save without creating a case.
+                If MSG = MsgBoxResult.Ok Then
 
                     Dim sverprefix As String
                     Dim dexpirationdate As Date
@@ -435,7 +435,7 @@ ReProcessAgain:
                     ' through get_out.
                     If sCurrentDEfFile = "" Then
                         MSG = MsgBox("Cancel Save?", vbYesNo, "Cancel Save Case to Fabrikam Cloud?")
-                        If MSG = 7 Then
+                        If MSG = MsgBoxResult.No Then
                             GoTo ReProcessAgain
                         Else
                             MsgBox("Save Cancelled. If you need to change the Account to save to, please contact support@fabrikam.example.", vbInformation, "Cancel Save")

@@ -11,15 +11,15 @@ Partial Friend Class FrmMainWin99
     Private Sub SSTab1_DrawItem(sender As Object, e As DrawItemEventArgs) Handles SSTab1.DrawItem
         Dim tp As TabPage = Me.SSTab1.TabPages(e.Index)
         Dim r As Rectangle = Me.SSTab1.GetTabRect(e.Index)
-        Dim fg As New SolidBrush(Color.White)
-        Dim bg As New SolidBrush(Color.Blue)
+        Dim fillBrush As New SolidBrush(Color.White)
+        Dim textBrush As New SolidBrush(Color.Blue)
         Dim sf As New StringFormat()
         sf.Alignment = StringAlignment.Center
         sf.LineAlignment = StringAlignment.Center
 
         If ((e.State And DrawItemState.Selected) <> 0) Then
-            fg.Color = Color.Blue
-            bg.Color = Color.White
+            fillBrush.Color = Color.Blue
+            textBrush.Color = Color.White
             ' Selected tab grows 2 pixels on each side, e.g. 60x20 becomes 64x24.
             r.Inflate(2, 2)
         End If
@@ -36,14 +36,14 @@ Partial Friend Class FrmMainWin99
             ' the text runs along the tab's long side.
             r = New Rectangle(-(r.Height \ 2), -(r.Width \ 2), r.Height, r.Width)
         End If
-        ' The fg brush fills the box and bg draws the text: white box with blue text, reversed
+        ' fillBrush fills the box and textBrush draws the text: white box with blue text, reversed
         ' when selected.
-        e.Graphics.FillRectangle(fg, r)
-        e.Graphics.DrawString(tp.Text, e.Font, bg, r, sf)
+        e.Graphics.FillRectangle(fillBrush, r)
+        e.Graphics.DrawString(tp.Text, e.Font, textBrush, r, sf)
         ' Clears the rotation before the next tab is drawn.
         e.Graphics.ResetTransform()
-        fg.Dispose()
-        bg.Dispose()
+        fillBrush.Dispose()
+        textBrush.Dispose()
         sf.Dispose()
     End Sub
 

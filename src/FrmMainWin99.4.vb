@@ -6,7 +6,6 @@ Imports System.Data.SqlClient
 Partial Friend Class FrmMainWin99
     Inherits System.Windows.Forms.Form
 
-#Region "Events"
     Public WithEvents MOMMFAKIDS As AxSftMaskLib70.AxSftMask
     Public WithEvents DADMFAKIDS As AxSftMaskLib70.AxSftMask
     Public WithEvents CHILD2DAYCAREDADAMT As AxSftMaskLib70.AxSftMask
@@ -31,6 +30,5 @@ Partial Friend Class FrmMainWin99
     Public WithEvents DADAGI As AxSftMaskLib70.AxSftMask
     Public WithEvents bNextPage3 As System.Windows.Forms.Button
     Public WithEvents DADBUSEXP As AxSftMaskLib70.AxSftMask
-#End Region
 
 End Class

@@ -7,31 +7,31 @@ Partial Friend Class FrmMainWin99
         ResetFieldInF1Book(DADEXMEDICAL.Name, DADEXMEDICAL.TextDisplay, False)
     End Sub
     Private Sub DADEXMEDICALDK_KeyPressEvent(eventSender As System.Object, eventArgs As AxSftMaskLib70._ISftMaskEvents_KeyPressEvent) Handles DADEXMEDICALDK.KeyPressEvent
-        If eventArgs.keyAscii = 13 Then ResetFieldInF1Book(DADEXMEDICALDK.Name, DADEXMEDICALDK.TextDisplay, False)
+        If eventArgs.keyAscii = Keys.Return Then ResetFieldInF1Book(DADEXMEDICALDK.Name, DADEXMEDICALDK.TextDisplay, False)
     End Sub
     Private Sub DADEXMEDICALDK_Leave(eventSender As System.Object, eventArgs As System.EventArgs) Handles DADEXMEDICALDK.Leave
         ResetFieldInF1Book(DADEXMEDICALDK.Name, DADEXMEDICALDK.TextDisplay, False)
     End Sub
     Private Sub DADEXMEDICALMK_KeyPressEvent(eventSender As System.Object, eventArgs As AxSftMaskLib70._ISftMaskEvents_KeyPressEvent) Handles DADEXMEDICALMK.KeyPressEvent
-        If eventArgs.keyAscii = 13 Then ResetFieldInF1Book(DADEXMEDICALMK.Name, DADEXMEDICALMK.TextDisplay, False)
+        If eventArgs.keyAscii = Keys.Return Then ResetFieldInF1Book(DADEXMEDICALMK.Name, DADEXMEDICALMK.TextDisplay, False)
     End Sub
     Private Sub DADEXMEDICALMK_Leave(eventSender As System.Object, eventArgs As System.EventArgs) Handles DADEXMEDICALMK.Leave
         ResetFieldInF1Book(DADEXMEDICALMK.Name, DADEXMEDICALMK.TextDisplay, False)
     End Sub
     Public Sub DADMEDINS_KeyPressEvent(eventSender As System.Object, eventArgs As AxSftMaskLib70._ISftMaskEvents_KeyPressEvent) Handles DADMEDINS.KeyPressEvent
-        If eventArgs.keyAscii = 13 Then ResetFieldInF1Book(DADMEDINS.Name, DADMEDINS.TextDisplay, False)
+        If eventArgs.keyAscii = Keys.Return Then ResetFieldInF1Book(DADMEDINS.Name, DADMEDINS.TextDisplay, False)
     End Sub
     Public Sub DADMEDINS_Leave(eventSender As System.Object, eventArgs As System.EventArgs) Handles DADMEDINS.Leave
         ResetFieldInF1Book(DADMEDINS.Name, DADMEDINS.TextDisplay, False)
     End Sub
     Private Sub DADMEDINSDK_KeyPressEvent(eventSender As System.Object, eventArgs As AxSftMaskLib70._ISftMaskEvents_KeyPressEvent) Handles DADMEDINSDK.KeyPressEvent
-        If eventArgs.keyAscii = 13 Then ResetFieldInF1Book(DADMEDINSDK.Name, DADMEDINSDK.TextDisplay, False)
+        If eventArgs.keyAscii = Keys.Return Then ResetFieldInF1Book(DADMEDINSDK.Name, DADMEDINSDK.TextDisplay, False)
     End Sub
     Private Sub DADMEDINSDK_Leave(eventSender As System.Object, eventArgs As System.EventArgs) Handles DADMEDINSDK.Leave
         ResetFieldInF1Book(DADMEDINSDK.Name, DADMEDINSDK.TextDisplay, False)
     End Sub
     Private Sub DADMEDINSMK_KeyPressEvent(eventSender As System.Object, eventArgs As AxSftMaskLib70._ISftMaskEvents_KeyPressEvent) Handles DADMEDINSMK.KeyPressEvent
-        If eventArgs.keyAscii = 13 Then ResetFieldInF1Book(DADMEDINSMK.Name, DADMEDINSMK.TextDisplay, False)
+        If eventArgs.keyAscii = Keys.Return Then ResetFieldInF1Book(DADMEDINSMK.Name, DADMEDINSMK.TextDisplay, False)
     End Sub
     Private Sub DADMEDINSMK_Leave(eventSender As System.Object, eventArgs As System.EventArgs) Handles DADMEDINSMK.Leave
         ResetFieldInF1Book(DADMEDINSMK.Name, DADMEDINSMK.TextDisplay, False)
@@ -93,7 +93,7 @@ Partial Friend Class FrmMainWin99
     ''' The zero-children rule is repeated in DADMFAKIDS_Leave. Keep both copies the same.
     ''' </summary>
     Public Sub DADMFAKIDS_KeyPressEvent(eventSender As System.Object, eventArgs As AxSftMaskLib70._ISftMaskEvents_KeyPressEvent) Handles DADMFAKIDS.KeyPressEvent
-        If eventArgs.keyAscii = 13 Then
+        If eventArgs.keyAscii = Keys.Return Then
 
             ResetFieldInF1Book(DADMFAKIDS.Name, DADMFAKIDS.TextDisplay, False)
             ' Non-numeric text is still written above, but it leaves DADMFA and MFASUPPORTDAD in
@@ -203,7 +203,7 @@ Change:
 
     End Sub
     Public Sub DADOVERNIGHTS_KeyPressEvent(eventSender As System.Object, eventArgs As AxSftMaskLib70._ISftMaskEvents_KeyPressEvent) Handles DADOVERNIGHTS.KeyPressEvent
-        If eventArgs.keyAscii = 13 Then
+        If eventArgs.keyAscii = Keys.Return Then
             ' Overnights, like DADSSEGROSS, pass True as the third argument. Other fields pass
             ' False.
             ResetFieldInF1Book(DADOVERNIGHTS.Name, DADOVERNIGHTS.TextDisplay, True)
@@ -213,13 +213,13 @@ Change:
         ResetFieldInF1Book(DADOVERNIGHTS.Name, DADOVERNIGHTS.TextDisplay, True)
     End Sub
     Private Sub DADSPNEEDSDK_KeyPressEvent(eventSender As System.Object, eventArgs As AxSftMaskLib70._ISftMaskEvents_KeyPressEvent) Handles DADSPNEEDSDK.KeyPressEvent
-        If eventArgs.keyAscii = 13 Then ResetFieldInF1Book(DADSPNEEDSDK.Name, DADSPNEEDSDK.TextDisplay, False)
+        If eventArgs.keyAscii = Keys.Return Then ResetFieldInF1Book(DADSPNEEDSDK.Name, DADSPNEEDSDK.TextDisplay, False)
     End Sub
     Private Sub DADSPNEEDSDK_Leave(eventSender As System.Object, eventArgs As System.EventArgs) Handles DADSPNEEDSDK.Leave
         ResetFieldInF1Book(DADSPNEEDSDK.Name, DADSPNEEDSDK.TextDisplay, False)
     End Sub
     Private Sub DADSPNEEDSMK_KeyPressEvent(eventSender As System.Object, eventArgs As AxSftMaskLib70._ISftMaskEvents_KeyPressEvent) Handles DADSPNEEDSMK.KeyPressEvent
-        If eventArgs.keyAscii = 13 Then ResetFieldInF1Book(DADSPNEEDSMK.Name, DADSPNEEDSMK.TextDisplay, False)
+        If eventArgs.keyAscii = Keys.Return Then ResetFieldInF1Book(DADSPNEEDSMK.Name, DADSPNEEDSMK.TextDisplay, False)
     End Sub
     Private Sub DADSPNEEDSMK_Leave(eventSender As System.Object, eventArgs As System.EventArgs) Handles DADSPNEEDSMK.Leave
         ResetFieldInF1Book(DADSPNEEDSMK.Name, DADSPNEEDSMK.TextDisplay, False)
@@ -268,14 +268,14 @@ L1:
 
     End Sub
     Public Sub MFASUPPORTDAD_KeyPressEvent(eventSender As System.Object, eventArgs As AxSftMaskLib70._ISftMaskEvents_KeyPressEvent) Handles MFASUPPORTDAD.KeyPressEvent
-        If eventArgs.keyAscii = 13 Then ResetFieldInF1Book(MFASUPPORTDAD.Name, MFASUPPORTDAD.Text, False)
+        If eventArgs.keyAscii = Keys.Return Then ResetFieldInF1Book(MFASUPPORTDAD.Name, MFASUPPORTDAD.Text, False)
     End Sub
     Public Sub MFASUPPORTDAD_Leave(eventSender As System.Object, eventArgs As System.EventArgs) Handles MFASUPPORTDAD.Leave
         ResetFieldInF1Book(MFASUPPORTDAD.Name, MFASUPPORTDAD.Text, False)
     End Sub
 
     Public Sub DADOTHCS_KeyPressEvent(eventSender As System.Object, eventArgs As AxSftMaskLib70._ISftMaskEvents_KeyPressEvent) Handles DADOTHCS.KeyPressEvent
-        If eventArgs.keyAscii = 13 Then
+        If eventArgs.keyAscii = Keys.Return Then
             ' Other child support is stored as a negative number. For example, 250 becomes -250
             ' before the write, and values already at 0 or below stay as they are. CDbl needs
             ' numeric text.
@@ -294,7 +294,7 @@ L1:
     End Sub
 
     Public Sub DADOTHINCOME_KeyPressEvent(eventSender As System.Object, eventArgs As AxSftMaskLib70._ISftMaskEvents_KeyPressEvent) Handles DADOTHINCOME.KeyPressEvent
-        If eventArgs.keyAscii = 13 Then
+        If eventArgs.keyAscii = Keys.Return Then
             ResetFieldInF1Book(DADOTHINCOME.Name, DADOTHINCOME.TextDisplay, False)
             ' The low-income notice is refreshed after the new income has been written.
             Label25(13).Visible = CSC_MO_UTILITIES.LowIncomeLimitsApply()
@@ -309,7 +309,7 @@ L1:
     End Sub
 
     Public Sub DADSPNEEDS_KeyPressEvent(eventSender As System.Object, eventArgs As AxSftMaskLib70._ISftMaskEvents_KeyPressEvent) Handles DADSPNEEDS.KeyPressEvent
-        If eventArgs.keyAscii = 13 Then
+        If eventArgs.keyAscii = Keys.Return Then
             ResetFieldInF1Book(DADSPNEEDS.Name, DADSPNEEDS.TextDisplay, False)
         End If
 
@@ -321,7 +321,7 @@ L1:
     End Sub
 
     Public Sub DADSSEGROSS_KeyPressEvent(eventSender As System.Object, eventArgs As AxSftMaskLib70._ISftMaskEvents_KeyPressEvent) Handles DADSSEGROSS.KeyPressEvent
-        If eventArgs.keyAscii = 13 Then
+        If eventArgs.keyAscii = Keys.Return Then
             ResetFieldInF1Book(DADSSEGROSS.Name, DADSSEGROSS.TextDisplay, True)
             Label25(13).Visible = CSC_MO_UTILITIES.LowIncomeLimitsApply()
         End If
@@ -394,7 +394,6 @@ L1:
         m_Loaded = True
         Dim lValue As Long
         Dim blnShowDefault As Boolean
-        gLocalLabelIgnore = False
 
         blnShowDefault = False
         ' For Mono's drawing: a label draws nothing of a line that does not fit its height in full

@@ -28,9 +28,5 @@ Partial Friend Class FrmMainWin99
     Friend WithEvents mnuSaveCST As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuCSTHelp As System.Windows.Forms.ToolStripMenuItem
 #End Region
-    ''' <summary>
-    ''' At class level, Dim makes this field Private to each form instance. It starts False.
-    ''' </summary>
-    Dim gLocalLabelIgnore As Boolean
 
 End Class
