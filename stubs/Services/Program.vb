@@ -1,8 +1,9 @@
 ' Stand-in for the vendor's web services, which cannot be had here: the CaseVault ("Alvotra
 ' Online") account and case store, the program update service and the licence service. It
 ' listens on http://127.0.0.1:<port>/ and answers the pages that the calculator's client code
-' (src/CSC_Utilities.3.vb and .4.vb) calls, with text lines NAME=VALUE: RESPONSE is the response
-' code, MESSAGE the message. Accounts and cases live in memory while it runs.
+' (src/CSC_Utilities.ServiceClient.vb and .OnlineAndUpdates.vb) calls, with text lines
+' NAME=VALUE: RESPONSE is the response code, MESSAGE the message. Accounts and cases live in
+' memory while it runs.
 '
 '   mono Services.exe --port 8765 --account alice:secret:101 [--account ...]
 '                     --version 9.9.9 --url http://127.0.0.1/download
