@@ -260,9 +260,6 @@ Partial Module CSC_MO_UTILITIES
         Dim sShowSplas As String
         Dim sApplySetting As String
         Dim sAutoFilenameP As String
-        Dim sPrintDet As String
-        Dim sPrintWk As String
-        Dim sPrintCov As String
         Dim sJurisTypePref As String
 
         'default mo info to atty, add's etc. all the info that ks seems to want to keep in the registry, not the f1book
